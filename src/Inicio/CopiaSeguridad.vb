@@ -1,0 +1,22 @@
+Namespace Inicio
+Public Class CopiaSeguridad
+
+    Dim _conexion As OleDb.OleDbConnection
+    Dim _cadenaConexion As String
+    Dim _NombrePrograma As String
+    Public Sub New(ByVal _con As OleDb.OleDbConnection, ByVal _nomPrograma As String)
+        _conexion = _con
+        ' Stores the connection's data source, not its connection string.
+        _cadenaConexion = _con.DataSource
+        _NombrePrograma = _nomPrograma
+    End Sub
+
+    ''' <summary>
+    ''' _conexion stays Nothing when built this way.
+    ''' </summary>
+    Public Sub New(ByVal _cadenaConexion As String, ByVal _nomPrograma As String)
+        Me._cadenaConexion = _cadenaConexion
+        _NombrePrograma = _nomPrograma
+    End Sub
+End Class
+End Namespace

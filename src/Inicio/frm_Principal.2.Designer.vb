@@ -1,0 +1,6 @@
+Namespace Inicio
+Partial Class frm_Principal
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace Inicio
+Partial Public Class frm_PrincipalTPV
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace
