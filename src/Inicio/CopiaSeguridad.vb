@@ -18,5 +18,12 @@ Public Class CopiaSeguridad
         Me._cadenaConexion = _cadenaConexion
         _NombrePrograma = _nomPrograma
     End Sub
+
+    ''' <summary>
+    ''' Copia el fichero de la base de datos junto a él, con la fecha y hora en el nombre.
+    ''' </summary>
+    Public Sub HacerCopiaSeguridad()
+        IO.File.Copy(_cadenaConexion, _cadenaConexion & "." & _NombrePrograma & "_" & Format(Now, "yyyyMMdd_HHmmss") & ".bak", True)
+    End Sub
 End Class
 End Namespace

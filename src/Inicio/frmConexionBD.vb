@@ -144,7 +144,7 @@ Public Class frmConexionBD
 
     Private Sub btnDefault_Click(sender As Object, e As EventArgs) Handles btnDefault.Click
         Dim bdac As String = CConexionBD.ConnectionString
-        Dim bddf As String = SettingsAccess.Settings.peluqueriaConnectionString
+        Dim bddf As String = My.Settings.peluqueriaConnectionString
 
         ' The comparison ignores case. When the strings match, the dialog closes without closing
         ' or reopening the connection.

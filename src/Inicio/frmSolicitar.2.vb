@@ -72,7 +72,7 @@ Partial Public Class frmSolicitar
         devolver = RegistrationHelper.BuildLicenseKey(DatabaseName, Disk, Processor, _connectionManager)
 
         Dim tipoLic As Integer = PayloadReader.GetInt(4820)
-        Dim Utilidades As New Utilidades1(_connectionManager, Disk, Processor, DatabaseName, DatabaseHelper.RegistrationFolder)
+        Dim Utilidades As New Utilidades1(_connectionManager, Disk, Processor, DatabaseName, DatabaseHelper.AppDirectory)
         tipoLic = Utilidades.ObtenerTipoLic
         ' The suffix is added for one licence type, and for another type only when
         ' ObtenerEmpeceComo is true.

@@ -86,8 +86,26 @@ Partial Public Class frmSolicitar
     ''' <summary>
     ''' Every keypad button passes itself to EscribirTeclado.
     ''' </summary>
-    Private Sub HandleKeyboardClick(sender As System.Object, e As System.EventArgs) Handles bt_ce.Click, bt_9.Click, bt_8.Click, bt_7.Click, bt_6.Click, bt_5.Click, bt_4.Click, bt_3.Click, bt_2.Click, bt_1.Click, bt_0.Click, Button9.Click, Button8.Click, Button7.Click, Button6.Click, Button5.Click, Button32.Click, Button31.Click, Button30.Click, Button36.Click, Button35.Click, Button34.Click, Button33.Click, Button29.Click, Button28.Click, Button27.Click, Button26.Click, Button25.Click, Button24.Click, Button23.Click, Button22.Click, Button21.Click, Button20.Click, Button19.Click, Button18.Click, Button17.Click, Button16.Click, Button15.Click, Button14.Click, Button13.Click, Button12.Click, Button11.Click, Button10.Click, Button2.Click
+    Private Sub HandleKeyboardClick(sender As System.Object, e As System.EventArgs) Handles ClearEntryButton.Click, bt_9.Click, bt_8.Click, DigitButton7.Click, bt_6.Click, bt_5.Click, DigitButton4.Click, DigitButton3.Click, DigitButton2.Click, DigitButton1.Click, DigitButton0.Click, Button9.Click, Button8.Click, Button7.Click, Button6.Click, Button5.Click, Button32.Click, Button31.Click, Button30.Click, Button36.Click, Button35.Click, Button34.Click, Button33.Click, Button29.Click, Button28.Click, Button27.Click, Button26.Click, Button25.Click, Button24.Click, Button23.Click, Button22.Click, Button21.Click, Button20.Click, Button19.Click, Button18.Click, Button17.Click, Button16.Click, Button15.Click, Button14.Click, Button13.Click, Button12.Click, Button11.Click, Button10.Click, Button2.Click
         EscribirTeclado(sender)
+    End Sub
+
+    ''' <summary>
+    ''' Types into the text box that last had the focus: the digit keys show an image and no text,
+    ''' so their digit is the one in their name (bt_0 … bt_9).
+    ''' </summary>
+    Private Sub EscribirTeclado(ByVal boton As Object)
+        Dim tecla As Button = CType(boton, Button)
+        If _lastFocusedTextBox Is Nothing Then Exit Sub
+        If tecla.Name = "bt_ce" Then
+            _lastFocusedTextBox.Clear()
+        ElseIf tecla.Text = "INTRO" Then
+            SelectNextControl(_lastFocusedTextBox, True, True, True, True)
+        ElseIf tecla.Text = "" Then
+            _lastFocusedTextBox.AppendText(tecla.Name.Replace("bt_", ""))
+        Else
+            _lastFocusedTextBox.AppendText(Trim(tecla.Text))
+        End If
     End Sub
 
     Private Sub UpdateCloneDiskVisibility(sender As Object, e As EventArgs) Handles Label1.Click

@@ -2,6 +2,8 @@ Namespace Inicio
 Public Class frm_AvisoConexion
     Dim cadenaConexion As String
     Dim conAccess As OleDb.OleDbConnection
+    Const cadena_Pass As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source="
+    Const Cadena_Password As String = ";Jet OLEDB:Database Password='DB_PASSWORD_PLACEHOLDER'"
     Sub New(ByVal cadenaConexion As String)
 
         ' Llamada necesaria para el diseñador.

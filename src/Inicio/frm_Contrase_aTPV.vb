@@ -36,11 +36,11 @@ Partial Public Class frm_ContraseñaTPV
     Private Sub TraducirFormulario()
         ' --Obtener el idioma traducido de la tienda
         Dim cnIdioma As New Utilidades.ConexionBD(conexion)
-        lngCodTienda = Aplicacion.SerieTPV
+        lngCodTienda = AccessDatabase.StringTable.ReadPrefixedString(3444)
         Dim drs2 = cnIdioma.ConsultaBD_DataTableReader("select Idioma from tbempresas")
-        If drs2.Read() Then lngCodTienda = IIf(IsDBNull(drs2("Idioma")), Aplicacion.SerieTPV, drs2("Idioma"))
+        If drs2.Read() Then lngCodTienda = IIf(IsDBNull(drs2("Idioma")), AccessDatabase.StringTable.ReadPrefixedString(3444), drs2("Idioma"))
 
-        If lngCodTienda <> Aplicacion.SerieTPV Then
+        If lngCodTienda <> AccessDatabase.StringTable.ReadPrefixedString(3444) Then
             idiomas = New Utilidades.Idiomas
             idiomas.TraducirFormulario(conexion, Me)
         End If
@@ -64,10 +64,10 @@ Partial Public Class frm_ContraseñaTPV
         cargarBotonesEmpleados()
         frm_Presupuestos_BonosTD_AgregarBono_LostFocus(btnDirector, New System.EventArgs())
 
-        Dim utl As New Utilidades.Utilidades1(cn, DiscoC, Proceso, MODULO_UTILIDADES, System.Windows.Forms.Application.StartupPath)
+        Dim utl As New Utilidades.Utilidades1(cn, DiscoC, Proceso, AccessDatabase.StringTable.ReadPrefixedString(732), System.Windows.Forms.Application.StartupPath)
         Dim lic As Integer = utl.ObtenerTipoLic()
 
-        lblInfoPrograma.Text = lblInfoPrograma.Text.Replace("xxxxxx", Aplicacion.Nombre_Comercial)
+        lblInfoPrograma.Text = lblInfoPrograma.Text.Replace("xxxxxx", AccessDatabase.DatabaseHelper.MapKeyToValue())
         lblInfoLicencia.Text = lblInfoLicencia.Text.Replace("X.XX", AccessDatabase.DatabaseHelper.GetStatusText(lic))
         lblTitulo.ForeColor = Colorear.Obtenercolorletra
         lblInfoPrograma.ForeColor = lblTitulo.ForeColor
@@ -147,13 +147,21 @@ Partial Public Class frm_ContraseñaTPV
         Me.Close()
     End Sub
 
+    ' El quinto error cierra, como en frm_Contraseña.
+    Private Const IntentosCerrarAplicacion As Integer = 4
+    Private Const ERR_CONTRASEÑA_INCORRECTA_INICIO As String = "La contraseña introducida no es correcta."
+    Private Const Titulo_Err_Contrasenya_Incorrecta_Inicio As String = "Contraseña incorrecta"
+    ' El director es el empleado 0, como en frm_Contraseña.
+    Private Const CONSULTA_BD_BUSCAR_CONTRASENA As String = "SELECT PW_Empleado FROM tbempleado WHERE CodigoEmpleado = 0"
+
     Dim contadorErr As Integer = 0
     Dim solicitarContraseñaDirector As Boolean = False
 
     Private Sub cmd_Aceptar_Click(sender As Object, e As System.EventArgs) Handles cmd_Aceptar.Click
 
         If solicitarContraseñaDirector = True Then
-            If txtPW.Text = Aplicacion.ContraseñaDirector Then
+            ' La contraseña de dirección es la guardada en datos; sin ella (o vacía) no abre.
+            If txtPW.Text <> "" AndAlso txtPW.Text = AccessDatabase.DatabaseHelper.LeerDato("ContrasenaDirector") Then
 
                 cn.Update_BD_Local("logs_sistema", "Descripcion = 'Introducción de contraseña " & -2 & "'", "", True, "Inicio: Contraseña. Empresa: " & DiscoC & Proceso & ".", False, "", "", "", 1)
                 DialogResult = DialogResult.OK

@@ -96,14 +96,14 @@ Partial Public Class frm_Presentacion
         Dim Istance As DownloadSite = CType(valor, DownloadSite)
 
         miObjetoPanel = New PanelTactil.ObjetoPanel
-        If Not IsDBNull(Istance.Valor) Then
-            ' An image is loaded only when Valor is longer than 8 characters and the file exists;
-            ' otherwise the button shows text only.
-            If Istance.Valor.Length > 8 Then
-                ' StartupPath has no trailing separator, so Valor has to begin with one for the
+        If Not IsDBNull(Istance.Impuesto) Then
+            ' An image is loaded only when Impuesto (the "Valor" column) is longer than 8 characters
+            ' and the file exists; otherwise the button shows text only.
+            If Istance.Impuesto.Length > 8 Then
+                ' StartupPath has no trailing separator, so Impuesto has to begin with one for the
                 ' file to be found.
-                If File.Exists(Application.StartupPath & "" & Istance.Valor) Then
-                    miObjetoPanel.ImagenPictureBox = Image.FromFile(Application.StartupPath & "" & Istance.Valor)
+                If File.Exists(Application.StartupPath & "" & Istance.Impuesto) Then
+                    miObjetoPanel.ImagenPictureBox = Image.FromFile(Application.StartupPath & "" & Istance.Impuesto)
                 End If
             End If
         End If
@@ -115,7 +115,7 @@ Partial Public Class frm_Presentacion
         miObjetoPanel.ModoTamañoImagenPictureBox = PictureBoxSizeMode.CenterImage
 
         miObjetoPanel.FuenteTextoBoton = New Font("Arial", tamLetra, FontStyle.Regular)
-        miObjetoPanel.TextoLabel = Istance.Codigo
+        miObjetoPanel.TextoLabel = Istance.Pais
         miObjetoPanel.Anchor = AnchorStyles.None
         ' The whole DownloadSite is kept so the click handler can read both code and value.
         miObjetoPanel.Valor = Istance

@@ -16,7 +16,7 @@ Partial Public Class frm_Principal
     ''' btComisiones still give up their spots.
     ''' </summary>
     Private Sub ApplyMenuAccess()
-        Select Case entrada_caseta
+        Select Case _connectionInfo
             Case "ENTRADA TRABAJADOR", "ENTRADA COMERCIAL", "CON CITA", "ENTRADA CLIENTE"
                 btBonos.Visible = False
                 btComisiones.Visible = False
@@ -35,6 +35,14 @@ Partial Public Class frm_Principal
         End Select
 
 
+    End Sub
+
+    ''' <summary>
+    ''' The access-levels button follows the till's "ask for the employee" setting read in
+    ''' LoadStartupData.
+    ''' </summary>
+    Private Sub CargarAdmin()
+        cmd_NivelesAcceso.Visible = (pedirempleadocaja <> "No")
     End Sub
 
     Public Sub PedirPassword()

@@ -10,7 +10,37 @@ Partial Public Class frm_Principal
     Inherits System.Windows.Forms.Form
 
 #Region "Declaraciones"
+    Private vSesion As New Sesion
+    Private actualizacionesImpresoras As String = ""
+    Private cadenaactualizacion As String = ""
 
+    ''' <summary>
+    ''' Opciones de la sesión guardadas en la tabla datos (nombre, valor).
+    ''' </summary>
+    Private Class Sesion
+        Public ReadOnly Property Modo_Ecotactil As Boolean
+            Get
+                Return LeerDato("Modo_Ecotactil") = "True"
+            End Get
+        End Property
+        Public ReadOnly Property FacturacionApi As Boolean
+            Get
+                Return LeerDato("FacturacionApi") = "True"
+            End Get
+        End Property
+        Private Function LeerDato(ByVal nombre As String) As String
+            Dim comando As New OleDbCommand("SELECT valor FROM datos WHERE nombre = ?", AccessDatabase.DatabaseHelper.Connection)
+            comando.Parameters.AddWithValue("?", nombre)
+            Return CStr(comando.ExecuteScalar() & "")
+        End Function
+    End Class
+
+    Private Sub GuardaConfiguracion(ByVal acceso As Utilidades.ConexionBD, ByVal impresoras As String, ByVal hayActualizacion As Boolean)
+        If hayActualizacion = False Then Exit Sub
+        Dim comando As New OleDbCommand("UPDATE datos SET valor = ? WHERE nombre = 'ActualizacionesImpresoras'", acceso._conexion)
+        comando.Parameters.AddWithValue("?", impresoras)
+        comando.ExecuteNonQuery()
+    End Sub
 #End Region
 
 #Region "Eventos"
@@ -22,15 +52,15 @@ Partial Public Class frm_Principal
     Private Sub OpenOptions(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdFacturaE.Click
         If ValidarLicencia() Then
             If _isEnterpriseEdition Then
-                Dim _vRedimension As New FacturacionElectronicaPV.RedimensionarNet(_ConexionBDGeneral, vSesion.TamañoLetraFormulario, vSesion.TamañoLetraTitulosFormulario)
-                Dim f As FacturacionElectronicaPV.frmOpcionesVF = FacturacionElectronicaPV.frmOpcionesVF.Instance(_ConexionBDGeneral, vSesion.Usuario, vSesion.PasswordBDSegura, _vRedimension, _connectionInfo)
+                Dim _vRedimension As New FacturacionElectronicaPV.RedimensionarNet(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName)
+                Dim f As FacturacionElectronicaPV.frmOpcionesVF = FacturacionElectronicaPV.frmOpcionesVF.Instance(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _vRedimension, _connectionInfo)
                 Dim result As DialogResult = f.ShowDialog
             ElseIf _avisoLimiteMostrado Then
-                Dim _vRedimension As New FacturacionElectronicaPV.RedimensionarNet(_ConexionBDGeneral, vSesion.TamañoLetraFormulario, vSesion.TamañoLetraTitulosFormulario)
-                Dim f As FacturacionElectronicaPV.frmOpciones = FacturacionElectronicaPV.frmOpciones.Instance(_ConexionBDGeneral, vSesion.Usuario, vSesion.PasswordBDSegura, _vRedimension, _connectionInfo)
+                Dim _vRedimension As New FacturacionElectronicaPV.RedimensionarNet(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName)
+                Dim f As FacturacionElectronicaPV.frmOpciones = FacturacionElectronicaPV.frmOpciones.Instance(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _vRedimension, _connectionInfo)
                 Dim result As DialogResult = f.ShowDialog
             Else
-                Dim f As FacturacionElectronica.frmOpciones = FacturacionElectronica.frmOpciones.Instance(_ConexionBDGeneral, vSesion.Usuario, vSesion.PasswordBDSegura, _resizer, _connectionInfo)
+                Dim f As FacturacionElectronica.frmOpciones = FacturacionElectronica.frmOpciones.Instance(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _resizer, _connectionInfo)
                 Dim result As DialogResult = f.ShowDialog
             End If
         End If
@@ -41,13 +71,13 @@ Partial Public Class frm_Principal
     ''' </summary>
     Private Sub OpenScheduleControl(sender As Object, e As EventArgs) Handles bt_controlhorario.Click
         If ValidarLicencia() Then
-            Dim f As Control_Horario.frmOpciones = Control_Horario.frmOpciones.Instance(_ConexionBDGeneral, vSesion.Usuario, vSesion.PasswordBDSegura, _resizer, _connectionInfo)
+            Dim f As Control_Horario.frmOpciones = Control_Horario.frmOpciones.Instance(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _resizer, _connectionInfo)
             f.Show
         End If
     End Sub
     Private Sub OpenAttendance(sender As Object, e As EventArgs) Handles cmdAsistencia.Click
         If ValidarLicencia() Then
-            Dim f As Asistencia.frmPrincipal = Asistencia.frmPrincipal.Instance(_ConexionBDGeneral, vSesion.Usuario, vSesion.PasswordBDSegura, _resizer, _connectionInfo)
+            Dim f As Asistencia.frmPrincipal = Asistencia.frmPrincipal.Instance(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _resizer, _connectionInfo)
             Dim result As DialogResult = f.ShowDialog
         End If
     End Sub
@@ -61,7 +91,7 @@ Partial Public Class frm_Principal
     End Sub
     Private Sub OpenMessaging(sender As Object, e As EventArgs) Handles cmdWhatsApp.Click
         If ValidarLicencia() Then
-            Dim f As EnvioMensajes.frmPrincipal = EnvioMensajes.frmPrincipal.Instance(_ConexionBDGeneral, vSesion.Usuario, vSesion.PasswordBDSegura, _resizer, _connectionInfo)
+            Dim f As EnvioMensajes.frmPrincipal = EnvioMensajes.frmPrincipal.Instance(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _resizer, _connectionInfo)
             f.Show
         End If
     End Sub
@@ -76,7 +106,7 @@ Partial Public Class frm_Principal
     ''' </summary>
     Private Overloads Sub OnFormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If _avisoLimiteMostrado Then
-            Dim _FacturasE As New FacturacionElectronicaPV.ConexionNet(vSesion.Usuario)
+            Dim _FacturasE As New FacturacionElectronicaPV.ConexionNet(AccessDatabase.DatabaseHelper.Connection)
             Dim Provincia As String = FacturacionElectronicaPV.FuncionesComunes.ObtenerProvinciaEmisor(_FacturasE)
             If Provincia.Length > 2 Then
                 ' UCase makes the literal "PAMPLONA", so the province is compared against the
@@ -85,7 +115,7 @@ Partial Public Class frm_Principal
                     If FacturacionElectronicaPV.FuncionesComunes.NumeroEnviosPendientes(_FacturasE) > 0 Then
                         Dim vPosicion As New Point(450, 200)
                         Dim vTamaño As New Size(580, 350)
-                        Dim f As New FacturacionElectronicaPV.frmEnviosPendientes(_database._conexion, vSesion.Usuario, vSesion.PasswordBDSegura, "ADMINISTRADOR", vPosicion, vTamaño)
+                        Dim f As New FacturacionElectronicaPV.frmEnviosPendientes(_database._conexion, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, "ADMINISTRADOR", vPosicion, vTamaño)
                         Dim result As DialogResult = f.ShowDialog
                     End If
                 End If
@@ -120,7 +150,7 @@ Partial Public Class frm_Principal
         cmdAsistencia.Visible = If(frComprar.Visible, False, True)
     End Sub
     Private Sub OpenTestimonials(sender As Object, e As EventArgs)
-        Dim f As Asistencia.frmTestimonio = Asistencia.frmTestimonio.Instance(_ConexionBDGeneral, vSesion.Usuario, vSesion.PasswordBDSegura, _resizer, _connectionInfo)
+        Dim f As Asistencia.frmTestimonio = Asistencia.frmTestimonio.Instance(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _resizer, _connectionInfo)
         Dim result As DialogResult = f.ShowDialog
     End Sub
     ''' <summary>
@@ -155,10 +185,10 @@ Partial Public Class frm_Principal
     ''' pending-invoice check and saves the configuration.
     ''' </summary>
     Private Sub ShowNewDesignDialog(sender As Object, e As EventArgs) Handles lbldiseñonuevo.Click
-        Dim F = New frmDiseñoNuevo(vSesion.Usuario, vSesion.PasswordBDSegura, _connectionInfo)
+        Dim F = New frmDiseñoNuevo(AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _connectionInfo)
         If F.ShowDialog() = DialogResult.OK Then
             Dim Existe_Nuevo As Boolean
-            Existe_Nuevo = System.IO.File.Exists(vSesion.DireccionEmpresa & "\motor\datamarketv6\datamarketv6.exe")
+            Existe_Nuevo = System.IO.File.Exists(AccessDatabase.DatabaseHelper.AppDirectory & "\motor\datamarketv6\datamarketv6.exe")
             MsgBox("Se ha cambiado el diseño, ABRE de nuevo el programa", vbInformation, "Informacion")
             Me.Close()
         End If
@@ -181,7 +211,7 @@ Partial Public Class frm_Principal
         End If
         If _connectionInfo <> "PELUQUERIA" Then
             _languages = New Utilidades.Idiomas
-            _languages.TraducirFormulario(_ConexionBDGeneral, Me)
+            _languages.TraducirFormulario(AccessDatabase.DatabaseHelper.Connection, Me)
         End If
     End Sub
     Public Sub CargarDatosTipoPrograma()

@@ -4,6 +4,19 @@ Namespace Inicio
 Partial Public Class frm_PrincipalTPV
     Inherits Form
 
+    Private _ParticionBD As Long = CLng(PayloadReader.ReadInt32(17356))
+    ' Días de ampliación sobre la caducidad de la licencia: ninguno.
+    Private Const amplimes As Integer = 0
+
+    ' Datos de soporte de la instalación (tabla datos).
+    Private emailcontacto_Click As String = DatabaseHelper.LeerDato("emailcontacto")
+    Private correosoporte_click As String = DatabaseHelper.LeerDato("correosoporte")
+    Private correosoportetextil As String = DatabaseHelper.LeerDato("correosoportetextil")
+    Private p_sitio_web As String = DatabaseHelper.LeerDato("sitio_web")
+    Private compgestion As String = DatabaseHelper.LeerDato("compgestion")
+    Private cTextil As String = DatabaseHelper.LeerDato("cTextil")
+    Private ActualizaPathTEXTIL As String = DatabaseHelper.LeerDato("ActualizaPathTEXTIL")
+
 #Region "EVENTOS LICENCIAS"
 
     Private Sub ToggleLicenseHighlight(sender As Object, e As EventArgs) Handles tmrResaltoTipoLicencia.Tick
@@ -118,12 +131,12 @@ Partial Public Class frm_PrincipalTPV
 
         If DatabaseHelper.CheckActivation() = True Then
 
-            lblActualizaciones.Text = Actualizaciones_Click
+            lblActualizaciones.Text = StringTable.ReadPrefixedString(43238)
 
             ' Access is logged in both branches; only the label text differs.
             DatabaseHelper.LogAccess(True)
 
-        Else : lblActualizaciones.Text = ActualizaPath_Click
+        Else : lblActualizaciones.Text = StringTable.ReadPrefixedString(47948)
             DatabaseHelper.LogAccess(True)
         End If
 
@@ -276,7 +289,7 @@ Partial Public Class frm_PrincipalTPV
 
     Private Sub OpenWebLink(sender As Object, e As EventArgs) Handles cmdActualizar.Click
 
-        Dim path As String = ActualizaPath_Click
+        Dim path As String = StringTable.ReadPrefixedString(47948)
 
         ' Sites containing cTextil get the textile update path instead of the default one.
         If p_sitio_web.Contains(cTextil) = True Then

@@ -47,7 +47,7 @@ Partial Public Class frm_PrincipalTPV
 
         AlignLicensePanels()
 
-        LoadMenuOptions()
+        TiposLicencias()
 
         AdjustButtonLayout()
 

@@ -11,6 +11,16 @@ Namespace Inicio
 Partial Public Class frm_PrincipalTPV
     Inherits System.Windows.Forms.Form
 
+    ' Claves de Licencias_Tipos (ObtenerPrecioBasico lee la 10) y columnas de gridTiposLicencia.
+    Private Const Licencia_Basic As Integer = 10
+    Private Const Licencia_PG As Integer = 20
+    Private Const Col_Basic As Integer = 1
+    Private Const Col_PG As Integer = 2
+    Private Const Col_PRO As Integer = 3
+
+    ' Sin niveles de acceso detallados (0) la entrada se graba con False, como en frm_Principal.
+    Private subNivelAccesoDetallado As Integer
+
     Private Sub OpenListingOptions(sender As Object, e As EventArgs) Handles btListados.Click
         Dim frm As Listados_Principal.frmOpcionesListado = Listados_Principal.frmOpcionesListado.Instance(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, _resizer, _sessionKey)
         ' Shown modeless, so the main window stays usable.
@@ -115,7 +125,7 @@ Partial Public Class frm_PrincipalTPV
     Private Sub HighlightLicenseType(sender As Object, e As EventArgs) Handles cmdTipoLicencia.Click
 
         ' Facturero builds only show the free-licence panel, with no grid highlight and no timer.
-        If gs_Version.Contains(Programa_Facturero) Then
+        If StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(3095)) Then
             frTipoLicenciaPellarix.Visible = True
         Else
             frTipoLicencia.Visible = True
@@ -124,7 +134,7 @@ Partial Public Class frm_PrincipalTPV
                 _retryCount = Col_Basic
             ElseIf tipoLic = Licencia_PG Then
                 _retryCount = Col_PG
-                Dim checker As New LicenseChecker(gs_Version, DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName)
+                Dim checker As New LicenseChecker(StringTable.ReadPrefixedString(732), DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName)
                 ' A PG licence with a valid trial date highlights the PRO column instead of the PG
                 ' one.
                 If checker.HasValidTrialDate() Then _retryCount = Col_PRO
@@ -143,12 +153,12 @@ Partial Public Class frm_PrincipalTPV
     ''' </summary>
     Private Sub AcceptTerms(sender As Object, e As EventArgs) Handles cmdActivarBasico.Click, cmdPasarBasico.Click
 
-        Dim checker As New LicenseChecker(gs_Version, DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName)
+        Dim checker As New LicenseChecker(StringTable.ReadPrefixedString(732), DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName)
         ' The trial starts before the terms window opens, and that window's result is not checked.
         ' SaveAndClose then runs whatever the user chose there.
         checker.StartTrial()
 
-        If gs_Version.Contains(Programa_Facturero) Then
+        If StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(3095)) Then
             Dim frm As New CondicionesUso.frmPrincipal(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, _resizer, _sessionKey)
             Dim dr As DialogResult = frm.ShowDialog()
         Else
@@ -170,7 +180,7 @@ Partial Public Class frm_PrincipalTPV
     End Sub
 
     Private Sub ShowTerms(sender As Object, e As EventArgs) Handles cmdCondiciones.Click
-        If gs_Version.Contains(Programa_Facturero) Then
+        If StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(3095)) Then
             Dim frm As New CondicionesUso.frmPrincipal(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, _resizer, _sessionKey)
             frm.Show()
         Else

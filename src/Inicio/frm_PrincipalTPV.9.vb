@@ -121,6 +121,19 @@ Partial Public Class frm_PrincipalTPV
 
 #Region "Avisos"
     ''' <summary>
+    ''' Avisa cuando la licencia caduca dentro de los próximos siete días (el plazo de frm_Principal).
+    ''' </summary>
+    Sub MostrarAvisoCaducidad()
+        Dim FechaCaducidad As Date = _licenseHelper.ObtenerFechaCaducidad()
+        If Date.Now < FechaCaducidad AndAlso Date.Now.AddDays(7) >= FechaCaducidad Then
+            Dim posAux As New Point(0, 0)
+            Dim tamAux As New Size(0, 0)
+            Dim Aviso As New Avisos.frmAviso(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, _resizer, posAux, tamAux, _sessionKey, FechaCaducidad, "Tu licencia caduca el ")
+            Aviso.ShowDialog()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Muestra el aviso de pais comunitario a PV
     ''' </summary>
     Sub MostrarAvisoPais()

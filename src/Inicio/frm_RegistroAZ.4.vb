@@ -126,7 +126,7 @@ Partial Public Class frm_RegistroAZ
 
 #Region "GotFocus"
 
-    Private Sub HighlightTextBoxOnEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt4.GotFocus, txt3.GotFocus, txt2.GotFocus, txt1.GotFocus
+    Private Sub HighlightTextBoxOnEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles FourthPart.GotFocus, ThirdPart.GotFocus, SecondPart.GotFocus, FirstPart.GotFocus
         ' The cast throws if this handler is attached to anything but a TextBox.
         With CType(sender, TextBox)
             .BackColor = Color.Yellow

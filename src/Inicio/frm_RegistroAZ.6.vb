@@ -7,6 +7,17 @@ Partial Public Class frm_RegistroAZ
     '1.1.- CONEXION BASE DE DATOS 
 
 
+    ''' <summary>
+    ''' The time band stored on the user's general account (IdCuenta = 0), or n when there is none.
+    ''' </summary>
+    Private Function LeerSegunCuentas(ByVal n As Integer) As Integer
+        Dim d1 As New OleDbCommand("select Franja_Horaria from Usuarios_Cuentas where IdUsuario = ? and IdCuenta = 0", _dbConnection)
+        d1.Parameters.AddWithValue("@IdUsuario", _loginDomain)
+        Dim valor As Object = d1.ExecuteScalar()
+        If valor Is Nothing OrElse IsDBNull(valor) Then Return n
+        Return CInt(valor)
+    End Function
+
     Private Sub RefreshTimeNotice()
         Dim SumarHora As Integer = LeerSegunCuentas(98)
         Dim Sql As String = ""

@@ -21,6 +21,7 @@ Public Class frm_Splash
     Private circulo As System.Windows.Forms.PictureBox
     Private circulo2 As System.Windows.Forms.PictureBox
     Const desp = 1
+    Const ANUAL As Integer = 1, SEMESTRAL As Integer = 2, Trimestral As Integer = 3, DOS_AÑOS As Integer = 4, KILOMETROS As Integer = 5
 
 
     Private f2 As CopiaSeguridad
@@ -166,7 +167,7 @@ Public Class frm_Splash
             Dim cadena(15) As String
             ' The insert gives no column list, so the value order must match the columns of
             ' actualizaciones.
-            cadena(0) = "Insert into actualizaciones values ("
+            cadena(0) = "Insert into actualizaciones values ('"
             cadena(1) = i_disco_num
             cadena(2) = i_proc
             cadena(3) = "','"
@@ -250,6 +251,12 @@ Public Class frm_Splash
         If sólo_abre = True Then
             tmrMovImagenes.Enabled = True
         End If
+    End Sub
+
+    Private Sub Parametrizacion()
+        ' Las dos imágenes que mueve la marquesina (tmrMovImagenes).
+        circulo = picSplash1
+        circulo2 = picSplash2
     End Sub
 
     Public Sub cerrar()

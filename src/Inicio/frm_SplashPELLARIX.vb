@@ -107,6 +107,21 @@ Public Class frm_SplashPELLARIX
 
         End If
     End Sub
+    Private Sub componentes_formulario()
+        Label8.Text = AccessDatabase.DatabaseHelper.GetClinicName()
+    End Sub
+
+    Private Sub leerIdioma()
+        idioma = "Software "
+        Dim dtr As Data.DataTableReader = miConexBD.ConsultaBD_DataTableReader("select opcion_idioma from usuarios")
+        If dtr.Read Then idioma = IIf(IsDBNull(dtr("opcion_idioma")), "Software ", dtr("opcion_idioma"))
+        dtr.Close()
+        If idioma <> "Software " Then
+            miSegAcceso = New Utilidades.Idiomas
+            miSegAcceso.TraducirFormulario(conDialogo, Me)
+        End If
+    End Sub
+
     Private Sub ModificarCogfiguracion()
         Panel1.BackColor = cColores.ObtenerColor_Barras()
     End Sub

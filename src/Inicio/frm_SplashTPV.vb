@@ -79,6 +79,16 @@ Public Class frm_SplashTPV
         End If
 
     End Sub
+    Private Sub configurar_Splash()
+        Label8.Text = "Versión " & AccessDatabase.DatabaseHelper.VersionText
+    End Sub
+
+    Private Sub cargar_Tablas()
+        ' Textos del formulario en el idioma del usuario, desde las tablas de traducción.
+        idi = New Idiomas
+        idi.TraducirFormulario(cn, Me)
+    End Sub
+
     Private Sub colorear_SplashTPV()
         Panel1.BackColor = cl.ObtenerColor_Barras
     End Sub

@@ -1,0 +1,11 @@
+' Stand-in for the suite's Caja_Textil module (the textile-shop till, a whole program): a plain window showing which module it stands for.
+Imports System.Data.OleDb
+
+Namespace Caja_Textil
+    Public Class frm_Caja
+        Inherits Stubs.ModuloStandIn
+        Public Shared Function Instance(conexion As OleDbConnection, disco As String, procesador As String, colores As Utilidades.Colorear, ajuste As Utilidades.Redimensionar, titulo As String) As frm_Caja
+            Return New frm_Caja With {.TextoRecibido = titulo}
+        End Function
+    End Class
+End Namespace

@@ -1,0 +1,18 @@
+' Stand-in for the suite's Promociones module (promotions, a whole program): plain windows showing which module they stand for.
+Imports System.Data.OleDb
+
+Namespace Promociones
+    Public Class frm_Principal
+        Inherits Stubs.ModuloStandIn
+        Public Shared Function Instance(conexion As OleDbConnection, disco As String, procesador As String, ajuste As Utilidades.Redimensionar, titulo As String) As frm_Principal
+            Return New frm_Principal With {.TextoRecibido = titulo}
+        End Function
+    End Class
+
+    Public Class frm_PrincipalTPV
+        Inherits Stubs.ModuloStandIn
+        Public Shared Function Instance(conexion As OleDbConnection, disco As String, procesador As String, ajuste As Utilidades.Redimensionar, idioma As String) As frm_PrincipalTPV
+            Return New frm_PrincipalTPV With {.TextoRecibido = idioma}
+        End Function
+    End Class
+End Namespace

@@ -1,0 +1,107 @@
+Imports System.IO
+Imports AccessDatabase
+
+Public Class ArranqueTests
+
+    <Fact>
+    Public Sub ArranqueClinica_AbreLaBaseYElSplashRegistraLaPrimeraEjecucion()
+        Preparar()
+        ' El indicador de éxito de CanOpenConnection es un valor oculto: el arranque real muestra frmAccesEngine.
+        Assert.False(DatabaseHelper.CanOpenConnection())
+        ' Las tareas de inicio se detienen en CheckUpdateRequired: Replace recibe un inicio 0 oculto.
+        Assert.Throws(Of ArgumentException)(Sub() DatabaseHelper.TareasInicio())
+        Dim splash As Form = DatabaseHelper.CrearSplash()
+        Assert.IsType(Of Inicio.frm_Splash)(splash)
+        splash.Show()
+        Dim clave As String = DatabaseHelper.BackupDirectory & DatabaseHelper.BackupFileName
+        Assert.Equal(1L, Sql("select count(*) from actualizaciones where disco_num = '" & clave & "'"))
+        CType(splash, Inicio.frm_Splash).cerrar()
+        splash = DatabaseHelper.CrearSplash()
+        splash.Show()
+        CType(splash, Inicio.frm_Splash).cerrar()
+        Assert.Equal(1L, Sql("select count(*) from actualizaciones"))
+    End Sub
+
+    <Fact>
+    Public Sub ArranqueTPV_MuestraElSplashTPV()
+        Preparar("TPV")
+        Dim splash As Form = DatabaseHelper.CrearSplash()
+        Assert.IsType(Of Inicio.frm_SplashTPV)(splash)
+        splash.Show()
+        Assert.Equal("TPV", CType(Campo(splash, "_Label1"), Label).Text)
+        CType(splash, Inicio.frm_SplashTPV).cerrar()
+        Assert.True(splash.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub ArranquePellarix_MuestraElSplashPellarix()
+        Preparar("pellarix")
+        Dim splash As Form = DatabaseHelper.CrearSplash()
+        Assert.IsType(Of Inicio.frm_SplashPELLARIX)(splash)
+        splash.Show()
+        CType(splash, Inicio.frm_SplashPELLARIX).cerrar()
+        Assert.True(splash.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub SinBaseDeDatosInicial_NoSePuedeAbrirYElAvisoDelMotorParpadea()
+        Preparar()
+        DatabaseHelper.Connection.Close()
+        File.Delete(RutaBaseDatos)
+        Assert.False(DatabaseHelper.CanOpenConnection())
+        Assert.False(File.Exists(RutaBaseDatos))
+        Using aviso As New Inicio.frmAccesEngine
+            aviso.Show()
+            Dim etiqueta As Label = CType(Campo(aviso, "_Label3"), Label)
+            Dim antes As Color = etiqueta.ForeColor
+            Tic(CType(Campo(aviso, "_tmrResalto"), Timer))
+            Assert.Equal(If(antes = Color.Red, CType(Campo(aviso, "_Label8"), Label).ForeColor, Color.Red), etiqueta.ForeColor)
+            Tic(CType(Campo(aviso, "_tmrResalto"), Timer))
+            Assert.Equal(antes, etiqueta.ForeColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BaseDatosConfiguradaQueNoExiste_AvisaYAbreElAvisoDeConexion()
+        Preparar()
+        Sql("insert into datos (nombre, valor) values ('BaseDatos', '/no/existe/Caja.accdb')")
+        Dim vistos As List(Of String) = ConDialogos(Sub() DatabaseHelper.Conectar())
+        Assert.Equal(2, vistos.Count)
+        Assert.StartsWith("frm_AvisoConexion:", vistos(1))
+        Assert.Contains("/no/existe/Caja.accdb", vistos(1))
+    End Sub
+
+    <Fact>
+    Public Sub BaseDatosQueNoExisteEnMantenimiento_AbreElAvisoDeConexionTPV()
+        Preparar("Manterimiento")
+        Sql("insert into datos (nombre, valor) values ('BaseDatos', '/no/existe/Caja.accdb')")
+        Dim vistos As List(Of String) = ConDialogos(Sub() DatabaseHelper.Conectar())
+        Assert.StartsWith("frm_AvisoConexionTPV:", vistos(1))
+    End Sub
+
+    <Fact>
+    Public Sub CopiaDeSeguridad_CopiaElFicheroDeLaBaseDeDatos()
+        Preparar()
+        For Each viejo As String In Directory.GetFiles(Application.StartupPath, "Caja_TPV.accdb.*.bak")
+            File.Delete(viejo)
+        Next
+        Dim copia As New Inicio.CopiaSeguridad(DatabaseHelper.Connection, "Caja_TPV")
+        copia.HacerCopiaSeguridad()
+        Dim copias As String() = Directory.GetFiles(Application.StartupPath, "Caja_TPV.accdb.Caja_TPV_*.bak")
+        Assert.Single(copias)
+        Assert.Equal(File.ReadAllBytes(RutaBaseDatos), File.ReadAllBytes(copias(0)))
+    End Sub
+
+    <Fact>
+    Public Sub MarcaDeInstalacion_SoloConLaEtiquetaDeEstaVersion()
+        Preparar()
+        Sql("insert into actualizacion_logs values (1, null, 'SIS_Instalacion', 'otra')")
+        DatabaseHelper.LoadSettings()
+        Assert.True(DatabaseHelper.BackupEnabled)
+        Assert.Equal("otra", DatabaseHelper.BackupTag)
+        Sql("insert into actualizacion_logs values (2, null, 'DB_Instalacion', '" & DatabaseHelper.NumeroInstalacion & "')")
+        DatabaseHelper.LoadSettings()
+        Assert.Equal(DatabaseHelper.NumeroInstalacion, DatabaseHelper.BackupTag)
+    End Sub
+
+End Class

@@ -1,0 +1,86 @@
+Imports System.IO
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+Imports AccessDatabase
+
+''' <summary>
+''' Deja el programa como lo deja su arranque: una base de datos nueva hecha con el esquema, en la
+''' carpeta donde el programa la busca, abierta con las mismas rutinas que usa Sub Main.
+''' </summary>
+Friend Module Prueba
+
+    Friend ReadOnly Property RutaBaseDatos As String
+        Get
+            Return Path.Combine(Application.StartupPath, "Caja_TPV.accdb")
+        End Get
+    End Property
+
+    Friend Sub Preparar(Optional ByVal palabra As String = "")
+        If DatabaseHelper.Connection IsNot Nothing Then DatabaseHelper.Connection.Close()
+        SqliteConnection.ClearAllPools()
+        File.Copy(Path.Combine(Path.GetDirectoryName(New Uri(GetType(Prueba).Assembly.CodeBase).LocalPath), "Caja_TPV.accdb"), RutaBaseDatos, True)
+        GetType(DatabaseHelper).GetField("ConnectionString", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, New Inicio.DatosIniciales().conexion)
+        DatabaseHelper.TPV_Manterimiento = palabra
+        DatabaseHelper.LeerIdentificadores()
+        DatabaseHelper.Conectar()
+    End Sub
+
+    ''' <summary>Ejecuta SQL directamente sobre el fichero de la base de datos.</summary>
+    Friend Function Sql(ByVal texto As String) As Object
+        Using conexion As New SqliteConnection("Data Source=" & RutaBaseDatos)
+            conexion.Open()
+            Using comando As New SqliteCommand(texto, conexion)
+                Return comando.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>Lanza el evento Click de un control como lo hace un clic del usuario.</summary>
+    Friend Sub Clic(ByVal control As Object)
+        control.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    Friend Sub Tic(ByVal temporizador As Timer)
+        GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(temporizador, {EventArgs.Empty})
+    End Sub
+
+    Friend Function Textos(ByVal control As Control) As String
+        Return String.Join(" ", control.Controls.Cast(Of Control)().Select(Function(c) c.Text & " " & Textos(c)))
+    End Function
+
+    Friend Function Campo(ByVal objeto As Object, ByVal nombre As String) As Object
+        Dim tipo As Type = objeto.GetType()
+        Do
+            Dim f As FieldInfo = tipo.GetField(nombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+            If f IsNot Nothing Then Return f.GetValue(objeto)
+            tipo = tipo.BaseType
+        Loop
+    End Function
+
+    ''' <summary>
+    ''' Ejecuta una acción que abre ventanas modales; cada una que aparece se anota (tipo y texto) y se
+    ''' cierra con la respuesta dada, como haría el usuario.
+    ''' </summary>
+    Friend Function ConDialogos(ByVal accion As Action, Optional ByVal respuesta As DialogResult = DialogResult.Cancel) As List(Of String)
+        Dim vistos As New List(Of String)
+        Dim previos As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim reloj As New Timer With {.Interval = 50}
+        AddHandler reloj.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If f.Modal AndAlso Not previos.Contains(f) Then
+                                           previos.Add(f)
+                                           vistos.Add(f.GetType().Name & ": " & f.Text & " " & Textos(f))
+                                           f.DialogResult = respuesta
+                                       End If
+                                   Next
+                               End Sub
+        reloj.Start()
+        Try
+            accion()
+        Finally
+            reloj.Stop()
+        End Try
+        Return vistos
+    End Function
+
+End Module
