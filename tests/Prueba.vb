@@ -84,3 +84,33 @@ Friend Module Prueba
     End Function
 
 End Module
+
+''' <summary>
+''' Las pruebas de las ventanas principales empiezan detrás de la comprobación de licencia del
+''' constructor (LicenseChecker.CheckLicense), que sigue en vigor en el programa.
+''' </summary>
+Friend Module TrasLicencia
+    Private _hecho As Boolean
+
+    Friend Function Principal() As Inicio.frm_Principal
+        Saltar()
+        Return New Inicio.frm_Principal()
+    End Function
+
+    Friend Function PrincipalTPV() As Inicio.frm_PrincipalTPV
+        Saltar()
+        Return New Inicio.frm_PrincipalTPV()
+    End Function
+
+    Private Sub Saltar()
+        If _hecho Then Return
+        Dim harmony As New HarmonyLib.Harmony("pruebas.traslicencia")
+        harmony.Patch(GetType(LicenseChecker).GetMethod("CheckLicense", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance),
+                      prefix:=New HarmonyLib.HarmonyMethod(GetType(TrasLicencia).GetMethod("NoComprobar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)))
+        _hecho = True
+    End Sub
+
+    Private Function NoComprobar() As Boolean
+        Return False
+    End Function
+End Module
