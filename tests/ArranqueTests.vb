@@ -69,6 +69,14 @@ Public Class ArranqueTests
         Assert.Equal(2, vistos.Count)
         Assert.StartsWith("frm_AvisoConexion:", vistos(1))
         Assert.Contains("/no/existe/Caja.accdb", vistos(1))
+        ' "Crear conexión" pide el fichero; sin elegir ninguno el aviso sigue abierto.
+        Using aviso As New Inicio.frm_AvisoConexion(DatabaseHelper.Connection.ConnectionString)
+            aviso.Show()
+            vistos = ConDialogos(Sub() Clic(Campo(aviso, "_cmdCrearConexion")))
+            Assert.Single(vistos)
+            Assert.Equal(DialogResult.None, aviso.DialogResult)
+            Assert.False(aviso.IsDisposed)
+        End Using
     End Sub
 
     <Fact>

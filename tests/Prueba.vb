@@ -74,11 +74,16 @@ Friend Module Prueba
                                        End If
                                    Next
                                End Sub
+        ' Un error dentro de una ventana modal se anota como lo vería el usuario, sin dejar rota la
+        ' ventana para las pruebas siguientes.
+        Dim errores As Threading.ThreadExceptionEventHandler = Sub(o, e) vistos.Add("Error: " & e.Exception.Message)
+        AddHandler Application.ThreadException, errores
         reloj.Start()
         Try
             accion()
         Finally
             reloj.Stop()
+            RemoveHandler Application.ThreadException, errores
         End Try
         Return vistos
     End Function
