@@ -28,3 +28,4 @@ CREATE TABLE Configuracion (ConfigBloq_Pzs YESNO, pedirempleadocaja VARCHAR(50))
 CREATE TABLE cliente_por_defecto (pedirempleadocaja VARCHAR(50));
 CREATE TABLE generales (Nombre VARCHAR(255));
 CREATE TABLE CODIGO_WEB (CODIGO_TIPO VARCHAR(255), SECCION_BILDERBERG VARCHAR(255), ALTA_DIRECTA VARCHAR(255));
+CREATE TABLE personal_gt (codUsuario INTEGER, f_Inicio DATETIME, f_Hasta_F_Inicio INTEGER);

@@ -75,7 +75,8 @@ Public Class frm_Contraseña
         alto = Me.Height
     End Sub
     Private Sub Frm_Contraseña_Resize(sender As Object, e As EventArgs) Handles Me.Resize
-        If Me.WindowState = FormWindowState.Normal Then
+        ' Resize is raised while InitializeComponent sizes the form, before _Redimensionar exists.
+        If Me.WindowState = FormWindowState.Normal AndAlso _Redimensionar IsNot Nothing Then
             Dim ancho_procesadoR As Double
             Dim alto_procesadoR As Double
             ancho_procesadoR = Me.Width

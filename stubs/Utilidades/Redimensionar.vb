@@ -5,6 +5,9 @@ Imports System.IO
 Namespace Utilidades
     Public Class Redimensionar
 
+        ' A form whose Resize handler calls back in while it is being scaled is left to this first call.
+        Private _escalando As Boolean
+
         Public Sub New(ByVal conn As OleDbConnection, ByVal disco As String, ByVal procesador As String)
         End Sub
 
@@ -19,7 +22,8 @@ Namespace Utilidades
             If anchoActual <= 0 OrElse altoActual <= 0 OrElse anchoNuevo <= 0 OrElse altoNuevo <= 0 Then Return
             Dim fx As Single = CSng(anchoNuevo / anchoActual)
             Dim fy As Single = CSng(altoNuevo / altoActual)
-            If fx = 1 AndAlso fy = 1 Then Return
+            If (fx = 1 AndAlso fy = 1) OrElse _escalando Then Return
+            _escalando = True
 
             ' Fonts are taken before any change, since children inherit their parent's font.
             Dim letras As New List(Of KeyValuePair(Of Control, Font))
@@ -35,6 +39,7 @@ Namespace Utilidades
                 par.Key.Font = New Font(par.Value.FontFamily, Math.Max(1.0F, par.Value.Size * factor), par.Value.Style, par.Value.Unit)
             Next
             formulario.ResumeLayout()
+            _escalando = False
         End Sub
 
         ''' <summary>Scales the form down so that it fits in the working area.</summary>
