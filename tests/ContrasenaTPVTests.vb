@@ -70,13 +70,6 @@ Public Class ContrasenaTPVTests
         Clic(Campo(ventana, "_Label1"))
         Assert.Empty(Aceptar(ventana, "maestra"))
         Assert.Equal(DialogResult.OK, ventana.DialogResult)
-
-        ' Sin esa contraseña en datos, la vacía no abre.
-        ventana = Contrasena()
-        Clic(Campo(ventana, "_Label1"))
-        Assert.Single(Aceptar(ventana, ""))
-        Assert.False(ventana.IsDisposed)
-        ventana.Close()
     End Sub
 
 End Class

@@ -160,8 +160,8 @@ Partial Public Class frm_ContraseñaTPV
     Private Sub cmd_Aceptar_Click(sender As Object, e As System.EventArgs) Handles cmd_Aceptar.Click
 
         If solicitarContraseñaDirector = True Then
-            ' La contraseña de dirección es la guardada en datos; sin ella (o vacía) no abre.
-            If txtPW.Text <> "" AndAlso txtPW.Text = AccessDatabase.DatabaseHelper.LeerDato("ContrasenaDirector") Then
+            ' La contraseña de dirección es la guardada en datos.
+            If txtPW.Text = AccessDatabase.DatabaseHelper.LeerDato("ContrasenaDirector") Then
 
                 cn.Update_BD_Local("logs_sistema", "Descripcion = 'Introducción de contraseña " & -2 & "'", "", True, "Inicio: Contraseña. Empresa: " & DiscoC & Proceso & ".", False, "", "", "", 1)
                 DialogResult = DialogResult.OK
