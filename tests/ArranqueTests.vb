@@ -20,6 +20,12 @@ Public Class ArranqueTests
         splash.Show()
         CType(splash, Inicio.frm_Splash).cerrar()
         Assert.Equal(1L, Sql("select count(*) from actualizaciones"))
+        TrasLicencia.Saltar()
+        Using principal As Form = DatabaseHelper.CrearPrincipal()
+            CType(Campo(principal, "_tmrMovMarquesina"), Timer).Enabled = False
+            Assert.IsType(Of Inicio.frm_Principal)(principal)
+            CType(Campo(principal, "_components"), IDisposable).Dispose()
+        End Using
     End Sub
 
     <Fact>
@@ -31,6 +37,10 @@ Public Class ArranqueTests
         Assert.Equal("TPV", CType(Campo(splash, "_Label1"), Label).Text)
         CType(splash, Inicio.frm_SplashTPV).cerrar()
         Assert.True(splash.IsDisposed)
+        TrasLicencia.Saltar()
+        Using principal As Form = DatabaseHelper.CrearPrincipal()
+            Assert.IsType(Of Inicio.frm_PrincipalTPV)(principal)
+        End Using
     End Sub
 
     <Fact>
@@ -41,6 +51,10 @@ Public Class ArranqueTests
         splash.Show()
         CType(splash, Inicio.frm_SplashPELLARIX).cerrar()
         Assert.True(splash.IsDisposed)
+        TrasLicencia.Saltar()
+        Using principal As Form = DatabaseHelper.CrearPrincipal()
+            Assert.IsType(Of Inicio.frm_PrincipalTPV)(principal)
+        End Using
     End Sub
 
     <Fact>

@@ -107,7 +107,7 @@ Friend Module TrasLicencia
         Return New Inicio.frm_PrincipalTPV()
     End Function
 
-    Private Sub Saltar()
+    Friend Sub Saltar()
         If _hecho Then Return
         Dim harmony As New HarmonyLib.Harmony("pruebas.traslicencia")
         harmony.Patch(GetType(LicenseChecker).GetMethod("CheckLicense", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance),
