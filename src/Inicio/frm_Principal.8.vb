@@ -20,19 +20,14 @@ Partial Public Class frm_Principal
     Private Class Sesion
         Public ReadOnly Property Modo_Ecotactil As Boolean
             Get
-                Return LeerDato("Modo_Ecotactil") = "True"
+                Return AccessDatabase.DatabaseHelper.LeerDato("Modo_Ecotactil") = "True"
             End Get
         End Property
         Public ReadOnly Property FacturacionApi As Boolean
             Get
-                Return LeerDato("FacturacionApi") = "True"
+                Return AccessDatabase.DatabaseHelper.LeerDato("FacturacionApi") = "True"
             End Get
         End Property
-        Private Function LeerDato(ByVal nombre As String) As String
-            Dim comando As New OleDbCommand("SELECT valor FROM datos WHERE nombre = ?", AccessDatabase.DatabaseHelper.Connection)
-            comando.Parameters.AddWithValue("?", nombre)
-            Return CStr(comando.ExecuteScalar() & "")
-        End Function
     End Class
 
     Private Sub GuardaConfiguracion(ByVal acceso As Utilidades.ConexionBD, ByVal impresoras As String, ByVal hayActualizacion As Boolean)
