@@ -378,30 +378,9 @@ Public Class PrincipalTests
         Return p
     End Function
 
-    ''' <summary>
-    ''' Como ConDialogos, pero anota el tipo completo de cada ventana modal; las del tipo dado las
-    ''' contesta "usuario" y las demás se cierran con Cancelar.
-    ''' </summary>
+    ''' <summary>ConDialogos anotando el tipo completo de cada ventana modal.</summary>
     Private Function Atendiendo(ByVal accion As Action, Optional ByVal tipo As Type = Nothing, Optional ByVal usuario As Action(Of Form) = Nothing) As List(Of String)
-        Dim vistos As New List(Of String)
-        Dim previos As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim reloj As New Timer With {.Interval = 50}
-        AddHandler reloj.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If f.Modal AndAlso previos.Add(f) Then
-                                           vistos.Add(f.GetType().FullName & ": " & f.Text & " " & Textos(f))
-                                           If tipo IsNot Nothing AndAlso tipo.IsInstanceOfType(f) Then usuario(f) Else f.DialogResult = DialogResult.Cancel
-                                       End If
-                                   Next
-                               End Sub
-        reloj.Start()
-        Try
-            accion()
-        Finally
-            reloj.Stop()
-            reloj.Dispose()
-        End Try
-        Return vistos
+        Return ConDialogos(accion, DialogResult.Cancel, tipo, usuario, nombreCompleto:=True)
     End Function
 
     ''' <summary>Tipos de las ventanas que abre la acción: las modales y después las no modales (que se cierran).</summary>

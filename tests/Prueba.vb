@@ -59,18 +59,20 @@ Friend Module Prueba
 
     ''' <summary>
     ''' Ejecuta una acción que abre ventanas modales; cada una que aparece se anota (tipo y texto) y se
-    ''' cierra con la respuesta dada, como haría el usuario.
+    ''' cierra con la respuesta dada, como haría el usuario. Las del tipo dado las contesta "usuario";
+    ''' con nombreCompleto se anota el tipo con su espacio de nombres.
     ''' </summary>
-    Friend Function ConDialogos(ByVal accion As Action, Optional ByVal respuesta As DialogResult = DialogResult.Cancel) As List(Of String)
+    Friend Function ConDialogos(ByVal accion As Action, Optional ByVal respuesta As DialogResult = DialogResult.Cancel,
+                                Optional ByVal tipo As Type = Nothing, Optional ByVal usuario As Action(Of Form) = Nothing,
+                                Optional ByVal nombreCompleto As Boolean = False) As List(Of String)
         Dim vistos As New List(Of String)
         Dim previos As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
         Dim reloj As New Timer With {.Interval = 50}
         AddHandler reloj.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If f.Modal AndAlso Not previos.Contains(f) Then
-                                           previos.Add(f)
-                                           vistos.Add(f.GetType().Name & ": " & f.Text & " " & Textos(f))
-                                           f.DialogResult = respuesta
+                                       If f.Modal AndAlso previos.Add(f) Then
+                                           vistos.Add(If(nombreCompleto, f.GetType().FullName, f.GetType().Name) & ": " & f.Text & " " & Textos(f))
+                                           If tipo IsNot Nothing AndAlso tipo.IsInstanceOfType(f) Then usuario(f) Else f.DialogResult = respuesta
                                        End If
                                    Next
                                End Sub
@@ -83,6 +85,7 @@ Friend Module Prueba
             accion()
         Finally
             reloj.Stop()
+            reloj.Dispose()
             RemoveHandler Application.ThreadException, errores
         End Try
         Return vistos
