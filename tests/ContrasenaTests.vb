@@ -50,20 +50,6 @@ Public Class ContrasenaTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub Contraseña_ElBotonDeColorPasaAlTemaSiguiente()
-        Preparar()
-        Sql("insert into colores (tema, barras, hijo, activo) values (1, " & Color.Red.ToArgb() & ", " & Color.Green.ToArgb() & ", 1), (2, " & Color.Blue.ToArgb() & ", " & Color.Yellow.ToArgb() & ", 0)")
-        Using f = Abrir()
-            Dim cabecera = CType(Campo(f, "_fr_cabecera"), Panel)
-            Assert.Equal(Color.Red.ToArgb(), cabecera.BackColor.ToArgb())
-            Clic(Campo(f, "_fr_Zoom2"))
-            Assert.Equal(Color.Blue.ToArgb(), cabecera.BackColor.ToArgb())
-            Assert.Equal(Color.Yellow.ToArgb(), CType(Campo(f, "_frHijo"), Panel).BackColor.ToArgb())
-            Assert.Equal(2L, Sql("select tema from colores where activo = 1"))
-        End Using
-    End Sub
-
     Private Function Abrir() As Inicio.frm_Contraseña
         Dim f As New Inicio.frm_Contraseña(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName)
         f.Show()

@@ -15,28 +15,6 @@ Public Class PrincipalTPVTests
         Return ventana
     End Function
 
-    ''' <summary>
-    ''' Los títulos (los módulos sustitutos llevan su nombre) de las ventanas que abre un clic, modales
-    ''' (contestadas con respuesta) o no (se cierran).
-    ''' </summary>
-    Private Shared Function Ventanas(ventana As Form, boton As String, Optional respuesta As DialogResult = DialogResult.Cancel) As List(Of String)
-        Dim antes As New List(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim modales As List(Of String) = ConDialogos(Sub() Clic(Campo(ventana, boton)), respuesta)
-        Dim nuevas As List(Of Form) = Application.OpenForms.Cast(Of Form)().Where(Function(f) Not antes.Contains(f)).ToList()
-        For Each f As Form In nuevas
-            f.Close()
-        Next
-        Return modales.Select(Function(m) m.Substring(m.IndexOf(": ") + 2).Split(" "c)(0)).Concat(nuevas.Select(Function(f) f.Text)).ToList()
-    End Function
-
-    ''' <summary>
-    ''' Lo que el código pidió a Visible: la ventana nunca se muestra, así que Visible responde False
-    ''' en todos sus controles (campo propio de Mono).
-    ''' </summary>
-    Private Shared Function Pedido(control As Object) As Boolean
-        Return CBool(GetType(Control).GetField("is_visible", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(control))
-    End Function
-
     Private Shared Function Fallo(ventana As Form, boton As String) As Exception
         Return Assert.Throws(Of TargetInvocationException)(Sub() Clic(Campo(ventana, boton))).InnerException
     End Function
@@ -62,7 +40,7 @@ Public Class PrincipalTPVTests
             {"_cmdWhatsApp", "EnvioMensajes.frmPrincipal"}, {"_cmdAyuda", "CodigoBarras.frmMenuAyuda"},
             {"_cmdCondiciones", "CondicionesUso.frmPrincipal"}}
         For Each modulo As KeyValuePair(Of String, String) In modulos
-            Assert.Equal({modulo.Value}, Ventanas(ventana, modulo.Key))
+            Assert.Equal({modulo.Value}, Abre(ventana, modulo.Key))
         Next
         Assert.False(ventana.IsDisposed)
     End Sub
@@ -72,34 +50,34 @@ Public Class PrincipalTPVTests
         Dim ventana As Inicio.frm_PrincipalTPV = Principal()
         Sql("insert into datos (nombre, valor) values ('versinstalando', 'VERSION_TPV_01')")
         Licencia(FacturacionElectronicaPV.CompSoftware.ModoCaducado)
-        Assert.Equal({"Avisos.frmModCaducado"}, Ventanas(ventana, "_btAgenda"))
-        Assert.Equal({"Avisos.frmModCaducado"}, Ventanas(ventana, "_btStock"))
+        Assert.Equal({"Avisos.frmModCaducado"}, Abre(ventana, "_btAgenda"))
+        Assert.Equal({"Avisos.frmModCaducado"}, Abre(ventana, "_btStock"))
     End Sub
 
     <Fact>
     Public Sub SMSYFacturaElectronica_SoloTrasElAvisoDeCaducidad()
         Dim ventana As Inicio.frm_PrincipalTPV = Principal()
-        Assert.Empty(Ventanas(ventana, "_btSMS"))
-        Assert.Empty(Ventanas(ventana, "_cmdFacturaE"))
+        Assert.Empty(Abre(ventana, "_btSMS"))
+        Assert.Empty(Abre(ventana, "_cmdFacturaE"))
         Licencia(1)
-        Assert.Equal({"Avisos.frmModCaducado", "SMS.frmPrincipal"}, Ventanas(ventana, "_btSMS"))
+        Assert.Equal({"Avisos.frmModCaducado", "SMS.frmPrincipal"}, Abre(ventana, "_btSMS"))
         ' La factura electrónica pide además el tipo de licencia 0.
-        Assert.Equal({"Avisos.frmModCaducado", "Avisos.frmModCaducado"}, Ventanas(ventana, "_cmdFacturaE"))
+        Assert.Equal({"Avisos.frmModCaducado", "Avisos.frmModCaducado"}, Abre(ventana, "_cmdFacturaE"))
     End Sub
 
     <Fact>
     Public Sub ConfiguracionYAcercaDe_LaRespuestaDecide()
         Dim ventana As Inicio.frm_PrincipalTPV = Principal()
-        Ventanas(ventana, "_cmdConfiguracion")
+        Abre(ventana, "_cmdConfiguracion")
         Assert.False(ventana.IsDisposed)
         ' Volver del Acerca de muestra la espera, que se quita al primer tic.
-        Ventanas(ventana, "_btAcercaDe")
-        Assert.True(Pedido(Campo(ventana, "_frEspera")))
+        Abre(ventana, "_btAcercaDe")
+        Assert.True(Marcado(Campo(ventana, "_frEspera")))
         Dim espera As Timer = Campo(ventana, "_tmrEspera")
         Assert.True(espera.Enabled)
         Tic(espera)
         ' Aceptar en la configuración cierra la ventana principal.
-        Ventanas(ventana, "_cmdConfiguracion", DialogResult.OK)
+        Abre(ventana, "_cmdConfiguracion", DialogResult.OK)
         Assert.True(ventana.IsDisposed)
     End Sub
 
@@ -110,7 +88,7 @@ Public Class PrincipalTPVTests
     <Fact>
     Public Sub Caja_SinDatosDeLicenciaNoAbreNada()
         Dim ventana As Inicio.frm_PrincipalTPV = Principal()
-        Assert.Empty(Ventanas(ventana, "_btCaja"))
+        Assert.Empty(Abre(ventana, "_btCaja"))
         Assert.False(ventana.IsDisposed)
     End Sub
 
@@ -120,7 +98,7 @@ Public Class PrincipalTPVTests
         Licencia(1)
         ' Pasa el aviso y las comprobaciones de caja; la de TicketBAI responde False (el indicador de
         ' TicketBAI que pone Load es un valor oculto).
-        Assert.Equal({"Avisos.frmModCaducado"}, Ventanas(ventana, "_btCaja"))
+        Assert.Equal({"Avisos.frmModCaducado"}, Abre(ventana, "_btCaja"))
     End Sub
 
 #End Region
@@ -132,26 +110,26 @@ Public Class PrincipalTPVTests
         Dim ventana As Inicio.frm_PrincipalTPV = Principal()
         ' El nombre del programa es un valor oculto: "" contiene "", así que sale el panel PELLARIX.
         Clic(Campo(ventana, "_cmdTipoLicencia"))
-        Assert.True(Pedido(Campo(ventana, "_frTipoLicenciaPellarix")))
+        Assert.True(Marcado(Campo(ventana, "_frTipoLicenciaPellarix")))
         Clic(Campo(ventana, "_Button2"))
-        Assert.False(Pedido(Campo(ventana, "_frTipoLicenciaPellarix")))
+        Assert.False(Marcado(Campo(ventana, "_frTipoLicenciaPellarix")))
         Clic(Campo(ventana, "_cmdTienda"))
-        Assert.True(Pedido(Campo(ventana, "_frComprar")))
+        Assert.True(Marcado(Campo(ventana, "_frComprar")))
         Clic(Campo(ventana, "_Button7"))
-        Assert.False(Pedido(Campo(ventana, "_frComprar")))
+        Assert.False(Marcado(Campo(ventana, "_frComprar")))
         Clic(Campo(ventana, "_cmdComprarPromo"))
-        Assert.True(Pedido(Campo(ventana, "_frComprar")))
+        Assert.True(Marcado(Campo(ventana, "_frComprar")))
         Clic(Campo(ventana, "_cmdTipoLicencia"))
         Clic(Campo(ventana, "_Button5"))
-        Assert.False(Pedido(Campo(ventana, "_frComprar")))
-        Assert.False(Pedido(Campo(ventana, "_frTipoLicenciaPellarix")))
+        Assert.False(Marcado(Campo(ventana, "_frComprar")))
+        Assert.False(Marcado(Campo(ventana, "_frTipoLicenciaPellarix")))
     End Sub
 
     <Fact>
     Public Sub PanelTipoLicencia_ParpadeanLaColumnaYElTipo()
         Dim ventana As Inicio.frm_PrincipalTPV = Principal()
         Clic(Campo(ventana, "_cmdSalirTipoLicencia"))
-        Assert.True(Pedido(Campo(ventana, "_frTipoLicencia")))
+        Assert.True(Marcado(Campo(ventana, "_frTipoLicencia")))
         Dim resalto As Timer = Campo(ventana, "_tmrResaltoTipoLicencia")
         Assert.True(resalto.Enabled)
         Dim columna As DataGridViewColumn = CType(Campo(ventana, "_gridTiposLicencia"), DataGridView).Columns(0)
@@ -191,11 +169,11 @@ Public Class PrincipalTPVTests
         Assert.Contains(vistos, Function(v) v.StartsWith("frm_RegistroAZ:"))
         ' Load del registro reemplaza un marcador que es un valor oculto ("").
         Assert.Contains(vistos, Function(v) v.StartsWith("Error:"))
-        Assert.True(Pedido(Campo(ventana, "_frEspera")))
+        Assert.True(Marcado(Campo(ventana, "_frEspera")))
         Dim espera As Timer = Campo(ventana, "_tmrEspera")
         Assert.True(espera.Enabled)
         Tic(espera)
-        Assert.False(Pedido(Campo(ventana, "_frEspera")))
+        Assert.False(Marcado(Campo(ventana, "_frEspera")))
         Assert.False(espera.Enabled)
     End Sub
 
@@ -214,7 +192,7 @@ Public Class PrincipalTPVTests
     Public Sub NivelesDeAcceso_GrabaLaEntradaYPideLaContrasena()
         Dim ventana As Inicio.frm_PrincipalTPV = Principal()
         ' Sin datos de licencia el tipo coincide con el de demo caducada (valor oculto 0): solo el aviso.
-        Assert.Equal({"Avisos.frmModCaducado"}, Ventanas(ventana, "_cmd_NivelesAcceso"))
+        Assert.Equal({"Avisos.frmModCaducado"}, Abre(ventana, "_cmd_NivelesAcceso"))
         Assert.Equal(1L, Sql("select count(*) from auditoria_accesos where usuario = 0 and sin_contrasena = 0"))
         Assert.False(ventana.IsDisposed)
 
@@ -242,7 +220,7 @@ Public Class PrincipalTPVTests
         ' La ruta de actualización es un valor oculto y la de textil de datos está vacía.
         Assert.IsType(Of InvalidOperationException)(Fallo(ventana, "_cmdActualizar"))
         ' Sin AsistenteVirtualSeldador.exe en la carpeta del programa no pasa nada.
-        Assert.Empty(Ventanas(ventana, "_cmdAsistenteIA"))
+        Assert.Empty(Abre(ventana, "_cmdAsistenteIA"))
     End Sub
 
     <Fact>

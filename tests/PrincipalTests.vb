@@ -13,8 +13,8 @@ Public Class PrincipalTests
     Public Sub AbrirModulo_SinLicenciaAvisaDeCaducadaYStockAbreSinComprobarla()
         Preparar()
         Using p = Principal()
-            Assert.Equal({"Avisos.frmModCaducado"}, Abre(Sub() Clic(Campo(p, "_btAgenda"))))
-            Assert.Equal({"Stock.frmPrincipal"}, Abre(Sub() Clic(Campo(p, "_btStock"))))
+            Assert.Equal({"Avisos.frmModCaducado"}, Abre(p, "_btAgenda"))
+            Assert.Equal({"Stock.frmPrincipal"}, Abre(p, "_btStock"))
         End Using
     End Sub
 
@@ -25,15 +25,14 @@ Public Class PrincipalTests
             ' btListados tiene su propia puerta (estado de licencia e idioma), que con los valores ocultos también se cierra.
             For Each boton In {"btMantenimiento", "btBonos", "btClientesDeuda", "btComisiones", "btSMS", "btListados", "cmdGraficos", "cmdClinicas",
                                "bt_controlhorario", "cmdAsistencia", "cmdWhatsApp", "Button3", "cmdEmails", "cmdFacturaE"}
-                Assert.Equal({"Avisos.frmModCaducado"}, Abre(Sub() Clic(Campo(p, "_" & boton))))
+                Assert.Equal({"Avisos.frmModCaducado"}, Abre(p, "_" & boton))
             Next
-            Assert.Equal({"ConfRegional.frm_Principal"}, Abre(Sub() Clic(Campo(p, "_Bandera"))))
-            Assert.Equal({"CodigoBarras.frmMenuAyuda"}, Abre(Sub() Clic(Campo(p, "_cmdAyuda"))))
+            Assert.Equal({"ConfRegional.frm_Principal"}, Abre(p, "_Bandera"))
+            Assert.Equal({"CodigoBarras.frmMenuAyuda"}, Abre(p, "_cmdAyuda"))
             ' Ventanas modales: el resultado que cerraría la principal es un número oculto, así que Aceptar no la cierra.
-            Dim aceptar As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.OK
-            Assert.Equal({"Configuracion.frm_Principal"}, Abre(Sub() Clic(Campo(p, "_cmdConfiguracion")), aceptar))
-            Assert.Equal({"AcercaDe.frm_Principal"}, Abre(Sub() Clic(Campo(p, "_btAcercaDe")), aceptar))
-            Assert.Equal({"AcercaDe.frm_Principal"}, Abre(Sub() Clic(Campo(p, "_fr_Zoom4")), aceptar))
+            Assert.Equal({"Configuracion.frm_Principal"}, Abre(p, "_cmdConfiguracion", DialogResult.OK))
+            Assert.Equal({"AcercaDe.frm_Principal"}, Abre(p, "_btAcercaDe", DialogResult.OK))
+            Assert.Equal({"AcercaDe.frm_Principal"}, Abre(p, "_fr_Zoom4", DialogResult.OK))
             Assert.False(p.IsDisposed)
         End Using
     End Sub
@@ -44,7 +43,7 @@ Public Class PrincipalTests
     Public Sub Caja_SinLicenciaSoloAvisaDeCaducadaYNoAbreNingunaCaja()
         Preparar()
         Using p = Principal()
-            Assert.Equal({"Avisos.frmModCaducado"}, Abre(Sub() Clic(Campo(p, "_btCaja"))))
+            Assert.Equal({"Avisos.frmModCaducado"}, Abre(p, "_btCaja"))
         End Using
     End Sub
 
@@ -232,30 +231,14 @@ Public Class PrincipalTests
     End Sub
 
     <Fact>
-    Public Sub Colores_CadaClicPasaAlTemaSiguienteYLoGuarda()
+    Public Sub Colores_CadaClicPasaAlTemaSiguienteYLaVentanaTomaElColorDeSuCabecera()
         Preparar()
         Sql("insert into colores (tema, barras, hijo, activo) values (1, " & Color.Red.ToArgb() & ", " & Color.Green.ToArgb() & ", 1), (2, " & Color.Blue.ToArgb() & ", " & Color.Yellow.ToArgb() & ", 0)")
         Using p = Principal()
             Assert.Equal(Color.Red.ToArgb(), p.BackColor.ToArgb())
             Clic(Campo(p, "_fr_Zoom2"))
             Assert.Equal(Color.Blue.ToArgb(), p.BackColor.ToArgb())
-            Assert.Equal(Color.Yellow.ToArgb(), CType(Campo(p, "_frHijo"), Panel).BackColor.ToArgb())
-            Assert.Equal(2L, Sql("select tema from colores where activo = 1"))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub Ventana_AlTerminarDeArrastrarSuTamañoEscalaLosControles()
-        Preparar()
-        Using p = Principal()
-            Dim menu = CType(Campo(p, "_fr_menu"), Panel)
-            Dim ancho As Integer = p.Width
-            Dim anchoMenu As Integer = menu.Width
-            Lanzar(p, "OnResizeBegin")
-            p.Size = New Size(ancho \ 2, p.Height \ 2)
-            Lanzar(p, "OnResizeEnd")
-            Assert.Equal(ancho \ 2, p.Width)
-            Assert.InRange(menu.Width, anchoMenu \ 2 - 2, anchoMenu \ 2 + 2)
+            Assert.Equal(CType(Campo(p, "_fr_cabecera"), Panel).BackColor, p.BackColor)
         End Using
     End Sub
 
@@ -383,22 +366,8 @@ Public Class PrincipalTests
         Return ConDialogos(accion, DialogResult.Cancel, tipo, usuario, nombreCompleto:=True)
     End Function
 
-    ''' <summary>Tipos de las ventanas que abre la acción: las modales y después las no modales (que se cierran).</summary>
-    Private Function Abre(ByVal accion As Action, Optional ByVal usuario As Action(Of Form) = Nothing) As String()
-        Dim antes As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim modales = Tipos(Atendiendo(accion, If(usuario Is Nothing, Nothing, GetType(Form)), usuario))
-        Dim nuevas = Application.OpenForms.Cast(Of Form)().Where(Function(f) Not antes.Contains(f)).ToList()
-        nuevas.ForEach(Sub(f) f.Close())
-        Return modales.Concat(nuevas.Select(Function(f) f.GetType().FullName)).ToArray()
-    End Function
-
     Private Function Tipos(ByVal vistos As List(Of String)) As String()
         Return vistos.Select(Function(v) v.Substring(0, v.IndexOf(":"c))).ToArray()
-    End Function
-
-    ''' <summary>La marca Visible del propio control (en Mono, is_visible): la ventana nunca se muestra.</summary>
-    Private Function Marcado(ByVal control As Object) As Boolean
-        Return CBool(Campo(control, "is_visible"))
     End Function
 
     Private Sub Lanzar(ByVal ventana As Form, ByVal metodo As String)

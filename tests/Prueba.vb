@@ -91,6 +91,26 @@ Friend Module Prueba
         Return vistos
     End Function
 
+    ''' <summary>
+    ''' Tipos de las ventanas que abre un clic en un botón de la ventana: las modales (contestadas con
+    ''' respuesta) y después las no modales (que se cierran).
+    ''' </summary>
+    Friend Function Abre(ByVal ventana As Form, ByVal boton As String, Optional ByVal respuesta As DialogResult = DialogResult.Cancel) As String()
+        Dim antes As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim modales = ConDialogos(Sub() Clic(Campo(ventana, boton)), respuesta, nombreCompleto:=True).Select(Function(v) v.Substring(0, v.IndexOf(":"c)))
+        Dim nuevas = Application.OpenForms.Cast(Of Form)().Where(Function(f) Not antes.Contains(f)).ToList()
+        nuevas.ForEach(Sub(f) f.Close())
+        Return modales.Concat(nuevas.Select(Function(f) f.GetType().FullName)).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Lo que el código pidió a Visible: las ventanas de las pruebas no se muestran, así que Visible
+    ''' responde False en todos sus controles (campo propio de Mono, is_visible).
+    ''' </summary>
+    Friend Function Marcado(ByVal control As Object) As Boolean
+        Return CBool(Campo(control, "is_visible"))
+    End Function
+
 End Module
 
 ''' <summary>

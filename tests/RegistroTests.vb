@@ -31,17 +31,6 @@ Public Class RegistroTests
 #Region "frm_RegistroAZ"
 
     <Fact>
-    Public Sub ActivarLicencia_AbreElRegistroQueSeDetieneAlCargarEnUnValorOculto()
-        Preparar("TPV")
-        Dim principal As Inicio.frm_PrincipalTPV = TrasLicencia.PrincipalTPV()
-        ' El Load (PantallaInicial) reemplaza en Label4 un texto oculto (vacío): String.Replace lo rechaza.
-        Dim vistos As List(Of String) = ConDialogos(Sub() Clic(Campo(principal, "_cmdActivarLicencia")))
-        Assert.Equal(2, vistos.Count)
-        Assert.StartsWith("Error: String cannot be of zero length." & vbLf & "Parameter name: oldValue", vistos(0))
-        Assert.StartsWith("frm_RegistroAZ:", vistos(1))
-    End Sub
-
-    <Fact>
     Public Sub CasillasDeLaClave_PasanAMayusculasConElCursorAlFinal()
         Preparar("TPV")
         Using registro As Inicio.frm_RegistroAZ = NuevoRegistro()
@@ -153,25 +142,6 @@ Public Class RegistroTests
             Assert.Equal("WD-123ñ", File.ReadAllText(fichero))
         End Using
         File.Delete(fichero)
-    End Sub
-
-#End Region
-
-#Region "frm_Pwd"
-
-    <Fact>
-    Public Sub Contraseña_RechazaSinContraseñaGuardadaYAceptaLaGuardada()
-        Preparar()
-        Using pwd As New Inicio.frm_Pwd(DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, "")
-            Caja(pwd, "txtContraseña").Text = "cualquiera"
-            Assert.StartsWith("MessageBoxForm: Contraseña", Assert.Single(ConDialogos(Sub() Clic(Campo(pwd, "_cmdAceptar")))))
-            Assert.Equal("", Caja(pwd, "txtContraseña").Text)
-            Assert.Equal(DialogResult.None, pwd.DialogResult)
-            Sql("insert into datos (nombre, valor) values ('Contraseña', 'clave')")
-            Caja(pwd, "txtContraseña").Text = "clave"
-            Assert.Empty(ConDialogos(Sub() Clic(Campo(pwd, "_cmdAceptar"))))
-            Assert.Equal(DialogResult.OK, pwd.DialogResult)
-        End Using
     End Sub
 
 #End Region

@@ -49,9 +49,7 @@ Partial Public Class frm_Presentacion
 
     ' The program's language is the one stored for its users, which Idiomas translates into.
     Private Sub IniciarIdiomaPrograma(ByVal idioma As String)
-        Dim cmd As New OleDbCommand("UPDATE usuarios SET opcion_idioma = ?", _connection)
-        cmd.Parameters.AddWithValue("@opcion_idioma", idioma)
-        cmd.ExecuteNonQuery()
+        Utilidades.CadenasTextos.cambiar_idioma(idioma)
     End Sub
 
 End Class

@@ -1,16 +1,9 @@
-' Stand-in for the suite's CodigoBarras module (help menu, a whole program): a plain window showing which module it stands for, and the module's own resizer, a plain holder of what it gets.
+' Stand-in for the suite's CodigoBarras module (help menu, a whole program): a plain window showing which module it stands for, and the module's own resizer, which the stand-in does not use.
 Imports System.Data.OleDb
 
 Namespace CodigoBarras
     Public Class Redimensionar
-        Public ReadOnly Property Conexion As OleDbConnection
-        Public ReadOnly Property Disco As String
-        Public ReadOnly Property Procesador As String
-
         Public Sub New(conexion As OleDbConnection, disco As String, procesador As String)
-            Me.Conexion = conexion
-            Me.Disco = disco
-            Me.Procesador = procesador
         End Sub
     End Class
 
