@@ -40,6 +40,11 @@ Public Class ArranqueTests
         TrasLicencia.Saltar()
         Using principal As Form = DatabaseHelper.CrearPrincipal()
             Assert.IsType(Of Inicio.frm_PrincipalTPV)(principal)
+            ' Con la fila de licencia del programa, el código diario sigue sin pasar: Load cierra la ventana.
+            ' (el resto de Load sigue y se detiene en un Replace de un texto oculto).
+            Sql("insert into licencia (clave, tipo_licencia) values ('', 10)")
+            Assert.StartsWith("Error: String cannot be of zero length.", Assert.Single(ConDialogos(Sub() principal.Show())))
+            Assert.True(principal.IsDisposed)
         End Using
     End Sub
 

@@ -128,7 +128,11 @@ Public Class PrincipalTPVTests
     <Fact>
     Public Sub PanelTipoLicencia_ParpadeanLaColumnaYElTipo()
         Dim ventana As Inicio.frm_PrincipalTPV = Principal()
-        Clic(Campo(ventana, "_cmdSalirTipoLicencia"))
+        ' El botón está en el menú, junto a cmdTipoLicencia, y se alcanza con la tabla aún oculta.
+        Dim boton As Button = Campo(ventana, "_cmdSalirTipoLicencia")
+        Assert.Same(Campo(ventana, "_Panel1"), boton.Parent)
+        Assert.False(Marcado(Campo(ventana, "_frTipoLicencia")))
+        Clic(boton)
         Assert.True(Marcado(Campo(ventana, "_frTipoLicencia")))
         Dim resalto As Timer = Campo(ventana, "_tmrResaltoTipoLicencia")
         Assert.True(resalto.Enabled)

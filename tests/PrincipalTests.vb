@@ -70,6 +70,11 @@ Public Class PrincipalTests
             ' El selector de ficheros se cancela: no se graba nada y la ventana sigue abierta.
             Assert.Single(Atendiendo(Sub() Clic(Campo(f, "_cmdCrearConexion"))))
             Assert.False(f.IsDisposed)
+            ' Elegir la base de datos que ya está en uso se rechaza con un aviso.
+            Dim vistos = EligiendoFichero(Sub() Clic(Campo(f, "_cmdCrearConexion")), RutaBaseDatos)
+            Assert.Equal(2, vistos.Count)
+            Assert.StartsWith("MessageBoxForm:", vistos(1))
+            Assert.False(f.IsDisposed)
             Assert.Equal(0L, Sql("select count(*) from datos where nombre = 'BaseDatos'"))
             ' Salir cierra con CInt(20933), un número oculto que no es un DialogResult.
             Dim ex = Assert.Throws(Of TargetInvocationException)(Sub() Clic(Campo(f, "_cmd_Salir")))
@@ -92,14 +97,26 @@ Public Class PrincipalTests
     ' --- Bloquear / cambiar de usuario (trabajo 12) ---
 
     <Fact>
-    Public Sub Bloquear_AnotaLaEntradaPideLaContraseñaYAnotaOtraAlVolver()
+    Public Sub Bloquear_AnotaLaEntradaPideLaContraseñaYAlVolverMuestraElUsuarioDelEquipo()
         Preparar()
+        Sql("insert into personal (idpersonal, nombre) values (3, '" & DatabaseHelper.BackupDirectory & DatabaseHelper.BackupFileName & "')")
+        Sql("insert into empleados (idempleado, idpersonal, IdCliente) values (5, 3, 7)")
+        Sql("insert into cliente (idcliente, nombre, apellido1) values (7, 'Ana', 'Ruiz')")
+        Dim antes As Integer = DatabaseHelper.TimeoutSeconds
         Using p = Principal()
-            Dim vistos = Atendiendo(Sub() Clic(Campo(p, "_cmd_NivelesAcceso")))
-            Assert.Single(vistos)
-            Assert.StartsWith("Inicio.frm_Contraseña:", vistos(0))
-            Assert.Equal(2L, Sql("select count(*) from auditoria_accesos where usuario = 0 and sin_contrasena = 0 and equipo = '" & DatabaseHelper.BackupDirectory & DatabaseHelper.BackupFileName & "'"))
-            Assert.False(p.IsDisposed)
+            Try
+                Dim vistos = Atendiendo(Sub() Clic(Campo(p, "_cmd_NivelesAcceso")))
+                Assert.Single(vistos)
+                Assert.StartsWith("Inicio.frm_Contraseña:", vistos(0))
+                Assert.Equal("Ana Ruiz", CType(Campo(p, "_lblUsuario"), Label).Text)
+                Assert.Equal("Login: 5", CType(Campo(p, "_cmd_Terminal"), Control).Text)
+                ' La entrada de antes de la contraseña y la de después, ya con el usuario del equipo.
+                Assert.Equal(1L, Sql("select count(*) from auditoria_accesos where usuario = " & antes))
+                Assert.Equal(1L, Sql("select count(*) from auditoria_accesos where usuario = 7"))
+                Assert.False(p.IsDisposed)
+            Finally
+                DatabaseHelper.TimeoutSeconds = antes
+            End Try
         End Using
     End Sub
 
@@ -209,6 +226,11 @@ Public Class PrincipalTests
             Assert.Contains("Confirmar acción", vistos(0))
             Assert.Equal("Ingles_EN", Sql("select opcion_idioma from usuarios"))
             Assert.Equal(Math.Max(0, lista.Top - 18), marco.Height)
+            ' El idioma de instalación no cambia el idioma: borra los textos web de la configuración.
+            Sql("insert into config (Id_Config, texto_Web, textoWebEN) values (1, 'Hola', 'Hello')")
+            Assert.Single(Atendiendo(Sub() lista.SelectedIndex = 0, GetType(Form), Sub(f) f.DialogResult = DialogResult.Yes))
+            Assert.Equal("", Sql("select texto_Web || textoWebEN from config"))
+            Assert.Equal("Ingles_EN", Sql("select opcion_idioma from usuarios"))
         End Using
     End Sub
 

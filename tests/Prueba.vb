@@ -18,7 +18,10 @@ Friend Module Prueba
     Friend Sub Preparar(Optional ByVal palabra As String = "")
         If DatabaseHelper.Connection IsNot Nothing Then DatabaseHelper.Connection.Close()
         SqliteConnection.ClearAllPools()
-        File.Copy(Path.Combine(Path.GetDirectoryName(New Uri(GetType(Prueba).Assembly.CodeBase).LocalPath), "Caja_TPV.accdb"), RutaBaseDatos, True)
+        Dim compilado As String = Path.GetDirectoryName(New Uri(GetType(Prueba).Assembly.CodeBase).LocalPath)
+        File.Copy(Path.Combine(compilado, "Caja_TPV.accdb"), RutaBaseDatos, True)
+        ' Las carpetas que la compilación deja junto al programa.
+        If Directory.Exists(Path.Combine(compilado, "documentos")) Then Directory.CreateDirectory(Path.Combine(Application.StartupPath, "documentos"))
         GetType(DatabaseHelper).GetField("ConnectionString", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, New Inicio.DatosIniciales().conexion)
         DatabaseHelper.TPV_Manterimiento = palabra
         DatabaseHelper.LeerIdentificadores()
@@ -33,6 +36,15 @@ Friend Module Prueba
                 Return comando.ExecuteScalar()
             End Using
         End Using
+    End Function
+
+    ''' <summary>ConDialogos en el que el selector de ficheros elige la ruta dada y pulsa Abrir, como el usuario.</summary>
+    Friend Function EligiendoFichero(ByVal accion As Action, ByVal ruta As String) As List(Of String)
+        Return ConDialogos(accion, DialogResult.Cancel, GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic),
+                           Sub(selector)
+                               selector.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = ruta
+                               Clic(selector.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open"))
+                           End Sub)
     End Function
 
     ''' <summary>Lanza el evento Click de un control como lo hace un clic del usuario.</summary>

@@ -130,9 +130,7 @@ Public Class RegistroTests
     <Fact>
     Public Sub DiscoClonado_SeExportaADocumentosConUnAviso()
         Preparar()
-        Dim carpeta As String = Path.Combine(Application.StartupPath, "documentos")
-        Directory.CreateDirectory(carpeta)
-        Dim fichero As String = Path.Combine(carpeta, "_IDDisco.txt")
+        Dim fichero As String = Path.Combine(Application.StartupPath, "documentos", "_IDDisco.txt")
         File.Delete(fichero)
         Using solicitud As Inicio.frmSolicitar = NuevaSolicitud()
             Clic(Campo(solicitud, "_Label1"))

@@ -137,7 +137,7 @@ Partial Public Class frm_Principal
 
         ' Quotes are doubled so the name stays a single SQL literal. The name matched is
         ' BackupDirectory followed directly by BackupFileName.
-        dr = _database.ConsultaBD_DataTableReader("select empleados.idempleado from personal , empleados where personal.idpersonal = empleados.idpersonal and personal.nombre = '" & Replace(DatabaseHelper.BackupDirectory & DatabaseHelper.BackupFileName, "'", "''") & "'")
+        dr = _database.ConsultaBD_DataTableReader("select empleados.idempleado, empleados.IdCliente from personal , empleados where personal.idpersonal = empleados.idpersonal and personal.nombre = '" & Replace(DatabaseHelper.BackupDirectory & DatabaseHelper.BackupFileName, "'", "''") & "'")
 
         If dr.Read Then
             cmd_Terminal.Text = "Login: " & dr("idempleado")

@@ -191,7 +191,6 @@ Partial Class frm_PrincipalTPV
         Me.frTipoLicencia.Controls.Add(Me.Label12)
         Me.frTipoLicencia.Controls.Add(Me.gridTiposLicencia)
         Me.frTipoLicencia.Controls.Add(Me.cmdPasarBasico)
-        Me.frTipoLicencia.Controls.Add(Me.cmdSalirTipoLicencia)
         Me.frTipoLicencia.Location = New System.Drawing.Point(0, 80)
         Me.frTipoLicencia.Name = "frTipoLicencia"
         Me.frTipoLicencia.Size = New System.Drawing.Size(1024, 620)
@@ -288,6 +287,7 @@ Partial Class frm_PrincipalTPV
         Me.Panel1.Controls.Add(Me.PanelMelsaRex)
         Me.Panel1.Controls.Add(Me.fr_SeparacionPaneles)
         Me.Panel1.Controls.Add(Me.cmdTipoLicencia)
+        Me.Panel1.Controls.Add(Me.cmdSalirTipoLicencia)
         Me.Panel1.Controls.Add(Me.cmdTienda)
         Me.Panel1.Controls.Add(Me.cmdActivarLicencia)
         Me.Panel1.Controls.Add(Me.cmdActivarBasico)
@@ -750,7 +750,7 @@ Partial Class frm_PrincipalTPV
         Me.cmdTipoLicencia.BackColor = System.Drawing.Color.White
         Me.cmdTipoLicencia.Location = New System.Drawing.Point(700, 140)
         Me.cmdTipoLicencia.Name = "cmdTipoLicencia"
-        Me.cmdTipoLicencia.Size = New System.Drawing.Size(314, 40)
+        Me.cmdTipoLicencia.Size = New System.Drawing.Size(154, 40)
         Me.cmdTipoLicencia.TabIndex = 28
         Me.cmdTipoLicencia.Text = "Tipo de licencia"
         Me.cmdTipoLicencia.UseVisualStyleBackColor = False
@@ -1298,11 +1298,11 @@ Partial Class frm_PrincipalTPV
         'cmdSalirTipoLicencia
         '
         Me.cmdSalirTipoLicencia.BackColor = System.Drawing.Color.White
-        Me.cmdSalirTipoLicencia.Location = New System.Drawing.Point(884, 555)
+        Me.cmdSalirTipoLicencia.Location = New System.Drawing.Point(860, 140)
         Me.cmdSalirTipoLicencia.Name = "cmdSalirTipoLicencia"
-        Me.cmdSalirTipoLicencia.Size = New System.Drawing.Size(120, 45)
-        Me.cmdSalirTipoLicencia.TabIndex = 6
-        Me.cmdSalirTipoLicencia.Text = "Salir"
+        Me.cmdSalirTipoLicencia.Size = New System.Drawing.Size(154, 40)
+        Me.cmdSalirTipoLicencia.TabIndex = 29
+        Me.cmdSalirTipoLicencia.Text = "Tabla de licencias"
         Me.cmdSalirTipoLicencia.UseVisualStyleBackColor = False
         '
         'Label22

@@ -28,13 +28,13 @@ Namespace System.Data.OleDb
             End Set
         End Property
 
-        ' The Data Source value as written in the connection string.
+        ' The Data Source of the connection string, with "/" for "\" as the file is opened.
         Public Overrides ReadOnly Property DataSource As String
             Get
                 Dim partes As New DbConnectionStringBuilder()
                 partes.ConnectionString = _cadena
                 Dim valor As Object = Nothing
-                If partes.TryGetValue("Data Source", valor) Then Return CStr(valor)
+                If partes.TryGetValue("Data Source", valor) Then Return CStr(valor).Replace("\"c, "/"c)
                 Return ""
             End Get
         End Property
@@ -42,7 +42,7 @@ Namespace System.Data.OleDb
         ' The database file's name without its extension.
         Public Overrides ReadOnly Property Database As String
             Get
-                Return Path.GetFileNameWithoutExtension(DataSource.Replace("\"c, "/"c))
+                Return Path.GetFileNameWithoutExtension(DataSource)
             End Get
         End Property
 
@@ -72,7 +72,7 @@ Namespace System.Data.OleDb
             If State = ConnectionState.Open Then Throw New InvalidOperationException("La conexión ya está abierta.")
             Cerrar()
             Dim datos As New SqliteConnectionStringBuilder()
-            datos.DataSource = DataSource.Replace("\"c, "/"c)
+            datos.DataSource = DataSource
             datos.FailIfMissing = True
             Dim conexion As New SqliteConnection(datos.ToString())
             Try

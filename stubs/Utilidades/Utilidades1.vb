@@ -1,4 +1,4 @@
-' Stand-in for the suite's Utilidades.Utilidades1 (licence helper): reads the program's licence row (licencia table) and records registrations there; Crypt is AES.
+' Stand-in for the suite's Utilidades.Utilidades1 (licence helper): reads the program's licence row (licencia table) and records registrations there; the daily code is always refused; Crypt is AES.
 Imports System.Security.Cryptography
 Imports System.Text
 
@@ -23,9 +23,9 @@ Namespace Utilidades
             Return CInt(Leer("tipo_licencia", 0))
         End Function
 
-        ''' <summary>The day's code stored for the program; "" when there is none.</summary>
+        ''' <summary>The day's code comes from the licence service, which never grants one here.</summary>
         Public Function GoTo10() As String
-            Return CStr(Leer("codigo_diario", ""))
+            Return ""
         End Function
 
         ''' <summary>Screen scale in percent (100 when none is stored).</summary>
