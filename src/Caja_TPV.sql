@@ -33,3 +33,7 @@ CREATE TABLE config (Id_Config INTEGER, incluirCabeceraWeb INTEGER, textoWebAdic
 CREATE TABLE personal (idpersonal INTEGER, nombre VARCHAR(255));
 CREATE TABLE empleados (idempleado INTEGER, idpersonal INTEGER, IdCliente INTEGER);
 CREATE TABLE cliente (idcliente INTEGER, nombre VARCHAR(255), apellido1 VARCHAR(255));
+CREATE TABLE paramvariables (nombrevariable VARCHAR(255), valorsino VARCHAR(50));
+CREATE TABLE emisor_facturacion (provincia VARCHAR(255), pais VARCHAR(255));
+CREATE TABLE certificados_facturacion (sistema VARCHAR(50), fichero VARCHAR(255), clave VARCHAR(255));
+CREATE TABLE facturas_electronicas (numero VARCHAR(50), fecha_envio DATETIME);

@@ -123,10 +123,19 @@ Public Class PrincipalTests
     ' --- Salir (trabajo 13) ---
 
     <Fact>
-    Public Sub Salir_CierraLaVentanaPrincipal()
+    Public Sub Salir_OfreceLosEnviosPendientesYCierraLaVentanaPrincipal()
         Preparar()
+        ' TicketBAI lo activa Load (TieneActivadoTicketbai), que aquí se llama aparte; el valor que lo
+        ' activa es oculto (""): una fila con valorsino vacío lo activa.
+        Sql("insert into paramvariables (nombrevariable, valorsino) values ('ACTIVADO_TICKETBAI', '')")
+        Sql("insert into datos (nombre, valor) values ('FacturacionApi', 'True')")
+        Sql("insert into emisor_facturacion (provincia) values ('GIPUZKOA')")
+        Sql("insert into facturas_electronicas (numero) values ('1')")
         Using p = Principal()
-            Assert.Empty(Atendiendo(Sub() Clic(Campo(p, "_cmd_Salir"))))
+            p.TieneActivadoTicketbai()
+            ' Una ventana en pantalla tiene su identificador; solo entonces Close pasa por FormClosing.
+            Assert.NotEqual(IntPtr.Zero, p.Handle)
+            Assert.Equal({"FacturacionElectronicaPV.frmEnviosPendientes"}, Tipos(Atendiendo(Sub() Clic(Campo(p, "_cmd_Salir")))))
             Assert.True(p.IsDisposed)
         End Using
     End Sub
@@ -366,6 +375,29 @@ Public Class PrincipalTests
             Assert.Contains("Tus facturas", vistos(1))
             Assert.True(p.IsDisposed)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AvisoDeCertificado_UnCertificadoTicketBaiQueCaducaEnDiezDiasSeAvisa()
+        Preparar()
+        ' Un certificado propio (con su clave) que caduca dentro de diez días.
+        Dim fichero As String = IO.Path.GetTempFileName()
+        Using rsa As New Security.Cryptography.RSACryptoServiceProvider(1024)
+            Dim certificado As New Mono.Security.X509.X509CertificateBuilder(3) With {.SerialNumber = {1}, .IssuerName = "CN=Prueba", .SubjectName = "CN=Prueba",
+                .NotBefore = Date.Today.AddDays(-1), .NotAfter = Date.Today.AddDays(10), .SubjectPublicKey = rsa}
+            Dim pfx As New Mono.Security.X509.PKCS12 With {.Password = "clave"}
+            pfx.AddCertificate(New Mono.Security.X509.X509Certificate(certificado.Sign(rsa)))
+            pfx.SaveToFile(fichero)
+        End Using
+        ' TicketBAI activado como en Salir_OfreceLosEnviosPendientesYCierraLaVentanaPrincipal.
+        Sql("insert into paramvariables (nombrevariable, valorsino) values ('ACTIVADO_TICKETBAI', '')")
+        Sql("insert into certificados_facturacion (sistema, fichero, clave) values ('TicketBai', '" & fichero & "', 'clave')")
+        Using p = Principal()
+            TrasCargar(p)
+            p.TieneActivadoTicketbai()
+            Assert.Contains("FacturacionElectronicaPV.frmAvisoCertificado", Tipos(Atendiendo(Sub() Mostrar(p))))
+        End Using
+        IO.File.Delete(fichero)
     End Sub
 
     ' --- Ayudas ---

@@ -1,5 +1,6 @@
-' Stand-in for the suite's FacturacionElectronicaPV library (TicketBAI / VeriFactu e-invoicing): no e-invoicing service is configured here, so licences are refused and every e-invoicing datum is empty.
+' Stand-in for the suite's FacturacionElectronicaPV library (TicketBAI / VeriFactu e-invoicing): its data comes from the database (issuer in emisor_facturacion, certificate files and passwords in certificados_facturacion, e-invoices in facturas_electronicas, fecha_envio empty until sent) and certificates are opened to read their expiry; licences are refused.
 Imports System.Data.OleDb
+Imports System.Security.Cryptography.X509Certificates
 
 Namespace FacturacionElectronicaPV
     Public Class ConexionNet
@@ -11,14 +12,7 @@ Namespace FacturacionElectronicaPV
     End Class
 
     Public Class RedimensionarNet
-        Public ReadOnly Property Conexion As OleDbConnection
-        Public ReadOnly Property Disco As String
-        Public ReadOnly Property Procesador As String
-
         Public Sub New(conexion As OleDbConnection, disco As String, procesador As String)
-            Me.Conexion = conexion
-            Me.Disco = disco
-            Me.Procesador = procesador
         End Sub
     End Class
 
@@ -45,30 +39,65 @@ Namespace FacturacionElectronicaPV
             Return False
         End Function
 
+        ''' <summary>The issuer's province; "" when none is stored.</summary>
         Public Shared Function ObtenerProvinciaEmisor(conexion As ConexionNet) As String
-            Return ""
+            Return Texto(Datos(conexion).Valor("SELECT provincia FROM emisor_facturacion"))
         End Function
 
+        ''' <summary>The e-invoices that have no send date yet.</summary>
         Public Shared Function NumeroEnviosPendientes(conexion As ConexionNet) As Integer
-            Return 0
+            Dim numero As Object = Datos(conexion).Valor("SELECT COUNT(*) FROM facturas_electronicas WHERE fecha_envio IS NULL")
+            If numero Is Nothing OrElse IsDBNull(numero) Then Return 0
+            Return CInt(numero)
         End Function
 
         Public Shared Sub CargarDatosTicketBai(conexion As ConexionNet)
-            NombrecertificadoTicketbai = ""
-            claveCertificadoTicketbai = ""
+            Dim certificado As String() = LeerCertificado(conexion, "TicketBai")
+            NombrecertificadoTicketbai = certificado(0)
+            claveCertificadoTicketbai = certificado(1)
         End Sub
 
         Public Shared Sub CargarDatosVeriFactu(conexion As ConexionNet)
-            NombrecertificadoVeriFactu = ""
-            claveCertificadoVeriFactu = ""
+            Dim certificado As String() = LeerCertificado(conexion, "VeriFactu")
+            NombrecertificadoVeriFactu = certificado(0)
+            claveCertificadoVeriFactu = certificado(1)
         End Sub
 
+        ''' <summary>
+        ''' True when the certificate file, opened with its password, expires within 15 days (or has
+        ''' expired); a file that cannot be opened gives False and is written to the trace.
+        ''' </summary>
         Public Shared Function CetificadoVaACaducarEn15Dias(nombreCertificado As String, claveCertificado As String) As Boolean
-            Return False
+            Try
+                Dim certificado As New X509Certificate2(nombreCertificado, claveCertificado)
+                Return certificado.NotAfter <= Date.Now.AddDays(15)
+            Catch ex As Exception
+                Trace.WriteLine("CetificadoVaACaducarEn15Dias: " & ex.Message)
+                Return False
+            End Try
         End Function
 
+        ''' <summary>True while no country is stored for the issuer.</summary>
         Public Shared Function MostrarAvisoPais(conexion As ConexionNet) As Boolean
-            Return False
+            Return Texto(Datos(conexion).Valor("SELECT pais FROM emisor_facturacion")) = ""
+        End Function
+
+        Private Shared Function Datos(conexion As ConexionNet) As Utilidades.ConexionBD
+            Return New Utilidades.ConexionBD(conexion.Conexion)
+        End Function
+
+        ' File and password of the system's certificate; both "" when there is none.
+        Private Shared Function LeerCertificado(conexion As ConexionNet, sistema As String) As String()
+            Dim resultado As String() = {"", ""}
+            Dim lector As DataTableReader = Datos(conexion).Consulta("SELECT fichero, clave FROM certificados_facturacion WHERE sistema = ?", sistema)
+            If lector.Read() Then resultado = {Texto(lector("fichero")), Texto(lector("clave"))}
+            lector.Close()
+            Return resultado
+        End Function
+
+        Private Shared Function Texto(valor As Object) As String
+            If valor Is Nothing OrElse IsDBNull(valor) Then Return ""
+            Return CStr(valor)
         End Function
     End Class
 End Namespace
