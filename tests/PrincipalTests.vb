@@ -22,9 +22,25 @@ Public Class PrincipalTests
     Public Sub Menu_LasEntradasConPuertaSoloAvisanYLasDemasAbrenSuModulo()
         Preparar()
         Using p = Principal()
+            Dim conPuerta = {"btMantenimiento", "btBonos", "btClientesDeuda", "btComisiones", "btSMS", "btListados", "cmdGraficos", "cmdClinicas",
+                             "bt_controlhorario", "cmdAsistencia", "cmdWhatsApp", "Button3", "cmdEmails", "cmdFacturaE"}
+            ' Cada botón que se pulsa está a la vista, con su rótulo, dentro de la ventana y sin pisar a otro.
+            Dim ocupado As New List(Of Rectangle)
+            For Each nombre In conPuerta.Concat({"cmdAyuda", "cmdConfiguracion", "btAcercaDe", "fr_Zoom4"})
+                Dim boton = CType(Campo(p, "_" & nombre), Button)
+                Assert.NotEqual("", boton.Text)
+                Dim zona = boton.Bounds
+                Dim c As Control = boton
+                While c IsNot p
+                    Assert.True(Marcado(c) AndAlso c.Parent.ClientRectangle.Contains(c.Bounds), nombre & " en " & c.Name)
+                    If c IsNot boton Then zona.Offset(c.Location)
+                    c = c.Parent
+                End While
+                Assert.False(ocupado.Any(Function(r) r.IntersectsWith(zona)), nombre)
+                ocupado.Add(zona)
+            Next
             ' btListados tiene su propia puerta (estado de licencia e idioma), que con los valores ocultos también se cierra.
-            For Each boton In {"btMantenimiento", "btBonos", "btClientesDeuda", "btComisiones", "btSMS", "btListados", "cmdGraficos", "cmdClinicas",
-                               "bt_controlhorario", "cmdAsistencia", "cmdWhatsApp", "Button3", "cmdEmails", "cmdFacturaE"}
+            For Each boton In conPuerta
                 Assert.Equal({"Avisos.frmModCaducado"}, Abre(p, "_" & boton))
             Next
             Assert.Equal({"ConfRegional.frm_Principal"}, Abre(p, "_Bandera"))
@@ -280,6 +296,10 @@ Public Class PrincipalTests
         Preparar()
         Using p = Principal()
             Dim espera = CType(Campo(p, "_frEspera"), Panel)
+            ' El panel de espera aparece con el modo ecotáctil, en el tic de su temporizador.
+            Assert.False(Marcado(espera))
+            Sql("insert into datos (nombre, valor) values ('Modo_Ecotactil', 'True')")
+            Tic(CType(Campo(p, "_tmrEspera"), Timer))
             Assert.True(Marcado(espera))
             Dim vistos = ConDialogos(Sub() Clic(Campo(p, "_cmdRegistrar")), DialogResult.OK)
             Assert.Equal(2, vistos.Count)
