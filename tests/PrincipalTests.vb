@@ -440,10 +440,6 @@ Public Class PrincipalTests
         Return ConDialogos(accion, DialogResult.Cancel, tipo, usuario, nombreCompleto:=True)
     End Function
 
-    Private Function Tipos(ByVal vistos As List(Of String)) As String()
-        Return vistos.Select(Function(v) v.Substring(0, v.IndexOf(":"c))).ToArray()
-    End Function
-
     Private Sub Lanzar(ByVal ventana As Form, ByVal metodo As String)
         GetType(Form).GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ventana, {EventArgs.Empty})
     End Sub

@@ -109,10 +109,15 @@ Friend Module Prueba
     ''' </summary>
     Friend Function Abre(ByVal ventana As Form, ByVal boton As String, Optional ByVal respuesta As DialogResult = DialogResult.Cancel) As String()
         Dim antes As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim modales = ConDialogos(Sub() Clic(Campo(ventana, boton)), respuesta, nombreCompleto:=True).Select(Function(v) v.Substring(0, v.IndexOf(":"c)))
+        Dim modales = Tipos(ConDialogos(Sub() Clic(Campo(ventana, boton)), respuesta, nombreCompleto:=True))
         Dim nuevas = Application.OpenForms.Cast(Of Form)().Where(Function(f) Not antes.Contains(f)).ToList()
         nuevas.ForEach(Sub(f) f.Close())
         Return modales.Concat(nuevas.Select(Function(f) f.GetType().FullName)).ToArray()
+    End Function
+
+    ''' <summary>Los tipos de las ventanas que anotó ConDialogos (lo anotado antes de ": ").</summary>
+    Friend Function Tipos(ByVal vistos As List(Of String)) As String()
+        Return vistos.Select(Function(v) v.Substring(0, v.IndexOf(":"c))).ToArray()
     End Function
 
     ''' <summary>
