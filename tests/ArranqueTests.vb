@@ -6,6 +6,8 @@ Public Class ArranqueTests
     <Fact>
     Public Sub ArranqueClinica_AbreLaBaseYElSplashRegistraLaPrimeraEjecucion()
         Preparar()
+        ' Esta es la única instancia del programa: el arranque sigue.
+        Assert.False(DatabaseHelper.IsAlreadyRunning())
         ' El indicador de éxito de CanOpenConnection es un valor oculto: el arranque real muestra frmAccesEngine.
         Assert.False(DatabaseHelper.CanOpenConnection())
         ' Las tareas de inicio se detienen en CheckUpdateRequired: Replace recibe un inicio 0 oculto.
@@ -122,6 +124,13 @@ Public Class ArranqueTests
     <Fact>
     Public Sub MarcaDeInstalacion_SoloConLaEtiquetaDeEstaVersion()
         Preparar()
+        For Each viejo As String In Directory.GetFiles(Application.StartupPath, "*.txt*")
+            File.Delete(viejo)
+        Next
+        ' Sin fila de instalación, la marca se escribe junto al aviso que ya existe.
+        File.WriteAllText(Path.Combine(Application.StartupPath, "aviso_txt_.txt"), "")
+        DatabaseHelper.LoadSettings()
+        DatabaseHelper.BackupDatabase()
         Sql("insert into actualizacion_logs values (1, null, 'SIS_Instalacion', 'otra')")
         DatabaseHelper.LoadSettings()
         Assert.True(DatabaseHelper.BackupEnabled)
@@ -129,6 +138,10 @@ Public Class ArranqueTests
         Sql("insert into actualizacion_logs values (2, null, 'DB_Instalacion', '" & DatabaseHelper.NumeroInstalacion & "')")
         DatabaseHelper.LoadSettings()
         Assert.Equal(DatabaseHelper.NumeroInstalacion, DatabaseHelper.BackupTag)
+        ' Con la etiqueta de esta versión y un solo .txt en la carpeta, también.
+        DatabaseHelper.BackupDatabase()
+        Dim marcas = Directory.GetFiles(Application.StartupPath, "aviso_txt_*").Select(Function(f) Path.GetFileName(f)).Where(Function(f) f <> "aviso_txt_.txt")
+        Assert.Equal(2, marcas.Count(Function(f) Text.RegularExpressions.Regex.IsMatch(f, "^aviso_txt_(|" & DatabaseHelper.NumeroInstalacion & ")\.txt\d{6}\.txt\d{6}\z")))
     End Sub
 
 End Class

@@ -58,6 +58,7 @@ Partial Module DatabaseHelper
 
                     ' ConnectionString already holds the new value here, so a later call with the
                     ' same path sees no change and does not try to open it again.
+                    dtrRS.Close()
                     Exit Sub
                 End Try
             End If
@@ -162,6 +163,7 @@ Partial Module DatabaseHelper
                     GetBoolSetting = Boolean.Parse(dr("VALOR"))
 
                 End If
+                dr.Close()
 
         End Select
 
@@ -177,8 +179,10 @@ Partial Module DatabaseHelper
         ' Returns True only if a row with id 1 exists; the selected value is ignored.
         dtrRS = Database.ConsultaBD_DataTableReader("select false from [version] where id=1")
         If dtrRS.Read() Then
+            dtrRS.Close()
             Return True
         Else
+            dtrRS.Close()
             Return False
         End If
 
@@ -271,6 +275,7 @@ Partial Module DatabaseHelper
 
             End If
         End If
+        dtrRS.Close()
     End Sub
 
 #End Region
@@ -327,11 +332,11 @@ Partial Module DatabaseHelper
 
                     ' The name is the notice file name, then the date as yymmdd, ".txt", and the
                     ' time as hhmmss.
-                    archivo = AppDirectory & "aviso_txt_" & LCase(BackupTag) & ".txt"
+                    archivo = AppDirectory & "\aviso_txt_" & LCase(BackupTag) & ".txt"
 
                     archivo = archivo & anio & mes & dia & ".txt"
 
-                    archivo = archivo & intHora & intMin & intSeg & vbNewLine
+                    archivo = archivo & intHora & intMin & intSeg
 
                     If TryCreateFile(archivo) = True Then
                     End If
@@ -342,11 +347,11 @@ Partial Module DatabaseHelper
             ' Without the flag, a marker is written only when exactly one file with the notice
             ' name already exists.
             If My.Computer.FileSystem.GetFiles(AppDirectory, FileIO.SearchOption.SearchTopLevelOnly, "aviso_txt_" & LCase(BackupTag) & ".txt").Count = 1 Then
-                archivo = AppDirectory & "aviso_txt_" & LCase(BackupTag) & ".txt"
+                archivo = AppDirectory & "\aviso_txt_" & LCase(BackupTag) & ".txt"
 
                 archivo = archivo & anio & mes & dia & ".txt"
 
-                archivo = archivo & intHora & intMin & intSeg & vbNewLine
+                archivo = archivo & intHora & intMin & intSeg
 
                 If TryCreateFile(archivo) = True Then
                 End If

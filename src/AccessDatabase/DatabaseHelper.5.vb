@@ -38,6 +38,7 @@ Namespace AccessDatabase
                             If (InitialData.conexion.ToString.ToLower <> newConnectionText.ToLower) Then
                                 Dim num2 As Integer = conexionbd.GrabacionBD(StringTable.ReadPrefixedString(168036) & fileName & StringTable.ReadPrefixedString(29312))
                             End If
+                            connection.Close()
                             changed = True
                         Else
                             MsgBox(StringTable.ReadPrefixedString(168170), MsgBoxStyle.Exclamation, StringTable.ReadPrefixedString(6688))
@@ -61,9 +62,9 @@ Namespace AccessDatabase
         '@Valor devuelto: booleano "false" o "true"
         Friend Function IsAlreadyRunning() As Boolean
             ' UBound is the element count minus one, so it exceeds 0 only when at least two
-            ' processes share this process name. With two it is 1 and the function returns False;
-            ' with one it is 0 and the function returns True.
-            If ((UBound(System.Diagnostics.Process.GetProcessesByName(System.Diagnostics.Process.GetCurrentProcess.ProcessName)) > 0) = False) Then
+            ' processes share this process name. With two it is 1 and the function returns True;
+            ' with one it is 0 and the function returns False.
+            If (UBound(System.Diagnostics.Process.GetProcessesByName(System.Diagnostics.Process.GetCurrentProcess.ProcessName)) > 0) Then
                 Return True
             Else
                 Return False

@@ -13,7 +13,7 @@ Partial Module DatabaseHelper
     Public Sub Main(ByVal args As String())
         If args.Length > 0 Then TPV_Manterimiento = args(0)
 
-        If IsAlreadyRunning() = False Then End
+        If IsAlreadyRunning() = True Then End
         DeleteTempFile()
         LeerIdentificadores()
 

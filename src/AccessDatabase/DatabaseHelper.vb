@@ -75,6 +75,7 @@ Partial Module DatabaseHelper
             ' matching row, the result stays 0.
             valor = IIf(IsDBNull(lDtR.Item("mov_bd2Numero")), StringTable.ReadPrefixedString(9105), lDtR.Item("mov_bd2Numero"))
         End If
+        lDtR.Close()
 
         Return valor
 
@@ -89,6 +90,7 @@ Partial Module DatabaseHelper
         If lDtR.Read Then
             valor = IIf(IsDBNull(lDtR.Item("mov_bd2Numero")), StringTable.ReadPrefixedString(9105), lDtR.Item("mov_bd2Numero"))
         End If
+        lDtR.Close()
 
         Return valor
 
