@@ -134,11 +134,12 @@ Partial Public Class frm_Principal
             Select Case _activePanel.Name
                 Case "cmdTipoRegistro"
                     ' Each tick moves the active panel 5 pixels left and up; on reaching the top
-                    ' it is pinned at 0 and the panel it replaces is placed just below it.
+                    ' it is pinned at 0, the move timer stops and the panel it replaces is placed
+                    ' just below it.
                     _activePanel.Left -= 5
                     cmdTipoRegistro.Top -= 5
                     If cmdTipoRegistro.Top <= 0 Then
-                        tmrMovInfo.Enabled = True
+                        tmrMovInfo.Enabled = False
                         cmdTipoRegistro.Top = 0
                         _activePanel = cmdTipoRegistro
                         cmd_Ayuda.Top = cmdTipoRegistro.Height
@@ -147,7 +148,7 @@ Partial Public Class frm_Principal
                     _activePanel.Left -= 5
                     cmd_Terminal.Top -= 5
                     If cmd_Terminal.Top <= 0 Then
-                        tmrMovInfo.Enabled = True
+                        tmrMovInfo.Enabled = False
                         cmd_Terminal.Top = 0
                         _activePanel = cmd_Terminal
                         cmdTipoRegistro.Top = cmd_Terminal.Height
@@ -156,7 +157,7 @@ Partial Public Class frm_Principal
                     _activePanel.Left -= 5
                     cmd_usuario.Top -= 5
                     If cmd_usuario.Top <= 0 Then
-                        tmrMovInfo.Enabled = True
+                        tmrMovInfo.Enabled = False
                         cmd_usuario.Top = 0
                         _activePanel = cmd_usuario
                         cmd_Terminal.Top = cmd_usuario.Height
@@ -165,7 +166,7 @@ Partial Public Class frm_Principal
                     _activePanel.Left -= 5
                     cmd_Hora.Top -= 5
                     If cmd_Hora.Top <= 0 Then
-                        tmrMovInfo.Enabled = True
+                        tmrMovInfo.Enabled = False
                         cmd_Hora.Top = 0
                         _activePanel = cmd_Hora
                         cmd_usuario.Top = cmd_Hora.Height
@@ -174,7 +175,7 @@ Partial Public Class frm_Principal
                     _activePanel.Left -= 5
                     cmd_Ayuda.Top -= 5
                     If cmd_Ayuda.Top <= 0 Then
-                        tmrMovInfo.Enabled = True
+                        tmrMovInfo.Enabled = False
                         cmd_Ayuda.Top = 0
                         _activePanel = cmd_Ayuda
                         cmd_Hora.Top = cmd_Ayuda.Height
