@@ -21,9 +21,12 @@ Public Class ArranqueTests
         CType(splash, Inicio.frm_Splash).cerrar()
         Assert.Equal(1L, Sql("select count(*) from actualizaciones"))
         TrasLicencia.Saltar()
+        Sql("insert into CODIGO_WEB (SECCION_BILDERBERG) values ('')")
         Using principal As Form = DatabaseHelper.CrearPrincipal()
             CType(Campo(principal, "_tmrMovMarquesina"), Timer).Enabled = False
             Assert.IsType(Of Inicio.frm_Principal)(principal)
+            ' El tipo del programa, sin rótulo propio, queda anotado tal cual.
+            Assert.Equal("Caja_TPV", Sql("select ALTA_DIRECTA from CODIGO_WEB"))
             CType(Campo(principal, "_components"), IDisposable).Dispose()
         End Using
     End Sub

@@ -210,7 +210,7 @@ Partial Public Class frm_Principal
         End If
     End Sub
     Public Sub CargarDatosTipoPrograma()
-        Dim _Tipo_Programa As String = ""
+        Dim _Tipo_Programa As String = Utilidades.Metodos_ComandoSQL.RecuperarValorIniciar("Tipo_Programa")
         Dim Tipo_Programa = UCase(_Tipo_Programa)
         ' Several types share a caption. STANDARD, VENDING, EXPOSICIONES and GASOLINERAS use the
         ' panaderia text, and HERBOLARIOS uses the drogueria text.
