@@ -129,27 +129,27 @@ Partial Public Class frm_Principal
         If lblIDAzure.Text.Contains("Id_Azure:") Then
             Dim Id_Azure As String = lblIDAzure.Text.Replace("Id_Azure:", "")
             Dim ComprobarPromocion = New CodPromociones.ComprobarPromocion(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.MachineIdPart3, Id_Azure)
-            ' The promotion is shown only on the 11th and 15th; on every other day it is removed.
+            ' The promotion is shown only on the 11th and 15th, when it is active and today is its
+            ' day; on every other day it is removed.
             If Date.Now.Date.Day = 15 Or Date.Now.Date.Day = 11 Then
                 If ComprobarPromocion.HayPromocionActiva = True Then
                     If ComprobarPromocion.EsDiaPromocion(Date.Now) Then
+                        Dim posicion = New Point
+                        posicion.X = Me.Width - 20
 
+                        ' Side border width, then title-bar height minus one border. For example, Width
+                        ' 816 and ClientSize.Width 800 give a border of 8; Height 639 and
+                        ' ClientSize.Height 600 give 39 − 8 = 31.
+                        Dim nPorcBorde As Single = (Me.Width - Me.ClientSize.Width) / 2
+                        Dim nAltoTitulo As Single = (Me.Height - Me.ClientSize.Height) - nPorcBorde
+                        ' Screen Y of the exit button: form top plus title bar plus both nested panel
+                        ' offsets.
+                        posicion.Y = CInt(Me.Top + nAltoTitulo + frHijo.Top + cmd_Salir.Top)
+                        ' A 200 px wide area reaching from the exit button down to the bottom of frHijo.
+                        Dim tamaño As New Size(200, frHijo.Height - cmd_Salir.Top)
+                        ComprobarPromocion.MostrarPromocion(posicion, tamaño)
                     End If
                 End If
-                Dim posicion = New Point
-                posicion.X = Me.Width - 20
-
-                ' Side border width, then title-bar height minus one border. For example, Width
-                ' 816 and ClientSize.Width 800 give a border of 8; Height 639 and
-                ' ClientSize.Height 600 give 39 − 8 = 31.
-                Dim nPorcBorde As Single = (Me.Width - Me.ClientSize.Width) / 2
-                Dim nAltoTitulo As Single = (Me.Height - Me.ClientSize.Height) - nPorcBorde
-                ' Screen Y of the exit button: form top plus title bar plus both nested panel
-                ' offsets.
-                posicion.Y = CInt(Me.Top + nAltoTitulo + frHijo.Top + cmd_Salir.Top)
-                ' A 200 px wide area reaching from the exit button down to the bottom of frHijo.
-                Dim tamaño As New Size(200, frHijo.Height - cmd_Salir.Top)
-                ComprobarPromocion.MostrarPromocion(posicion, tamaño)
 
             Else
                 'Ocultar Promocion

@@ -27,17 +27,16 @@ Partial Public Class frm_PrincipalTPV
             Dim CodigoPromocion As String = lblIDAzure.Text.Replace("PROMOCION", "")
             Dim PromoFiesta As New CodPromociones.ComprobarPromocion(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.MachineIdPart3, CodigoPromocion)
             ' Promotions are shown only on the 24th and the 31st. On every other day the promotion
-            ' is erased, so in months without a 31st it appears once.
+            ' is erased, so in months without a 31st it appears once at most.
             If Date.Now.Date.Day = 24 Or Date.Now.Date.Day = 31 Then
                 If PromoFiesta.HayPromocionActiva Then
                     If PromoFiesta.EsDiaPromocion(Date.Now) Then
-
+                        ' The panel is moved down by the height of SeparacionH1.
+                        Dim posAux As New Point(frPromocion_1.Left, frPromocion_1.Top + SeparacionH1.Height)
+                        Dim tamAux As New Size(frPromocion_1.Width, frPromocion_1.Height)
+                        PromoFiesta.MostrarPromocion(posAux, tamAux)
                     End If
                 End If
-                ' The panel is moved down by the height of SeparacionH1.
-                Dim posAux As New Point(frPromocion_1.Left, frPromocion_1.Top + SeparacionH1.Height)
-                Dim tamAux As New Size(frPromocion_1.Width, frPromocion_1.Height)
-                PromoFiesta.MostrarPromocion(posAux, tamAux)
             Else
                 PromoFiesta.BorrarPromocion()
             End If
