@@ -135,7 +135,7 @@ Partial Public Class frm_Principal
                 If ComprobarPromocion.HayPromocionActiva = True Then
                     If ComprobarPromocion.EsDiaPromocion(Date.Now) Then
                         Dim posicion = New Point
-                        posicion.X = Me.Width - 20
+                        posicion.X = Me.Left + Me.Width - 20
 
                         ' Side border width, then title-bar height minus one border. For example, Width
                         ' 816 and ClientSize.Width 800 give a border of 8; Height 639 and
