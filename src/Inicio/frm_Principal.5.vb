@@ -112,8 +112,8 @@ Partial Public Class frm_Principal
         dtR.Close()
     End Function
     ''' <summary>
-    ''' The modal dialogs below appear one after another in this order. Me.Close does not leave this
-    ''' handler, so the later checks still run after a dialog returns OK.
+    ''' The modal dialogs below appear one after another in this order. An update notice answered
+    ''' with OK closes the form and ends this handler; the online one shows the licence notice first.
     ''' </summary>
     Private Sub RunStartupChecks(sender As Object, e As System.EventArgs) Handles Me.Shown
         Dim MostrarAvisoActualizar = False
@@ -125,6 +125,7 @@ Partial Public Class frm_Principal
         End If
         If ShowUpdateDialog() = True Then
             ShowLicenseNotice()
+            Exit Sub
         End If
         If lblIDAzure.Text.Contains("Id_Azure:") Then
             Dim Id_Azure As String = lblIDAzure.Text.Replace("Id_Azure:", "")
@@ -180,6 +181,7 @@ Partial Public Class frm_Principal
             Dim frDialogoActualizar As New frmAvisoActualizacion(Posicion, Tamano)
             If frDialogoActualizar.ShowDialog() = DialogResult.OK Then
                 Me.Close()
+                Exit Sub
             End If
         End If
         ' The e-invoicing certificate check runs only when _avisoLimiteMostrado is set. It needs

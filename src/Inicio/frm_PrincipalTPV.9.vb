@@ -70,9 +70,10 @@ Partial Public Class frm_PrincipalTPV
             Dim MafrmAvisoAct As New frmAvisoActualizacion(posAux, tamAux)
             Dim Resultado = MafrmAvisoAct.ShowDialog()
             If Resultado = DialogResult.OK Then
-                ' Close does not leave this handler, so the certificate and VeriFactu checks below
-                ' still run.
+                ' Close does not leave this handler, so it is left here: the certificate and
+                ' VeriFactu checks below do not run.
                 Me.Close()
+                Exit Sub
             End If
         End If
 
