@@ -48,10 +48,9 @@ Partial Public Class frm_PrincipalTPV
 
         'Comprobamos si hay que preguntar si instalamos la actualizacion
         Dim Fecha_Instalacion As DateTime = _licenseHelper.obtenerF_Instalacion
-        ' Only the day of the month is compared, so this fires in every month on that day number.
-        ' Installed on the 28th of a 31-day month, plus seven lands on the 4th, so it fires on the
-        ' 4th of each month.
-        If (Fecha_Instalacion.AddDays(7).Day = Date.Now.Date.Day) Then
+        ' The whole date is compared, so this fires once, seven days after installation.
+        ' Installed on the 28th of a 31-day month, plus seven lands on the 4th of the next month.
+        If (Fecha_Instalacion.AddDays(7).Date = Date.Now.Date) Then
             If MostrarAvisoActualizacion() Then
                 MostrarUltimosCambios = True
             End If
