@@ -119,6 +119,7 @@ Partial Public Class frm_Principal
     Private Sub ShowAboutDialog(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles fr_Zoom4.Click
         Dim F As New AcercaDe.frm_Principal(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, DatabaseHelper.MachineIdPart3, _resizer, _connectionInfo)
         F.ShowDialog()
+        F.Dispose()
     End Sub
 
 

@@ -36,6 +36,8 @@ Partial Public Class frm_Principal
             frEspera.Visible = False
             tmrEspera.Enabled = False
         End If
+        frmSolicitar.Dispose()
+        VentanaRegistroBorrado.Dispose()
     End Sub
 
     Private Sub OpenLink(sender As System.Object, e As System.EventArgs) Handles cmdComprar.Click, imgQrSolver.Click, Button5.Click

@@ -187,6 +187,7 @@ Partial Public Class frm_Principal
             MsgBox("Se ha cambiado el diseño, ABRE de nuevo el programa", vbInformation, "Informacion")
             Me.Close()
         End If
+        F.Dispose()
     End Sub
 #End Region
 

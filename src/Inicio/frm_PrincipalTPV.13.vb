@@ -81,6 +81,7 @@ Partial Public Class frm_PrincipalTPV
             MsgBox("Reinicie el Seldador para que vea los cambios en el diseño del programa.", vbOKOnly + vbInformation, "Aviso")
             Me.Close()
         End If
+        frm.Dispose()
     End Sub
 
 End Class
