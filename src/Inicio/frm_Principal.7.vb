@@ -186,7 +186,6 @@ Partial Public Class frm_Principal
                     ' of the exit button's right edge.
                     Dim vLeft As Integer = frHijo.Left + cmd_Salir.Left + cmd_Salir.Width - PayloadReader.ReadInt32(18888)
                     avisoPromo_1 = New frmPromocion_1(vDto, vFecha_Comp_Fin_Promo, vIDAzure, _elapsedMilliseconds, fr_SeparacionH2.BackColor, lblTitulo.ForeColor, StringTable.ReadPrefixedString(3155), New Point(vLeft, vTop), PayloadReader.ReadInt32(18892) <> 0)
-                    AddHandler avisoPromo_1.Cierra_Promocion_1, AddressOf avisoPromo_1_Cierra_Promocion_1
                     avisoPromo_1.Show()
                 End If
             End If
