@@ -111,9 +111,9 @@ Partial Public Class frm_Principal
 
         TieneActivadoTicketbai()  ' averiguamos si el sistema tiene instalado TicketBai
         _isEnterpriseEdition = TieneActivadoVeriFactu()
-        ' TieneActivadoTicketbai must run first, because it sets _avisoLimiteMostrado, which also
-        ' turns the VeriFactu flag on here.
-        If _avisoLimiteMostrado OrElse LCase(_languageCode) = StringTable.ReadPrefixedString(30324) Then _isEnterpriseEdition = True
+        ' TieneActivadoTicketbai must run first, because it sets _avisoLimiteMostrado, which the
+        ' TicketBai branch below reads.
+        If LCase(_languageCode) = StringTable.ReadPrefixedString(30324) Then _isEnterpriseEdition = True
         If _isEnterpriseEdition Then
             ' tiene Facturación Verifactu
             cmdFacturaE.Visible = True
