@@ -82,6 +82,7 @@ Partial Public Class frm_Principal
         ' audit entry is written.
         If DatabaseHelper.GetBoolSetting(_utilities.ObtenerTipoLic) Then
             PedirPassword()
+            If IsDisposed Then Exit Sub
         Else
             DatabaseHelper.WriteAuditEntry(_database, DatabaseHelper.TimeoutSeconds, True)
 

@@ -37,6 +37,7 @@ Partial Public Class frm_PrincipalTPV
         ' Otherwise a fixed user name is shown and the login is recorded as having no password.
         If DatabaseHelper.GetBoolSetting(_licenseHelper.ObtenerTipoLic()) Then
             PedirPassword()
+            If IsDisposed Then Exit Sub
         Else
             lblNomUsuario.Text = StringTable.ReadPrefixedString(19071)
             DatabaseHelper.WriteAuditEntry(_dbConnection, DatabaseHelper.TimeoutSeconds, CBool(PayloadReader.ReadInt32(26484))) 'Grabacion de BD de login sin contraseña
