@@ -316,9 +316,9 @@ Partial Public Class frm_PrincipalTPV
                 coneccion1 = AbrirConeccionABBDD(_ConexionFAC)
                 If coneccion1 = True Then
                     Dim listaEnvios As Integer = FacturacionElectronicaPV.FuncionesComunes.NumeroEnviosPendientes(_ConexionFAC)
-                    ' The pending-shipments dialog opens only when the count is greater than one.
+                    ' The pending-shipments dialog opens when there is at least one.
                     ' It is modal, so closing the form waits until it is dismissed.
-                    If listaEnvios > 1 Then
+                    If listaEnvios > 0 Then
                         Dim loca As New Drawing.Point(20, 200)
                         Dim tamA As New Size(500, 350)
                         Dim frmR As New FacturacionElectronicaPV.frmEnviosPendientes(_dbConnection._conexion, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, "Envios Pendientes de enviar a FACE-SS", loca, tamA)
