@@ -27,17 +27,16 @@ Partial Public Class frm_PrincipalTPV
             Dim CodigoPromocion As String = lblIDAzure.Text.Replace("PROMOCION", "")
             Dim PromoFiesta As New CodPromociones.ComprobarPromocion(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.MachineIdPart3, CodigoPromocion)
             ' Promotions are shown only on the 24th and the 31st. On every other day the promotion
-            ' is erased, so in months without a 31st it appears once.
+            ' is erased, so in months without a 31st it appears once at most.
             If Date.Now.Date.Day = 24 Or Date.Now.Date.Day = 31 Then
                 If PromoFiesta.HayPromocionActiva Then
                     If PromoFiesta.EsDiaPromocion(Date.Now) Then
-
+                        ' The panel is moved down by the height of SeparacionH1.
+                        Dim posAux As New Point(frPromocion_1.Left, frPromocion_1.Top + SeparacionH1.Height)
+                        Dim tamAux As New Size(frPromocion_1.Width, frPromocion_1.Height)
+                        PromoFiesta.MostrarPromocion(posAux, tamAux)
                     End If
                 End If
-                ' The panel is moved down by the height of SeparacionH1.
-                Dim posAux As New Point(frPromocion_1.Left, frPromocion_1.Top + SeparacionH1.Height)
-                Dim tamAux As New Size(frPromocion_1.Width, frPromocion_1.Height)
-                PromoFiesta.MostrarPromocion(posAux, tamAux)
             Else
                 PromoFiesta.BorrarPromocion()
             End If
@@ -49,10 +48,9 @@ Partial Public Class frm_PrincipalTPV
 
         'Comprobamos si hay que preguntar si instalamos la actualizacion
         Dim Fecha_Instalacion As DateTime = _licenseHelper.obtenerF_Instalacion
-        ' Only the day of the month is compared, so this fires in every month on that day number.
-        ' Installed on the 28th of a 31-day month, plus seven lands on the 4th, so it fires on the
-        ' 4th of each month.
-        If (Fecha_Instalacion.AddDays(7).Day = Date.Now.Date.Day) Then
+        ' The whole date is compared, so this fires once, seven days after installation.
+        ' Installed on the 28th of a 31-day month, plus seven lands on the 4th of the next month.
+        If (Fecha_Instalacion.AddDays(7).Date = Date.Now.Date) Then
             If MostrarAvisoActualizacion() Then
                 MostrarUltimosCambios = True
             End If
@@ -71,9 +69,10 @@ Partial Public Class frm_PrincipalTPV
             Dim MafrmAvisoAct As New frmAvisoActualizacion(posAux, tamAux)
             Dim Resultado = MafrmAvisoAct.ShowDialog()
             If Resultado = DialogResult.OK Then
-                ' Close does not leave this handler, so the certificate and VeriFactu checks below
-                ' still run.
+                ' Close does not leave this handler, so it is left here: the certificate and
+                ' VeriFactu checks below do not run.
                 Me.Close()
+                Exit Sub
             End If
         End If
 
