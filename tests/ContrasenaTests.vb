@@ -18,6 +18,14 @@ Public Class ContrasenaTests
         Assert.Empty(ConDialogos(Sub() Clic(Campo(f, "_cmd_Aceptar"))))
         Assert.Equal(DialogResult.Yes, f.DialogResult)
         Assert.True(f.IsDisposed)
+
+        ' La etiqueta oculta pasa a la contraseña de dirección guardada en datos.
+        f = Abrir()
+        Sql("insert into datos (nombre, valor) values ('ContrasenaDirector', 'maestra')")
+        Clic(Campo(f, "_Label1"))
+        CType(Campo(f, "_txtPW"), TextBox).Text = "maestra"
+        Assert.Empty(ConDialogos(Sub() Clic(Campo(f, "_cmd_Aceptar"))))
+        Assert.True(f.IsDisposed)
     End Sub
 
     <Fact>

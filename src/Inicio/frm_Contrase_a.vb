@@ -241,7 +241,8 @@ Public Class frm_Contraseña
         'Aceptar
 
         If accesoMaestro Then
-            If txtPW.Text = "<CONTRASEÑA_MAESTRA>" Then
+            ' La contraseña de dirección es la guardada en datos.
+            If txtPW.Text = AccessDatabase.DatabaseHelper.LeerDato("ContrasenaDirector") Then
                 ConBD.Update_BD_Local("", "" & 0 & "", "", True, "" & ficheroINI & meEmpresa & "", False, "", "", "", 0)
                 Me.DialogResult = DialogResult.Yes
                 Me.Close()
