@@ -10,11 +10,14 @@ Public Class ArranqueTests
         Assert.False(DatabaseHelper.CanOpenConnection())
         ' Las tareas de inicio se detienen en CheckUpdateRequired: Replace recibe un inicio 0 oculto.
         Assert.Throws(Of ArgumentException)(Sub() DatabaseHelper.TareasInicio())
+        ' Un usuario sin operador cuenta como el operador 0.
+        Sql("update usuarios set operador_id = null")
         Dim splash As Form = DatabaseHelper.CrearSplash()
         Assert.IsType(Of Inicio.frm_Splash)(splash)
         splash.Show()
         Dim clave As String = DatabaseHelper.BackupDirectory & DatabaseHelper.BackupFileName
         Assert.Equal(1L, Sql("select count(*) from actualizaciones where disco_num = '" & clave & "'"))
+        Assert.Equal("1", Sql("select mac_id from actualizaciones"))
         CType(splash, Inicio.frm_Splash).cerrar()
         splash = DatabaseHelper.CrearSplash()
         splash.Show()

@@ -194,10 +194,10 @@ Public Class frm_Splash
 
 
     Private Function Crear_mac_id() As String
-        Dim split_id As String = "Último Día Restantes"
+        Dim split_id As String = "0"
         Dim dr As DataTableReader = cxBD.ConsultaBD_DataTableReader("select operador_id from usuarios")
         If dr.Read Then
-            split_id = dr.Item("operador_id")
+            split_id = IIf(IsDBNull(dr.Item("operador_id")), "0", dr.Item("operador_id"))
         End If
         dr.Dispose()
         ' operador_id is converted to a number and incremented, e.g. 41 becomes "42".
