@@ -88,8 +88,8 @@ Public Class frm_Splash
     End Sub
 
     Private Sub frm_Splash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Rnd() is in [0,1), so Mod 4 leaves it unchanged and CInt rounds it to 0 or 1.
-        contorno_marquesina = CInt(Rnd() Mod 4)
+        ' Rnd() is in [0,1), so CInt rounds it to 0 or 1: the marquee moves up (0) or down (2).
+        contorno_marquesina = CInt(Rnd()) * 2
         If sólo_abre = False Then
             cxBD = New Utilidades.ConexionBD(oConn)
             Comprobar_Actualizaciones_Realizadas()
