@@ -66,6 +66,20 @@ Public Class ArranqueTests
     End Sub
 
     <Fact>
+    Public Sub SplashSoloAbrir_SinConexionSeMuestraYMueveLaMarquesina()
+        Using pellarix As New Inicio.frm_SplashPELLARIX(True)
+            Assert.Empty(ConDialogos(Sub() pellarix.Show()))
+        End Using
+        Using splash As New Inicio.frm_Splash(True)
+            splash.Show()
+            Dim imagen As PictureBox = Campo(splash, "_picSplash1")
+            Dim antes As Integer = imagen.Top
+            Tic(Campo(splash, "_tmrMovImagenes"))
+            Assert.Equal(1, Math.Abs(imagen.Top - antes))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SinBaseDeDatosInicial_NoSePuedeAbrirYElAvisoDelMotorParpadea()
         Preparar()
         DatabaseHelper.Connection.Close()

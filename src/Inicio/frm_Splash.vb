@@ -136,6 +136,7 @@ Public Class frm_Splash
 
 
             frImagenesMarquesina.Visible = True
+            Parametrizacion()
         End If
 
         Me.Cursor = Cursors.AppStarting

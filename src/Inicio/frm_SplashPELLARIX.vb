@@ -47,8 +47,8 @@ Public Class frm_SplashPELLARIX
     End Sub
 
     ''' <summary>
-    ''' Only this constructor sets fAbreAAA; the other leaves it False, so Load skips its connection
-    ''' and colour steps.
+    ''' Only this constructor sets fAbreAAA; it sets no connection, so Load runs its connection and
+    ''' colour steps only for the other.
     ''' </summary>
     Public Sub New(ByVal _soloAbre As Boolean)
 
@@ -64,7 +64,7 @@ Public Class frm_SplashPELLARIX
     Private Sub frm_SplashPELLARIX_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
-        If fAbreAAA = True Then
+        If fAbreAAA = False Then
             miConexBD = New Utilidades.ConexionBD(conDialogo)
             leerIdioma()
             ModificarCogfiguracion()
