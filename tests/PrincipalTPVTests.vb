@@ -184,7 +184,15 @@ Public Class PrincipalTPVTests
     <Fact>
     Public Sub ConectarEnRed_AceptarAvisaDelReinicioYCierra()
         Dim ventana As Inicio.frm_PrincipalTPV = Principal()
-        Assert.StartsWith("frmConexionBDTPV:", Assert.Single(ConDialogos(Sub() Clic(Campo(ventana, "_cmdConectarRed")))))
+        ' En el centro del botón Volver está el propio botón (la ayuda no lo tapa).
+        Dim encima As Control = Nothing
+        Assert.StartsWith("frmConexionBDTPV:", Assert.Single(ConDialogos(Sub() Clic(Campo(ventana, "_cmdConectarRed")), tipo:=GetType(Inicio.frmConexionBDTPV),
+            usuario:=Sub(f)
+                         Dim volver As Button = Campo(f, "_cmd_Salir")
+                         encima = volver.Parent.GetChildAtPoint(New Point(volver.Left + volver.Width \ 2, volver.Top + volver.Height \ 2))
+                         f.DialogResult = DialogResult.Cancel
+                     End Sub)))
+        Assert.Equal("cmd_Salir", encima.Name)
         Assert.False(ventana.IsDisposed)
         Dim vistos As List(Of String) = ConDialogos(Sub() Clic(Campo(ventana, "_cmdConectarRed")), DialogResult.OK)
         Assert.Equal(2, vistos.Count)

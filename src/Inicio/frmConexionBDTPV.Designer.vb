@@ -143,9 +143,9 @@ Partial Class frmConexionBDTPV
         'SeparacionH2
         '
         Me.SeparacionH2.BackColor = System.Drawing.Color.Black
-        Me.SeparacionH2.Controls.Add(Me.BotonAyuda_red)
         Me.SeparacionH2.Controls.Add(Me.GroupBox1)
         Me.SeparacionH2.Controls.Add(Me.cmd_Salir)
+        Me.SeparacionH2.Controls.Add(Me.BotonAyuda_red)
         Me.SeparacionH2.Location = New System.Drawing.Point(216, 370)
         Me.SeparacionH2.Name = "SeparacionH2"
         Me.SeparacionH2.Size = New System.Drawing.Size(700, 110)
