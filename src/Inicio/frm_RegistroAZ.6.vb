@@ -20,6 +20,7 @@ Partial Public Class frm_RegistroAZ
 
     Private Sub RefreshTimeNotice()
         Dim SumarHora As Integer = LeerSegunCuentas(98)
+        Dim Franja As Integer = SumarHora
         Dim Sql As String = ""
         Sql = "select * from Usuarios_Cuentas where IdUsuario = ? and IdCuenta = ?;"
         Dim d1 As New System.Data.OleDb.OleDbCommand(Sql, _dbConnection)
@@ -81,12 +82,11 @@ Partial Public Class frm_RegistroAZ
 
         d1 = New System.Data.OleDb.OleDbCommand(Sql, _dbConnection)
         d1.Parameters.AddWithValue("@Kz", _disk)
-        ' The mapped offset is written back to Franja_Horaria, so the next call maps that value
-        ' again. For example, 4 is saved as 2 and later read as 1.
-        d1.Parameters.AddWithValue("@Franja_Horaria", SumarHora)
+        ' The general account's own code, not the mapped offset, is written back, so it stays.
+        d1.Parameters.AddWithValue("@Franja_Horaria", Franja)
         d1.Parameters.AddWithValue("@Vt", Date.Now.Ticks().ToString())
         d1.Parameters.AddWithValue("@IdUsuario", _loginDomain)
-        d1.Parameters.AddWithValue("@IdCuenta", _machineId)
+        d1.Parameters.AddWithValue("@IdCuenta", 0)
         d1.ExecuteNonQuery()
         ' With an offset of 2 at 10:00, the notice shows 12:00.
         lblAvisoHora.Text = "AVISO " & Date.Now.AddHours(SumarHora).ToShortDateString & "  " & Date.Now.AddHours(SumarHora).ToShortTimeString
