@@ -45,7 +45,7 @@ Partial Public Class frmSolicitar
 
         ' A VB bound of 5 gives six slots, 0 to 5, which String.Concat joins in order.
         Dim sqlC(5) As String
-        sqlC(0) = "INSERT INTO LLamadasSAT_Contestadas(NOMBRE, [FECHA], [HORA], [RESPONSABLE], [DNI])VALUES ('"
+        sqlC(0) = "INSERT INTO LLamadasSAT_Contestadas([FECHA], [DNI])VALUES ('"
         ' ToShortDateString uses the current culture's date format.
         sqlC(1) = Date.Now.ToShortDateString
         sqlC(2) = "', '"
