@@ -12,7 +12,7 @@ Public Class frm_AvisoConexion
         ' Both password markers are removed in turn, so the label shows the connection path
         ' without the password text.
         Dim quitarPass = Replace(cadenaConexion, cadena_Pass, "")
-        Dim quitarpass2 = quitarPass.Replace(Cadena_Password, "")
+        Dim quitarpass2 = Replace(quitarPass, Cadena_Password, "")
         lblRuta.Text = quitarpass2
 
     End Sub

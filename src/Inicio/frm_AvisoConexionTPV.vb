@@ -12,7 +12,7 @@ Public Class frm_AvisoConexionTPV
         ' The provider prefix is removed ignoring case, but the suffix below must match exactly,
         ' or it stays in the shown path.
         Dim conex As String = Replace(cadenaConexion, "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=", "", , , CompareMethod.Text)
-        conex = conex.Replace("; Jet OLEDB:Engine Type=5;Persist Security Info=False", "")
+        conex = Replace(conex, "; Jet OLEDB:Engine Type=5;Persist Security Info=False", "")
         lblRuta.Text = conex
     End Sub
 
