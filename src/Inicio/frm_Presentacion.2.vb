@@ -222,7 +222,7 @@ Partial Public Class frm_Presentacion
         _marqueeImageA.Left += 1
         _marqueeImageB.Left += 1
 
-        If _marqueeImageA.Left < Me.frImagenesMarquesina.Width Then
+        If _marqueeImageA.Left >= Me.frImagenesMarquesina.Width Then
             Dim temp As PictureBox = _marqueeImageA
             _marqueeImageA = _marqueeImageB
             _marqueeImageB = temp

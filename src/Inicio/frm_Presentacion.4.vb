@@ -125,7 +125,7 @@ Partial Public Class frm_Presentacion
         If _selectedSite Is Nothing Then
 
         Else
-            Row(CAMPOS_BD(DB_PRESENTACION_ID_EMPRESA)) = _selectedSite.Impuesto
+            Row(CAMPOS_BD(DB_PRESENTACION_ID_EMPRESA)) = ObjGlobal.IdEmpresa
         End If
 
         Row(CAMPOS_BD(DB_PRESENTACION_PAIS)) = txt_Pais.Text
@@ -174,13 +174,10 @@ Partial Public Class frm_Presentacion
     End Sub
 
     Private Sub SyncDownloadSiteLabel(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbSitioDescarga.SelectedIndexChanged
-        ' Checking the option, if it was not already checked, runs HandleOtherSiteChecked. That
-        ' handler sets SelectedIndex to -1, which fires this handler again with empty text before
-        ' the lines below run.
+        ' A listed site unchecks the "other site" option, so the combo choice stays and clearing
+        ' the free text below leaves the label alone.
         If Trim(cbSitioDescarga.Text).Length > 3 Then
-            optOtrasDescargas.Checked = True
-            ' Clearing the text fires SyncOtherSiteLabel, which blanks the label while the option
-            ' is checked.
+            optOtrasDescargas.Checked = False
             txtOtrasDescargas.Text = ""
             txtOtrasDescargas.Visible = True
         End If
