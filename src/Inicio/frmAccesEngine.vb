@@ -14,6 +14,7 @@ Public Class frmAccesEngine
         ' Started through the shell, so the program associated with .html opens it.
         winproc.StartInfo.FileName = DatabaseHelper.AppDirectory + "\IndexJalletro.html"
         Dim ifResult = winproc.Start()
+        winproc.Dispose()
         Close()
     End Sub
 

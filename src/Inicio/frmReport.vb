@@ -18,6 +18,7 @@ Public Class frmReport
         ProBusqueda.StartInfo.FileName = Application.StartupPath & "\Mensajes.txt"
         ' A missing file makes Start throw before Close runs.
         Dim Ok = ProBusqueda.Start()
+        ProBusqueda.Dispose()
         Me.Close()
     End Sub
 

@@ -119,7 +119,7 @@ Public Class frm_Contraseña
         LblInfo_Zoom4.Visible = True
     End Sub
     Private Sub fr_Zoom4_MouseLeave(sender As Object, e As EventArgs) Handles fr_Zoom4.MouseLeave
-
+        LblInfo_Zoom4.Visible = False
     End Sub
     Private Sub Bandera_MouseMove(sender As Object, e As MouseEventArgs) Handles Bandera.MouseMove
 

@@ -108,7 +108,7 @@ Partial Public Class frm_ContraseñaTPV
                 'si tiene color guardado
                 objPanel_Empleado.ColorBoton = Color.FromArgb(255, Color.FromArgb(CInt(drs("Color_Boton"))))
             Else
-                Dim indiceColor As Integer = contadorColores Mod 13
+                Dim indiceColor As Integer = contadorColores Mod 4
                 objPanel_Empleado.ColorBoton = asignarColorBoton(indiceColor)
 
             End If
