@@ -12,11 +12,14 @@ Public Class ArranqueTests
         Assert.False(DatabaseHelper.CanOpenConnection())
         ' Las tareas de inicio se detienen en CheckUpdateRequired: Replace recibe un inicio 0 oculto.
         Assert.Throws(Of ArgumentException)(Sub() DatabaseHelper.TareasInicio())
+        ' Un usuario sin operador cuenta como el operador 0.
+        Sql("update usuarios set operador_id = null")
         Dim splash As Form = DatabaseHelper.CrearSplash()
         Assert.IsType(Of Inicio.frm_Splash)(splash)
         splash.Show()
         Dim clave As String = DatabaseHelper.BackupDirectory & DatabaseHelper.BackupFileName
         Assert.Equal(1L, Sql("select count(*) from actualizaciones where disco_num = '" & clave & "'"))
+        Assert.Equal("1", Sql("select mac_id from actualizaciones"))
         CType(splash, Inicio.frm_Splash).cerrar()
         splash = DatabaseHelper.CrearSplash()
         splash.Show()
@@ -64,6 +67,20 @@ Public Class ArranqueTests
         TrasLicencia.Saltar()
         Using principal As Form = DatabaseHelper.CrearPrincipal()
             Assert.IsType(Of Inicio.frm_PrincipalTPV)(principal)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SplashSoloAbrir_SinConexionSeMuestraYMueveLaMarquesina()
+        Using pellarix As New Inicio.frm_SplashPELLARIX(True)
+            Assert.Empty(ConDialogos(Sub() pellarix.Show()))
+        End Using
+        Using splash As New Inicio.frm_Splash(True)
+            splash.Show()
+            Dim imagen As PictureBox = Campo(splash, "_picSplash1")
+            Dim antes As Integer = imagen.Top
+            Tic(Campo(splash, "_tmrMovImagenes"))
+            Assert.Equal(1, Math.Abs(imagen.Top - antes))
         End Using
     End Sub
 

@@ -119,7 +119,7 @@ Public Class frm_Contraseña
         LblInfo_Zoom4.Visible = True
     End Sub
     Private Sub fr_Zoom4_MouseLeave(sender As Object, e As EventArgs) Handles fr_Zoom4.MouseLeave
-
+        LblInfo_Zoom4.Visible = False
     End Sub
     Private Sub Bandera_MouseMove(sender As Object, e As MouseEventArgs) Handles Bandera.MouseMove
 
@@ -241,7 +241,8 @@ Public Class frm_Contraseña
         'Aceptar
 
         If accesoMaestro Then
-            If txtPW.Text = "<CONTRASEÑA_MAESTRA>" Then
+            ' La contraseña de dirección es la guardada en datos.
+            If txtPW.Text = AccessDatabase.DatabaseHelper.LeerDato("ContrasenaDirector") Then
                 ConBD.Update_BD_Local("", "" & 0 & "", "", True, "" & ficheroINI & meEmpresa & "", False, "", "", "", 0)
                 Me.DialogResult = DialogResult.Yes
                 Me.Close()

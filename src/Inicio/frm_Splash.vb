@@ -88,8 +88,8 @@ Public Class frm_Splash
     End Sub
 
     Private Sub frm_Splash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Rnd() is in [0,1), so Mod 4 leaves it unchanged and CInt rounds it to 0 or 1.
-        contorno_marquesina = CInt(Rnd() Mod 4)
+        ' Rnd() is in [0,1), so CInt rounds it to 0 or 1: the marquee moves up (0) or down (2).
+        contorno_marquesina = CInt(Rnd()) * 2
         If sólo_abre = False Then
             cxBD = New Utilidades.ConexionBD(oConn)
             Comprobar_Actualizaciones_Realizadas()
@@ -136,6 +136,7 @@ Public Class frm_Splash
 
 
             frImagenesMarquesina.Visible = True
+            Parametrizacion()
         End If
 
         Me.Cursor = Cursors.AppStarting
@@ -194,10 +195,10 @@ Public Class frm_Splash
 
 
     Private Function Crear_mac_id() As String
-        Dim split_id As String = "Último Día Restantes"
+        Dim split_id As String = "0"
         Dim dr As DataTableReader = cxBD.ConsultaBD_DataTableReader("select operador_id from usuarios")
         If dr.Read Then
-            split_id = dr.Item("operador_id")
+            split_id = IIf(IsDBNull(dr.Item("operador_id")), "0", dr.Item("operador_id"))
         End If
         dr.Dispose()
         ' operador_id is converted to a number and incremented, e.g. 41 becomes "42".
