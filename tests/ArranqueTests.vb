@@ -160,8 +160,8 @@ Public Class ArranqueTests
         Assert.Equal(DatabaseHelper.NumeroInstalacion, DatabaseHelper.BackupTag)
         ' Con la etiqueta de esta versión y un solo .txt en la carpeta, también.
         DatabaseHelper.BackupDatabase()
-        Dim marcas = Directory.GetFiles(Application.StartupPath, "aviso_txt_*").Select(Function(f) Path.GetFileName(f)).Where(Function(f) f <> "aviso_txt_.txt")
-        Assert.Equal(2, marcas.Count(Function(f) Text.RegularExpressions.Regex.IsMatch(f, "^aviso_txt_(|" & DatabaseHelper.NumeroInstalacion & ")\.txt\d{6}\.txt\d{6}\z")))
+        Assert.Equal(2, Directory.GetFiles(Application.StartupPath, "aviso_txt_*").Count(
+                     Function(f) Text.RegularExpressions.Regex.IsMatch(Path.GetFileName(f), "^aviso_txt_(|" & DatabaseHelper.NumeroInstalacion & ")\.txt\d{6}\.txt\d{6}\z")))
     End Sub
 
 End Class
