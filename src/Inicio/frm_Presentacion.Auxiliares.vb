@@ -5,7 +5,7 @@ Partial Public Class frm_Presentacion
     Inherits System.Windows.Forms.Form
 
     ' Options row of a first run: the table's columns without any of its rows.
-    Private Const sql6 As String = "SELECT * FROM Opciones WHERE 1 = 0"
+    Private Const SqlOpcionesVacia As String = "SELECT * FROM Opciones WHERE 1 = 0"
 
     ' The flags shown are those stored for this computer's country.
     Private ReadOnly MiIDPais As Integer = System.Globalization.RegionInfo.CurrentRegion.GeoId

@@ -25,10 +25,8 @@ Partial Public Class frm_Presentacion
 
         LoadFlags()
 
-        txt_Nombre.BackColor = System.Drawing.Color.FromArgb(CInt(192), CInt(255), CInt(255))
-        txt_Email.BackColor = System.Drawing.Color.FromArgb(CInt(192), CInt(255), CInt(255))
-
-        Dim MostrarInformacioEmp As Boolean = True
+        txt_Nombre.BackColor = System.Drawing.Color.FromArgb(192, 255, 255)
+        txt_Email.BackColor = System.Drawing.Color.FromArgb(192, 255, 255)
 
     End Sub
 #End Region
@@ -38,7 +36,7 @@ Partial Public Class frm_Presentacion
     Private Sub LoadFlags()
         ' This flag is true only while the flag buttons are being built; an exception here leaves
         ' it true.
-        _featureEnabled = True
+        _loadingFlags = True
         Dim miListaBanderas As New Generic.List(Of Object)
         Dim Sql As String =
             IxdeViaMasterControlador.SelectSQL("iocConfSistema.Codigo, iocConfSistema.Valor",
@@ -52,11 +50,10 @@ Partial Public Class frm_Presentacion
         da = New OleDbDataAdapter(Sql, _connection)
         dt.Reset()
         ' Fill opens a closed connection itself and closes it again afterwards.
-        Dim Res As Integer = da.Fill(dt)
+        da.Fill(dt)
 
         For Each row As DataRow In dt.Rows
             Dim Valor As New DownloadSite(row("Codigo").ToString(), row("Valor").ToString())
-            objpanel_Bandera = New PanelTactil.ObjetoPanel
             ' Country flags use 20-point text, language buttons 11-point.
             objpanel_Bandera = CrearObjetoPanel(Valor, 20)
             AddHandler objpanel_Bandera.ClickBoton, AddressOf Bandera_Click
@@ -69,10 +66,9 @@ Partial Public Class frm_Presentacion
         Dim dtIdioma As New DataTable
         da = New OleDbDataAdapter(Sql, _connection)
         dtIdioma.Reset()
-        Dim Res1 As Integer = da.Fill(dtIdioma)
+        da.Fill(dtIdioma)
         For Each row As DataRow In dtIdioma.Rows
             Dim Valor As New DownloadSite(row("Codigo").ToString(), row("Valor").ToString())
-            objpanel_Bandera = New PanelTactil.ObjetoPanel
             objpanel_Bandera = CrearObjetoPanel(Valor, 11)
             AddHandler objpanel_Bandera.ClickBoton, AddressOf Bandera_Click
             miListaBanderas.Add(objpanel_Bandera)
@@ -88,22 +84,21 @@ Partial Public Class frm_Presentacion
         txt_Pais.DisplayMember = "Codigo"
         txt_Pais.ValueMember = "Valor"
 
-        _featureEnabled = False
+        _loadingFlags = False
     End Sub
 
     Public Function CrearObjetoPanel(ByVal valor As Object, ByVal tamLetra As Integer) As PanelTactil.ObjetoPanel
         Dim miObjetoPanel As New PanelTactil.ObjetoPanel
-        Dim Istance As DownloadSite = CType(valor, DownloadSite)
+        Dim sitio As DownloadSite = CType(valor, DownloadSite)
 
-        miObjetoPanel = New PanelTactil.ObjetoPanel
-        If Not IsDBNull(Istance.Impuesto) Then
+        If Not IsDBNull(sitio.Impuesto) Then
             ' An image is loaded only when Impuesto (the "Valor" column) is longer than 8 characters
             ' and the file exists; otherwise the button shows text only.
-            If Istance.Impuesto.Length > 8 Then
+            If sitio.Impuesto.Length > 8 Then
                 ' StartupPath has no trailing separator, so Impuesto has to begin with one for the
                 ' file to be found.
-                If File.Exists(Application.StartupPath & "" & Istance.Impuesto) Then
-                    miObjetoPanel.ImagenPictureBox = Image.FromFile(Application.StartupPath & "" & Istance.Impuesto)
+                If File.Exists(Application.StartupPath & sitio.Impuesto) Then
+                    miObjetoPanel.ImagenPictureBox = Image.FromFile(Application.StartupPath & sitio.Impuesto)
                 End If
             End If
         End If
@@ -115,10 +110,10 @@ Partial Public Class frm_Presentacion
         miObjetoPanel.ModoTamañoImagenPictureBox = PictureBoxSizeMode.CenterImage
 
         miObjetoPanel.FuenteTextoBoton = New Font("Arial", tamLetra, FontStyle.Regular)
-        miObjetoPanel.TextoLabel = Istance.Pais
+        miObjetoPanel.TextoLabel = sitio.Pais
         miObjetoPanel.Anchor = AnchorStyles.None
         ' The whole DownloadSite is kept so the click handler can read both code and value.
-        miObjetoPanel.Valor = Istance
+        miObjetoPanel.Valor = sitio
 
         Return miObjetoPanel
 
@@ -132,12 +127,12 @@ Partial Public Class frm_Presentacion
         da.Fill(dt)
 
         ' This fixed first entry is the default; choosing it skips translation when continuing.
-        Dim index = cbIdioma.Items.Add("España")
+        cbIdioma.Items.Add("España")
 
         For Each row As DataRow In dt.Rows
             ' Each language name must contain a dash, or IndexOf returns -1 and Substring throws;
             ' a value "X-Y" adds "X".
-            index = cbIdioma.Items.Add(row(1).ToString.Substring(0, row(1).ToString.IndexOf("-")))
+            cbIdioma.Items.Add(row(1).ToString.Substring(0, row(1).ToString.IndexOf("-")))
         Next
 
 
@@ -168,7 +163,7 @@ Partial Public Class frm_Presentacion
         Label9.Location = lblTitulo.Location
         Label9.Visible = True
         lblTipoPrograma.Text = IxdeViaMasterControlador.MiSerialMaster & ": " & Label9.Text & " "
-        Dim focusBool = txt_Nombre.Focus()
+        txt_Nombre.Focus()
 
     End Sub
 
@@ -206,7 +201,7 @@ Partial Public Class frm_Presentacion
             End If
         Else
             MsgBox("", MsgBoxStyle.Exclamation, "")
-            Dim focusBool = txt_Nombre.Focus()
+            txt_Nombre.Focus()
         End If
     End Sub
 

@@ -8,14 +8,14 @@ Partial Public Class frm_Presentacion
     Public Sub CrearOpciones()
 
         'Como sólo se va a grabar un registro, usamos de partida un "DataTable" vacío:
-        Dim da As New OleDbDataAdapter(sql6, _connection)
+        Dim da As New OleDbDataAdapter(SqlOpcionesVacia, _connection)
         Dim cb As New OleDbCommandBuilder(da)
         Dim dtOpciones As New DataTable
         ' The argument decides whether the generated parameters are named after the columns.
         da.InsertCommand = cb.GetInsertCommand(FunPermitirDuplicados)
-        ' Fill takes the column set from sql6, and each rw("...") below throws if the query does
+        ' Fill takes the column set from SqlOpcionesVacia, and each rw("...") below throws if the query does
         ' not return that column.
-        Dim regs As Integer = da.Fill(dtOpciones)
+        da.Fill(dtOpciones)
         ' This text is only used as the value of Dni further down, and each Chr(13) & Chr(10) pair
         ' ends a line.
         Dim correo As String = txt_Nombre.Text & Chr(13) & Chr(10)
@@ -40,7 +40,7 @@ Partial Public Class frm_Presentacion
         rw("NoRepeTicket") = "0"
         rw("Reloj") = FunVerRelojCaja()
         rw("Reloj_Fuente") = False
-        rw("Reloj_Fuente_Size") = CInt("12")
+        rw("Reloj_Fuente_Size") = 12
         rw("Ratoncito") = 0
         rw("LimitarContabilidad") = True
         rw("Grafico") = False
@@ -60,7 +60,7 @@ Partial Public Class frm_Presentacion
         rw("Dni") = correo
         rw("Provincia") = False
         rw("PoblaC") = 0
-        rw("CP") = CInt(1)
+        rw("CP") = 1
         rw("Correo_Fiscal") = False
         rw("Poblacion_Fiscal") = 1
         rw("Email_Fiscal") = 0
@@ -75,7 +75,7 @@ Partial Public Class frm_Presentacion
         dtOpciones.Rows.Add(rw)
 
         'Y actualizamos el "DataAdapter" que de paso actualiza el "DataTable":
-        Dim rg As Integer = da.Update(dtOpciones)
+        da.Update(dtOpciones)
 
         Dim BD As New ConexionBD(_connection) 'Conexión desde Utilidades
 
@@ -83,8 +83,8 @@ Partial Public Class frm_Presentacion
         lblSitioDescarga.Text = "88Mg=="
         ' Quotes are doubled to keep the literal valid SQL, and if no row has this Nombre, nothing
         ' changes.
-        Dim regBD = BD.GrabacionBD("UPDATE Opciones SET SitioDescarga = '" & lblSitioDescarga.Text.Replace("'", "''") & "' WHERE Nombre ='SyroTra 4x4';")
-        Dim regBDTextil = BD.GrabacionBD("UPDATE Opciones SET SitioDescarga = '" & lblSitioDescarga.Text.Replace("'", "''") & "' WHERE Nombre ='" & FunCajaTextil().Replace("'", "''") & "';")
+        BD.GrabacionBD("UPDATE Opciones SET SitioDescarga = '" & lblSitioDescarga.Text.Replace("'", "''") & "' WHERE Nombre ='SyroTra 4x4';")
+        BD.GrabacionBD("UPDATE Opciones SET SitioDescarga = '" & lblSitioDescarga.Text.Replace("'", "''") & "' WHERE Nombre ='" & FunCajaTextil().Replace("'", "''") & "';")
 
     End Sub
 End Class

@@ -118,7 +118,7 @@ Partial Public Class frm_Presentacion
         Dim tablaDatos As New DataTable
         ' Fill loads the existing rows only so the table carries the schema. Update then sends
         ' just the new row, because filled rows stay Unchanged.
-        Dim k As Int32 = dataAdapter.Fill(tablaDatos)
+        dataAdapter.Fill(tablaDatos)
 
         Dim Row As DataRow = tablaDatos.NewRow
 
@@ -135,7 +135,7 @@ Partial Public Class frm_Presentacion
         Row(CAMPOS_BD(DB_PRESENTACION_IMPUESTO_UNICO)) = IIf(cbImpuesto.Text = "Introducido" And cbImpuesto.Text <> "", txtImpuesto.Text, cbImpuesto.Text)
 
         tablaDatos.Rows.Add(Row)
-        Dim m As Int32 = dataAdapter.Update(tablaDatos)
+        dataAdapter.Update(tablaDatos)
 
 
     End Sub
@@ -160,7 +160,7 @@ Partial Public Class frm_Presentacion
         End If
     End Sub
 
-    Private Sub HandlePresentationLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click
+    Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click
 
     End Sub
 
@@ -201,7 +201,7 @@ Partial Public Class frm_Presentacion
         End If
     End Sub
 
-    Private Sub HandleOtherSiteEmpty(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Pais.SelectedIndexChanged
+    Private Sub txt_Pais_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Pais.SelectedIndexChanged
 
     End Sub
 

@@ -12,7 +12,7 @@ Partial Public Class frm_Presentacion
     Private _colorizer As Colorear
     Private _initialVariables As New VariablesIniciales
     Private _discNumber As String
-    Private _procedure As String
+    Private _processor As String
 
     Private _marqueeImageA As New PictureBox
     Private _marqueeImageB As New PictureBox
@@ -22,10 +22,10 @@ Partial Public Class frm_Presentacion
     ''' Field initializers run before the constructor body, so this flag is fixed once per instance;
     ''' any nonzero stored value gives True.
     ''' </summary>
-    Private _featureEnabled As Boolean = AccessDatabase.PayloadReader.GetInt(16780) <> 0
+    Private _loadingFlags As Boolean = AccessDatabase.PayloadReader.GetInt(16780) <> 0
 
     ''' <summary>
-    ''' Takes the caller's connection, disc number and procedure; the connection is only stored
+    ''' Takes the caller's connection, disc number and processor; the connection is only stored
     ''' here, never opened or closed.
     ''' </summary>
     Public Sub New(con As OleDbConnection, _disco_num As String, _proc As String)
@@ -34,7 +34,7 @@ Partial Public Class frm_Presentacion
         Me._discNumber = _disco_num
         ' Both values are set before InitializeComponent so they are already filled when the
         ' colorizer below receives them.
-        Me._procedure = _proc
+        Me._processor = _proc
 
         ' Llamada necesaria para el Diseñador
         InitializeComponent()
@@ -44,7 +44,7 @@ Partial Public Class frm_Presentacion
         ' Runs after InitializeComponent so the form's controls exist when ColorearFormulario
         ' colours them. The last argument joins the assembly name, a table string and this form's
         ' Name.
-        _colorizer = New Utilidades.Colorear(Me._connection, Me._discNumber, Me._procedure, System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & AccessDatabase.StringTable.GetString2(3441) & Me.Name)
+        _colorizer = New Utilidades.Colorear(Me._connection, Me._discNumber, Me._processor, System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & AccessDatabase.StringTable.GetString2(3441) & Me.Name)
         _colorizer.ColorearFormulario(Me)
         ' Any nonzero stored value keeps the window above others. It is read only once, at
         ' creation, so later changes do not reach an open window.
