@@ -13,7 +13,7 @@ Public Class frmAccesEngine
         Dim winproc As New System.Diagnostics.Process
         ' Started through the shell, so the program associated with .html opens it.
         winproc.StartInfo.FileName = DatabaseHelper.AppDirectory + "\IndexJalletro.html"
-        Dim ifResult = winproc.Start()
+        winproc.Start()
         winproc.Dispose()
         Close()
     End Sub

@@ -17,7 +17,7 @@ Public Class frmReport
         Dim ProBusqueda As New Process
         ProBusqueda.StartInfo.FileName = Application.StartupPath & "\Mensajes.txt"
         ' A missing file makes Start throw before Close runs.
-        Dim Ok = ProBusqueda.Start()
+        ProBusqueda.Start()
         ProBusqueda.Dispose()
         Me.Close()
     End Sub

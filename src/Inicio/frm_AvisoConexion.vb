@@ -2,18 +2,18 @@ Namespace Inicio
 Public Class frm_AvisoConexion
     Dim cadenaConexion As String
     Dim conAccess As OleDb.OleDbConnection
-    Const cadena_Pass As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source="
+    Const cadena_Proveedor As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source="
     Const Cadena_Password As String = ";Jet OLEDB:Database Password='DB_PASSWORD_PLACEHOLDER'"
     Sub New(ByVal cadenaConexion As String)
 
         ' Llamada necesaria para el diseñador.
         InitializeComponent()
 
-        ' Both password markers are removed in turn, so the label shows the connection path
-        ' without the password text.
-        Dim quitarPass = Replace(cadenaConexion, cadena_Pass, "")
-        Dim quitarpass2 = Replace(quitarPass, Cadena_Password, "")
-        lblRuta.Text = quitarpass2
+        ' The provider prefix and the password marker are removed in turn, so the label shows the
+        ' connection path without them.
+        Dim sinProveedor = Replace(cadenaConexion, cadena_Proveedor, "")
+        Dim sinPassword = Replace(sinProveedor, Cadena_Password, "")
+        lblRuta.Text = sinPassword
 
     End Sub
 
@@ -43,7 +43,7 @@ Public Class frm_AvisoConexion
     Private Sub Button1_Click(sender As Object, e As EventArgs)
         Dim proc As New Process
         proc.StartInfo.FileName = System.Windows.Forms.Application.StartupPath & "\IxvoRo.exe"
-        Dim iniciado As Boolean = proc.Start()
+        proc.Start()
         Me.Close()
 
 
@@ -65,7 +65,7 @@ Public Class frm_AvisoConexion
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
         Dim proc As New Process
         proc.StartInfo.FileName = AccessDatabase.DatabaseHelper.AppDirectory & "\IxvoRo.exe"
-        Dim iniciado As Boolean = proc.Start()
+        proc.Start()
 
     End Sub
 

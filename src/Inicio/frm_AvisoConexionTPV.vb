@@ -22,8 +22,8 @@ Public Class frm_AvisoConexionTPV
     End Sub
 
     Private Sub cmdCrearConexion_Click(sender As Object, e As EventArgs) Handles cmdCrearConexion.Click
-        Dim fu As New DatosIniciales
-        Dim cn As New OleDbConnection(fu.conexion)
+        Dim datos As New DatosIniciales
+        Dim cn As New OleDbConnection(datos.conexion)
         ' OK is returned only when a file was chosen.
         If DatabaseHelper.SelectDatabaseFile(cn) Then
             Me.DialogResult = DialogResult.OK
@@ -58,7 +58,7 @@ Public Class frm_AvisoConexionTPV
         Dim p = New Process()
         p.StartInfo.FileName = fichero
         ' This window stays open after the check starts.
-        Dim resul As Boolean = p.Start()
+        p.Start()
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
