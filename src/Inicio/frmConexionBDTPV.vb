@@ -36,7 +36,7 @@ Public Class frmConexionBDTPV
 
     End Sub
 
-    Private Sub frmPromocion_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmConexionBDTPV_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         objConex_Red = New Utilidades.ConexionBD(conexion)
 

@@ -1,7 +1,7 @@
 Namespace Inicio
 Public Class frmDiseñoNuevo
 
-    Private _principal As String
+    Private _disco As String
     Private _proc As String
     Private _idioma As String
     Private _color As Utilidades.Colorear
@@ -9,7 +9,7 @@ Public Class frmDiseñoNuevo
 
     Public Sub New(ByVal disco As String, ByVal proc As String, ByVal idiomaTrad As String)
 
-        _principal = disco
+        _disco = disco
         _proc = proc
         _idioma = idiomaTrad
         ' Must run before anything else touches the form's controls, because this is where
@@ -22,7 +22,7 @@ Public Class frmDiseñoNuevo
 
         InitializeComponent()
 
-        _color = New Utilidades.Colorear(AccessDatabase.DatabaseHelper.Connection, _principal, _proc, System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & "." & Me.GetType.ToString)
+        _color = New Utilidades.Colorear(AccessDatabase.DatabaseHelper.Connection, _disco, _proc, System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & "." & Me.GetType.ToString)
         _color.ColorearFormulario(Me)
 
         TraducirFormulario()

@@ -4,12 +4,12 @@ Public Class frmPromocion_1
     'Tiempo de desfase de unos 3 segundos, están las ventanas más visibles o no
     Dim Permitir_Desplazamiento_Cerrar As Boolean = False
     Dim Contador_Ventanas As Integer = 0
-    Dim Ancho_Venta As Long = 0
+    Dim Horas_Promocion As Long = 0
 
     Public Sub New(ByVal valorDescuento As Double, ByVal fInicio As Date, ByVal serie As String, ByVal horasPromocion As Long, ByVal colorFondo As Color, ByVal colorLetra As Color, ByVal urlTienda As String, ByVal posicion As Point, ByVal Desplazamiento_Cerrar As Boolean)
 
         Me.InitializeComponent()
-        Ancho_Venta = horasPromocion
+        Horas_Promocion = horasPromocion
         Me.lblDescuento.Text = valorDescuento.ToString & "%"
         ' Label2 must still contain "000", or the series never appears.
         Me.Label2.Text = Me.Label2.Text.Replace("000", serie)
@@ -60,10 +60,10 @@ Public Class frmPromocion_1
         Dim horas As String = ""
         'Saco el tiempo que le queda de vida
 
-        horas = DateDiff(DateInterval.Hour, Date.Now, Me.fInicioPromo1.AddHours(Ancho_Venta))
+        horas = DateDiff(DateInterval.Hour, Date.Now, Me.fInicioPromo1.AddHours(Horas_Promocion))
         ' Mod 60 keeps only the part within the hour, e.g. 125 minutes gives 05.
-        minutos = DateDiff(DateInterval.Minute, Date.Now, Me.fInicioPromo1.AddHours(Ancho_Venta)) Mod 60
-        segundos = DateDiff(DateInterval.Second, Date.Now, Me.fInicioPromo1.AddHours(Ancho_Venta)) Mod 60
+        minutos = DateDiff(DateInterval.Minute, Date.Now, Me.fInicioPromo1.AddHours(Horas_Promocion)) Mod 60
+        segundos = DateDiff(DateInterval.Second, Date.Now, Me.fInicioPromo1.AddHours(Horas_Promocion)) Mod 60
         If horas.Length = 1 Then horas = "0" & horas
         If minutos.Length = 1 Then minutos = "0" & minutos
         If segundos.Length = 1 Then segundos = "0" & segundos
