@@ -17,7 +17,7 @@ Public Class frm_Splash
     Dim sólo_abre As Boolean
     Private contimerfinsplash As Integer
     Private cxBD As Utilidades.ConexionBD
-    Private contorno_marquesina As Integer
+    Private direccion_marquesina As Integer
     Private circulo As System.Windows.Forms.PictureBox
     Private circulo2 As System.Windows.Forms.PictureBox
     Const desp = 1
@@ -89,7 +89,7 @@ Public Class frm_Splash
 
     Private Sub frm_Splash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Rnd() is in [0,1), so CInt rounds it to 0 or 1: the marquee moves up (0) or down (2).
-        contorno_marquesina = CInt(Rnd()) * 2
+        direccion_marquesina = CInt(Rnd()) * 2
         If sólo_abre = False Then
             cxBD = New Utilidades.ConexionBD(oConn)
             Comprobar_Actualizaciones_Realizadas()
@@ -187,7 +187,7 @@ Public Class frm_Splash
             cadena(15) = ")"
             Dim consulta As String = String.Concat(cadena)
 
-            Dim consultaOK As Integer = cxBD.GrabacionBD(consulta)
+            cxBD.GrabacionBD(consulta)
         Else
             contador = DrLeer_bd.Item("numero")
         End If
@@ -207,7 +207,7 @@ Public Class frm_Splash
     End Function
 
     Private Sub tmrMovImagenes_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMovImagenes.Tick
-        Select Case contorno_marquesina
+        Select Case direccion_marquesina
             Case 0
                 circulo.Top -= desp
                 circulo2.Top -= desp
@@ -239,7 +239,7 @@ Public Class frm_Splash
 
     End Sub
 
-    Private Sub Label4_Paint(sender As Object, e As PaintEventArgs) Handles Expiry1DayLabel.Paint, Label2.Paint, lbl_TipoPrograma.Paint, Expiry90DaysLabel.Paint, Expiry30DaysLabel.Paint, Expiry60DaysLabel.Paint, Label7.Paint
+    Private Sub Etiquetas_Paint(sender As Object, e As PaintEventArgs) Handles Expiry1DayLabel.Paint, Label2.Paint, lbl_TipoPrograma.Paint, Expiry90DaysLabel.Paint, Expiry30DaysLabel.Paint, Expiry60DaysLabel.Paint, Label7.Paint
         ' sender is late bound, so this relies on Option Strict Off.
         sender.BackColor = Color.Transparent
     End Sub
@@ -247,7 +247,7 @@ Public Class frm_Splash
     ''' <summary>
     ''' Handles Shown, so the countdown starts only after loading has finished.
     ''' </summary>
-    Private Sub Splash_Activated(sender As Object, e As EventArgs) Handles MyBase.Shown
+    Private Sub frm_Splash_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         tmr_Splash.Enabled = True
         If sólo_abre = True Then
             tmrMovImagenes.Enabled = True

@@ -15,14 +15,14 @@ Public Class frm_SplashPELLARIX
     ''' </summary>
     Dim qDisco_Serie As String = disco_num
     Dim idioma As String
-    Dim fAbreAAA As Boolean
+    Dim soloAbre As Boolean
     Dim tick_contar As Integer = 0
 
     Dim miConexBD As Utilidades.ConexionBD
 
     Const PASOS As Integer = 1
     Dim copia As CopiaSeguridad
-    Dim miSegAcceso As Utilidades.Idiomas
+    Dim traductor As Utilidades.Idiomas
 
     Public Sub New(ByVal con As OleDbConnection, ByVal _disco_num As String, ByVal _proc As String)
 
@@ -47,12 +47,12 @@ Public Class frm_SplashPELLARIX
     End Sub
 
     ''' <summary>
-    ''' Only this constructor sets fAbreAAA; it sets no connection, so Load runs its connection and
+    ''' Only this constructor sets soloAbre; it sets no connection, so Load runs its connection and
     ''' colour steps only for the other.
     ''' </summary>
     Public Sub New(ByVal _soloAbre As Boolean)
 
-        fAbreAAA = _soloAbre
+        soloAbre = _soloAbre
 
         ' Llamada necesaria para el Diseñador de Windows Forms.
         InitializeComponent()
@@ -64,7 +64,7 @@ Public Class frm_SplashPELLARIX
     Private Sub frm_SplashPELLARIX_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
-        If fAbreAAA = False Then
+        If soloAbre = False Then
             miConexBD = New Utilidades.ConexionBD(conDialogo)
             leerIdioma()
             ModificarCogfiguracion()
@@ -76,7 +76,7 @@ Public Class frm_SplashPELLARIX
         Label5.Text = Label1.Text
 
 
-        If fAbreAAA Then
+        If soloAbre Then
 
             Dim colorSeparacion As Color = SeparacionH1.BackColor
 
@@ -117,8 +117,8 @@ Public Class frm_SplashPELLARIX
         If dtr.Read Then idioma = IIf(IsDBNull(dtr("opcion_idioma")), "Software ", dtr("opcion_idioma"))
         dtr.Close()
         If idioma <> "Software " Then
-            miSegAcceso = New Utilidades.Idiomas
-            miSegAcceso.TraducirFormulario(conDialogo, Me)
+            traductor = New Utilidades.Idiomas
+            traductor.TraducirFormulario(conDialogo, Me)
         End If
     End Sub
 
