@@ -10,8 +10,8 @@ Public Class frm_Contraseña
 
     Private cn As OleDbConnection
     Private _Redimensionar As Redimensionar
-    Private ficheroINI As String
-    Private meEmpresa As String
+    Private disco As String
+    Private procesador As String
     Private alto As Double
     Private ancho As Double
     Private version_bd_instalada As String
@@ -27,12 +27,12 @@ Public Class frm_Contraseña
     Dim accesoMaestro As Boolean = False
 
     Public Sub New(ByVal conexion As OleDbConnection, ByVal _disco_num As String, ByVal _proc As String)
-        ficheroINI = _disco_num
-        meEmpresa = _proc
+        disco = _disco_num
+        procesador = _proc
         InitializeComponent()
         cn = conexion
-        _Redimensionar = New Redimensionar(cn, ficheroINI, meEmpresa)
-        colores = New Colorear(cn, ficheroINI, meEmpresa, System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & "" & Me.Name)
+        _Redimensionar = New Redimensionar(cn, disco, procesador)
+        colores = New Colorear(cn, disco, procesador, System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & "" & Me.Name)
         colores.ColorearFormulario(Me)
         _Redimensionar.ObtenerDimensiones(ancho, alto)
         _Redimensionar.CambiarTamaño(Me, Me.Width, Me.Height, ancho, alto, True)
@@ -138,9 +138,9 @@ Public Class frm_Contraseña
 
         ColorMarco = colores.ObtenerColor_MarcoBoton
         txtPW.BackColor = colores.ObtenerColor_Foco
-        Dim ds As Boolean = txtPW.Focus
+        txtPW.Focus()
         btnDirector_Click(btnDirector, New System.EventArgs)
-        Dim ds2 As Boolean = txtPW.Focus
+        txtPW.Focus()
 
     End Sub
 
@@ -243,7 +243,7 @@ Public Class frm_Contraseña
         If accesoMaestro Then
             ' La contraseña de dirección es la guardada en datos.
             If txtPW.Text = AccessDatabase.DatabaseHelper.LeerDato("ContrasenaDirector") Then
-                ConBD.Update_BD_Local("", "" & 0 & "", "", True, "" & ficheroINI & meEmpresa & "", False, "", "", "", 0)
+                ConBD.Update_BD_Local("", "" & 0 & "", "", True, "" & disco & procesador & "", False, "", "", "", 0)
                 Me.DialogResult = DialogResult.Yes
                 Me.Close()
                 Exit Sub
@@ -253,7 +253,7 @@ Public Class frm_Contraseña
             Exit Sub
         End If
         If txtPW.Tag = txtPW.Text Then
-            ConBD.Update_BD_Local("", "" & CStr(Long.Parse(lblNomEmpleado.Tag)) & "", "", True, "" & ficheroINI & meEmpresa & "", False, "", "", "", 0)
+            ConBD.Update_BD_Local("", "" & CStr(Long.Parse(lblNomEmpleado.Tag)) & "", "", True, "" & disco & procesador & "", False, "", "", "", 0)
             Me.DialogResult = DialogResult.Yes
             Me.Close()
         Else
@@ -269,8 +269,7 @@ Public Class frm_Contraseña
     End Sub
     Private Sub objPanel_ClickBoton(ByVal sender As Object, valor As Object)
 
-        Dim obj As New ObjetoPanel
-        obj = CType(valor, ObjetoPanel)
+        Dim obj As ObjetoPanel = CType(valor, ObjetoPanel)
         Dim dato As EmployeeItem = obj.Valor
 
         lblNomEmpleado.Text = dato.FirstName & "" & dato.LastName
@@ -296,7 +295,7 @@ Public Class frm_Contraseña
         Else
             txtPW.Tag = ""
         End If
-        Dim w As Boolean = txtPW.Focus()
+        txtPW.Focus()
 
 
     End Sub
@@ -308,7 +307,7 @@ Public Class frm_Contraseña
     End Sub
 
     Private Sub cmdRecordarContraseña_Click(sender As Object, e As EventArgs) Handles cmdRecordarContraseña.Click
-        Dim form As frm_CambioPWDireccion = New frm_CambioPWDireccion(cn, ficheroINI, meEmpresa, _Redimensionar, version_bd_instalada, True)
+        Dim form As frm_CambioPWDireccion = New frm_CambioPWDireccion(cn, disco, procesador, _Redimensionar, version_bd_instalada, True)
         form.Show()
     End Sub
     Private Sub txtPW_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtPW.KeyPress

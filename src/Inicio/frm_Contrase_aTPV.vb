@@ -62,7 +62,7 @@ Partial Public Class frm_ContraseñaTPV
         cn = New Utilidades.ConexionBD(conexion)
         obtenerTitulo()
         cargarBotonesEmpleados()
-        frm_Presupuestos_BonosTD_AgregarBono_LostFocus(btnDirector, New System.EventArgs())
+        PreseleccionarDirector(btnDirector, New System.EventArgs())
 
         Dim utl As New Utilidades.Utilidades1(cn, DiscoC, Proceso, AccessDatabase.StringTable.ReadPrefixedString(732), System.Windows.Forms.Application.StartupPath)
         Dim lic As Integer = utl.ObtenerTipoLic()
@@ -183,7 +183,7 @@ Partial Public Class frm_ContraseñaTPV
             Else
                 If contadorErr < IntentosCerrarAplicacion Then
 
-                    Dim res As MsgBoxResult = MsgBox(ERR_CONTRASEÑA_INCORRECTA_INICIO, vbOKOnly + vbExclamation, Titulo_Err_Contrasenya_Incorrecta_Inicio)
+                    MsgBox(ERR_CONTRASEÑA_INCORRECTA_INICIO, vbOKOnly + vbExclamation, Titulo_Err_Contrasenya_Incorrecta_Inicio)
                     contadorErr += 1
                 Else
                     'Se cierra la aplicacion
@@ -197,18 +197,17 @@ Partial Public Class frm_ContraseñaTPV
 
     Private Sub ManejadorEventosLocal(sender As Object, e As Object)
 
-        Dim B As PanelTactil.ObjetoPanel = New PanelTactil.ObjetoPanel
-        B = CType(e, PanelTactil.ObjetoPanel)
+        Dim B As PanelTactil.ObjetoPanel = CType(e, PanelTactil.ObjetoPanel)
 
-        Dim variabl = CType(B.Valor, EmployeeEntry)
+        Dim empleado = CType(B.Valor, EmployeeEntry)
 
-        lblNomEmpleado.Text = variabl.FirstName & RecursosVarios.Simbolos.Espacio & variabl.LastName
-        lblNomEmpleado.Tag = variabl.Id
-        txtPW.Tag = IIf(IsDBNull(variabl.Password), "", variabl.Password)
+        lblNomEmpleado.Text = empleado.FirstName & RecursosVarios.Simbolos.Espacio & empleado.LastName
+        lblNomEmpleado.Tag = empleado.Id
+        txtPW.Tag = IIf(IsDBNull(empleado.Password), "", empleado.Password)
         cmdRecordarContraseña.Visible = False
     End Sub
 
-    Private Sub frm_Presupuestos_BonosTD_AgregarBono_LostFocus(sender As Object, e As EventArgs)
+    Private Sub PreseleccionarDirector(sender As Object, e As EventArgs)
         lblNomEmpleado.Text = RecursosVarios.Simbolos.GuionBajo
         lblNomEmpleado.Tag = -1
         cmdRecordarContraseña.Visible = False
