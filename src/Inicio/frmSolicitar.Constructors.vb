@@ -8,7 +8,7 @@ Partial Public Class frmSolicitar
 
     Private Initials As New Utilidades.VariablesIniciales
 
-    Private Blank As String = ""
+    Private Reason As String = ""
 
 
 #Region "constructores"

@@ -10,11 +10,6 @@ Partial Public Class frmSolicitar
 #Region "Combo Efectos"
 
     Private Sub PaintPanelBackground(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
-        Dim tamaño As Integer = 188
-        Dim tamaño2 As Integer = 322
-        Dim myLeft As Integer = sender.Left
-        Dim myTop As Integer = sender.Top
-
         Me.Panel1.BackColor = Me.frHijo.BackColor
     End Sub
 
@@ -77,8 +72,8 @@ Partial Public Class frmSolicitar
             txtOtros.Visible = True
         Else
             txtOtros.Visible = False
-            ' Blank takes the Text of whichever radio button raised the event.
-            Blank = sender.Text
+            ' Reason takes the Text of whichever radio button raised the event.
+            Reason = sender.Text
         End If
 
     End Sub

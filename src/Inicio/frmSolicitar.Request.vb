@@ -118,10 +118,10 @@ Partial Public Class frmSolicitar
         End If
         Caption = maxID_Rec & StringTable.ReadPrefixedString(13825)
 
-        ' Blank is a form field, so when rbOtros is unchecked it keeps whatever it held before
+        ' Reason is a form field, so when rbOtros is unchecked it keeps whatever it held before
         ' this call.
         If rbOtros.Checked Then
-           Blank = txtOtros.Text
+            Reason = txtOtros.Text
         End If
 
         Dim idLicencia As String = StringTable.ReadPrefixedString(13830) & RegistrationHelper.PendingMessage
@@ -140,7 +140,7 @@ Partial Public Class frmSolicitar
         indice(PayloadReader.ReadInt32(8744)) = StringTable.ReadPrefixedString(13965)
         vector(PayloadReader.ReadInt32(8748)) = idLicencia & idUsuario
         indice(PayloadReader.ReadInt32(8752)) = StringTable.ReadPrefixedString(13982)
-        vector(PayloadReader.ReadInt32(8756)) = localizacion & StringTable.ReadPrefixedString(13991) & Blank
+        vector(PayloadReader.ReadInt32(8756)) = localizacion & StringTable.ReadPrefixedString(13991) & Reason
         indice(PayloadReader.ReadInt32(8760)) = StringTable.ReadPrefixedString(13998)
         vector(PayloadReader.ReadInt32(8764)) = correo
         indice(PayloadReader.ReadInt32(8768)) = StringTable.ReadPrefixedString(14015)
