@@ -15,7 +15,7 @@ Partial Public Class frm_RegistroAZ
     ''' Load runs before the form is first shown, so the initial screen is in place before the user
     ''' sees the form.
     ''' </summary>
-    Private Sub ShowInitialScreenOnClick(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ShowInitialScreenOnLoad(sender As Object, e As EventArgs) Handles MyBase.Load
 
         PantallaInicial()
 

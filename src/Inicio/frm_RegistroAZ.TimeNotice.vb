@@ -95,11 +95,11 @@ Partial Public Class frm_RegistroAZ
 
     End Sub
 
-    Private Sub HandleFormLoad(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
     End Sub
 
-    Private Sub HandleIdleEvent(sender As Object, e As EventArgs) Handles Label9.Click
+    Private Sub Label9_Click(sender As Object, e As EventArgs) Handles Label9.Click
 
     End Sub
 
