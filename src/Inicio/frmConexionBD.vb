@@ -78,7 +78,7 @@ Public Class frmConexionBD
     Private Sub fr_Zoom1_Click(sender As Object, e As EventArgs) Handles fr_Zoom1.Click
         ResolucionPantalla.ReducirResolucion(Me)
     End Sub
-    Private Sub fr_Zoom4_Click(sender As Object, e As EventArgs) Handles fr_Zoom2.Click
+    Private Sub fr_Zoom2_Click(sender As Object, e As EventArgs) Handles fr_Zoom2.Click
         ColorearFormularios.AumentarIndicecol()
         ColorearFormularios.ColorearFormulario(Me)
     End Sub

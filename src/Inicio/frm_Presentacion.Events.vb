@@ -143,7 +143,7 @@ Partial Public Class frm_Presentacion
 
 #Region " Eventos Cambio Idioma "
 
-    Private Sub OnLanguageChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdContinuar.Click
+    Private Sub OnContinueClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdContinuar.Click
         ' With the default or an empty choice the form stays in its design-time language.
         If cbIdioma.Text <> "" And cbIdioma.Text <> "España" Then
             _database = New Utilidades.ConexionBD(_connection)

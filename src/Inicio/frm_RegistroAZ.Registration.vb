@@ -106,7 +106,7 @@ Partial Public Class frm_RegistroAZ
         Return frasef
     End Function
 
-    Private Sub OpenMainForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCondiciones.Click
+    Private Sub OpenTermsOfUse(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCondiciones.Click
         If _appInfo.Contains("ADMINISTRACION") Then
             Dim f As New CondicionesUso.frmPrincipalTPV(_dbConnection, _disk, _loginDomain, _resizer, _machineId)
             f.ShowDialog()
