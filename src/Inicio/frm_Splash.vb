@@ -195,14 +195,14 @@ Public Class frm_Splash
 
 
     Private Function Crear_mac_id() As String
-        Dim split_id As String = "0"
+        Dim idOperador As String = "0"
         Dim dr As DataTableReader = cxBD.ConsultaBD_DataTableReader("select operador_id from usuarios")
         If dr.Read Then
-            split_id = IIf(IsDBNull(dr.Item("operador_id")), "0", dr.Item("operador_id"))
+            idOperador = IIf(IsDBNull(dr.Item("operador_id")), "0", dr.Item("operador_id"))
         End If
         dr.Dispose()
         ' operador_id is converted to a number and incremented, e.g. 41 becomes "42".
-        Return CStr(split_id + 1)
+        Return CStr(idOperador + 1)
 
     End Function
 
