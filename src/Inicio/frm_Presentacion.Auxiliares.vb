@@ -11,7 +11,7 @@ Partial Public Class frm_Presentacion
     Private ReadOnly MiIDPais As Integer = System.Globalization.RegionInfo.CurrentRegion.GeoId
 
     ' The insert command names its parameters after the columns.
-    Private ReadOnly Property FunPermitirDuplicados As Boolean
+    Private ReadOnly Property FunUsarNombresColumnas As Boolean
         Get
             Return True
         End Get

@@ -12,7 +12,7 @@ Partial Public Class frm_Presentacion
         Dim cb As New OleDbCommandBuilder(da)
         Dim dtOpciones As New DataTable
         ' The argument decides whether the generated parameters are named after the columns.
-        da.InsertCommand = cb.GetInsertCommand(FunPermitirDuplicados)
+        da.InsertCommand = cb.GetInsertCommand(FunUsarNombresColumnas)
         ' Fill takes the column set from SqlOpcionesVacia, and each rw("...") below throws if the query does
         ' not return that column.
         da.Fill(dtOpciones)
