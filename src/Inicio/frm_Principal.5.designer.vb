@@ -1,6 +1,0 @@
-Namespace Inicio
-Partial Class frm_Principal
-    Inherits System.Windows.Forms.Form
-
-End Class
-End Namespace
