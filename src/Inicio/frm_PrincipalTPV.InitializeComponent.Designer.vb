@@ -1264,7 +1264,7 @@ Partial Class frm_PrincipalTPV
         'DataGridViewTextBoxColumn2
         '
         Me.DataGridViewTextBoxColumn2.HeaderText = "Básico"
-        ' frm_PrincipalTPV.11.vb looks this column up by the name 1anobasico.
+        ' frm_PrincipalTPV.TiposLicencia.vb looks this column up by the name 1anobasico.
         Me.DataGridViewTextBoxColumn2.Name = "1anobasico"
         Me.DataGridViewTextBoxColumn2.ReadOnly = True
         Me.DataGridViewTextBoxColumn2.Width = 160
@@ -1279,7 +1279,7 @@ Partial Class frm_PrincipalTPV
         'DataGridViewTextBoxColumn4
         '
         Me.DataGridViewTextBoxColumn4.HeaderText = "Completo"
-        ' frm_PrincipalTPV.11.vb looks this column up by the name 1anocompleto.
+        ' frm_PrincipalTPV.TiposLicencia.vb looks this column up by the name 1anocompleto.
         Me.DataGridViewTextBoxColumn4.Name = "1anocompleto"
         Me.DataGridViewTextBoxColumn4.ReadOnly = True
         Me.DataGridViewTextBoxColumn4.Width = 160
