@@ -64,13 +64,13 @@ Partial Public Class frm_Principal
         cmdHora.Text = lblHora.Text
     End Sub
 
-    Private Sub ApplyColorScheme(sender As System.Object, e As System.EventArgs) Handles Button3.Click
+    Private Sub OpenPromotions(sender As System.Object, e As System.EventArgs) Handles Button3.Click
         ' Both mail tools open only after the licence check passes.
         If Not ValidarLicencia() Then Exit Sub
         MailLauncher.ShowPromociones(_colorizer, _resizer, _connectionInfo)
     End Sub
 
-    Private Sub ResetColorScheme(sender As System.Object, e As System.EventArgs) Handles cmdEmails.Click
+    Private Sub OpenMailService(sender As System.Object, e As System.EventArgs) Handles cmdEmails.Click
         If Not ValidarLicencia() Then Exit Sub
         MailLauncher.ShowServicioCorreos(_colorizer, _resizer, _connectionInfo)
     End Sub

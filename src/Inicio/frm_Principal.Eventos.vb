@@ -152,7 +152,7 @@ Partial Public Class frm_Principal
     ''' Ends every running Asistente2025 process and then starts a fresh one. Nothing happens if the
     ''' executable is missing from the startup folder.
     ''' </summary>
-    Private Sub RestartApplication(sender As Object, e As EventArgs) Handles cmdAsistenteIA.Click
+    Private Sub RestartAssistant(sender As Object, e As EventArgs) Handles cmdAsistenteIA.Click
         Dim _sCaminoIA = Application.StartupPath + "\Asistente2025.exe"
         If IO.File.Exists(_sCaminoIA) Then
             Dim procName As String = "Asistente2025"

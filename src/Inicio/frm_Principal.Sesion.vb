@@ -185,7 +185,7 @@ Partial Public Class frm_Principal
 
 
     ''MENU DE INCIDENCIAS MARQUESINAS
-    Private Sub OnFormLoad(sender As Object, e As EventArgs) Handles cmdTipoRegistro.Click, lblTipoReg.Click, PictureBox17.Click, cmd_Ayuda.Click, Label18.Click, PictureBox18.Click, cmd_Terminal.Click, Label21.Click, PictureBox21.Click, cmd_usuario.Click, lblUsuario.Click, PictureBox20.Click, cmd_Hora.Click, lblHora.Click, PictureBox19.Click
+    Private Sub OnMarqueeClick(sender As Object, e As EventArgs) Handles cmdTipoRegistro.Click, lblTipoReg.Click, PictureBox17.Click, cmd_Ayuda.Click, Label18.Click, PictureBox18.Click, cmd_Terminal.Click, Label21.Click, PictureBox21.Click, cmd_usuario.Click, lblUsuario.Click, PictureBox20.Click, cmd_Hora.Click, lblHora.Click, PictureBox19.Click
         frMarquesina.Visible = True
         tmrInfo.Enabled = True
         tmrMovInfo.Enabled = True
@@ -213,7 +213,7 @@ Partial Public Class frm_Principal
         lbl_Reloj.Text = TimeOfDay
     End Sub
 
-    Private Sub OnClockShowTick(sender As Object, e As EventArgs) Handles Panel7.Click, lbl_hora_2.Click, PictureBox24.Click, cmdHora.Click
+    Private Sub OnClockShowClick(sender As Object, e As EventArgs) Handles Panel7.Click, lbl_hora_2.Click, PictureBox24.Click, cmdHora.Click
         Call SetClockPanelVisibility("CERRAR")
     End Sub
 
@@ -231,11 +231,11 @@ Partial Public Class frm_Principal
         End Select
     End Sub
 
-    Private Sub OnClockHideTick(sender As Object, e As EventArgs) Handles cmdSalirHora.Click
-        Call HideClockPanelIfIdle("CERRAR")
+    Private Sub OnClockHideClick(sender As Object, e As EventArgs) Handles cmdSalirHora.Click
+        Call HideClockPanel("CERRAR")
     End Sub
 
-    Private Sub HideClockPanelIfIdle(ByVal accion As String)
+    Private Sub HideClockPanel(ByVal accion As String)
         Select Case accion
             Case "CERRAR"
                 fr_Reloj.Visible = False

@@ -46,7 +46,7 @@ Partial Public Class frm_Principal
         InitializeLanguage()
     End Sub
 
-    Private Sub OnFormLoad2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         _utilities = New Utilidades.Utilidades1(_database, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, StringTable.ReadPrefixedString(732), DatabaseHelper.AppDirectory) ' identificamos la conexión a la Base de Datos
         ' The length of StatusText decides which of the two expected-code formats is compared.

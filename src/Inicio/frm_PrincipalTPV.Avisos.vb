@@ -16,7 +16,7 @@ Namespace Inicio
 Partial Public Class frm_PrincipalTPV
     Inherits System.Windows.Forms.Form
 
-    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+    Private Sub OnFormShown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
 
         'Avisamos si quedan POCOS dias para caducar
         MostrarAvisoCaducidad()

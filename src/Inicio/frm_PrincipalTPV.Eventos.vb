@@ -152,7 +152,7 @@ Partial Public Class frm_PrincipalTPV
     Private Sub OpenStore(sender As Object, e As EventArgs) Handles cmdComprarPromo.Click
 
         '  abrir escaparate
-        ToggleBuyPanel(cmdTienda, Nothing)
+        ShowBuyPanel(cmdTienda, Nothing)
 
         ' CLng throws if lblDescuento.Tag is empty or not numeric. The store panel has already
         ' been toggled by then.
@@ -231,7 +231,7 @@ Partial Public Class frm_PrincipalTPV
     End Sub
 
 #Region "ESPERA EN REMOTO"
-    Private Sub ToggleWaitingFrame(sender As Object, e As EventArgs) Handles tmrEspera.Tick
+    Private Sub HideWaitingFrame(sender As Object, e As EventArgs) Handles tmrEspera.Tick
         ' This is a one-shot timer: it hides the waiting frame and then disables itself.
         frEspera.Visible = False
         tmrEspera.Enabled = False
@@ -332,7 +332,7 @@ Partial Public Class frm_PrincipalTPV
 
     End Sub
 
-    Private Sub ToggleGratisLicensePanel(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub HideGratisLicensePanel(sender As Object, e As EventArgs) Handles Button2.Click
         frTipoLicenciaPellarix.Visible = False
     End Sub
 

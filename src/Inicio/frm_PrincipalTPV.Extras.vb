@@ -29,7 +29,7 @@ Partial Public Class frm_PrincipalTPV
     End Sub
 
 
-    Private Sub RelaunchProgram(sender As Object, e As EventArgs) Handles cmdAsistenteIA.Click
+    Private Sub RestartAssistant(sender As Object, e As EventArgs) Handles cmdAsistenteIA.Click
 
         Dim strAsistenteVirtual As String = Application.StartupPath + "\AsistenteVirtualSeldador.exe"
         ' If the executable is missing from the startup folder, nothing happens and no running

@@ -70,7 +70,7 @@ Partial Public Class frm_PrincipalTPV
         lblIDAzure.ForeColor = lblInfoLicencia.ForeColor
     End Sub
 
-    Private Sub ToggleBuyPanel(sender As Object, e As EventArgs) Handles cmdTienda.Click
+    Private Sub ShowBuyPanel(sender As Object, e As EventArgs) Handles cmdTienda.Click
         frComprar.Visible = True
     End Sub
 
@@ -85,7 +85,7 @@ Partial Public Class frm_PrincipalTPV
 
     End Sub
 
-    Private Sub ApplyColorScheme(sender As Object, e As EventArgs) Handles cmdEmails.Click
+    Private Sub OpenMailService(sender As Object, e As EventArgs) Handles cmdEmails.Click
         MailLauncher.ShowServicioCorreos(_colorer, _resizer, _sessionKey)
     End Sub
 

@@ -13,7 +13,7 @@ Partial Public Class frm_PrincipalTPV
     ''' Each gate must pass in order: licence mode, expiry, the cash register checks, then the
     ''' e-invoicing check. Any failure leaves the menu open without starting a register.
     ''' </summary>
-    Private Sub RunStartupChecks(sender As Object, e As EventArgs) Handles btCaja.Click
+    Private Sub OpenCashRegister(sender As Object, e As EventArgs) Handles btCaja.Click
         If IsLicenseValid() Then
             If CheckLicenseExpired() = True Then
                 Dim ChC As New ComprobacionesCaja.ComprobacionesCaja(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, _resizer, _sessionKey)

@@ -112,15 +112,15 @@ Partial Public Class frm_PrincipalTPV
 
     End Sub
 
-    Private Sub HandleFirstEvent(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ResizeBegin
+    Private Sub HandleResizeBegin(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ResizeBegin
 
     End Sub
 
-    Private Sub HandleSecondEvent(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ResizeEnd
+    Private Sub HandleResizeEnd(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ResizeEnd
 
     End Sub
 
-    Private Sub HandleThirdEvent(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
+    Private Sub HandleResize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
 
     End Sub
 
