@@ -79,9 +79,9 @@ Partial Public Class frm_PrincipalTPV
         Dim Resultado As String = ReadBannerTextFile()
 
         If Len(Resultado) > PayloadReader.ReadInt32(26512) Then
-            ' Pads _pendingMessage to a fixed width with a fill character, then appends the file
+            ' Pads _bannerText to a fixed width with a fill character, then appends the file
             ' text. The banner and its timer start only when the file returned text.
-            _pendingMessage = _pendingMessage.PadLeft(PayloadReader.ReadInt32(26516), ChrW(PayloadReader.ReadInt32(26520))) & Resultado
+            _bannerText = _bannerText.PadLeft(PayloadReader.ReadInt32(26516), ChrW(PayloadReader.ReadInt32(26520))) & Resultado
 
             lblBanner.Visible = CBool(PayloadReader.ReadInt32(26524))
             TmrBanner.Enabled = CBool(PayloadReader.ReadInt32(26528))
@@ -91,20 +91,20 @@ Partial Public Class frm_PrincipalTPV
         ' Must run before the checks below, because it sets _isLoaded.
         TieneActivadoTicketbai()
 
-        _isRunning = TieneActivadoVeriFactu()
+        _hasVeriFactu = TieneActivadoVeriFactu()
 
         ' Order matters here: each later assignment overrides the earlier ones. When
         ' _commercialName doesn't match, the final If decides whether cmdFacturaE is visible,
         ' whatever the two flags say.
         If _isLoaded OrElse LCase(_commercialName) = StringTable.ReadPrefixedString(30324) Then
-            _isRunning = CBool(PayloadReader.ReadInt32(26544))
+            _hasVeriFactu = CBool(PayloadReader.ReadInt32(26544))
         End If
 
         If _isLoaded Then
             cmdFacturaE.Visible = CBool(PayloadReader.ReadInt32(26548))
             cmdFacturaE.Text = StringTable.ReadPrefixedString(30388)
         End If
-        If _isRunning Then
+        If _hasVeriFactu Then
             cmdFacturaE.Visible = CBool(PayloadReader.ReadInt32(26552))
             cmdFacturaE.Text = StringTable.ReadPrefixedString(30337)
         End If
@@ -235,8 +235,8 @@ Partial Public Class frm_PrincipalTPV
         m.QRCodeScale = Integer.Parse(PayloadReader.ReadInt32(26612))
         m.QRCodeVersion = PayloadReader.ReadInt32(26616)
 
-        m.QRCodeBackgroundColor = System.Drawing.Color.FromArgb(_lastIndex)
-        m.QRCodeForegroundColor = System.Drawing.Color.FromArgb(_secondaryColorArgb)
+        m.QRCodeBackgroundColor = System.Drawing.Color.FromArgb(_qrBackColorArgb)
+        m.QRCodeForegroundColor = System.Drawing.Color.FromArgb(_qrForeColorArgb)
 
         Try
 

@@ -11,10 +11,10 @@ Partial Public Class frm_PrincipalTPV
     ''' </summary>
     Dim _dbConnection As Utilidades.ConexionBD = New Utilidades.ConexionBD(DatabaseHelper.Connection)
     Private _elapsedTicks As Long = PayloadReader.ReadInt32(30368)
-    Private _pendingMessage As String = ""
+    Private _bannerText As String = ""
     Private _cachedText As String = ""
-    Private _lastIndex As Integer = Color.FromArgb(PayloadReader.ReadInt32(30372), PayloadReader.ReadInt32(30376), PayloadReader.ReadInt32(30380), PayloadReader.ReadInt32(30384)).ToArgb()
-    Private _secondaryColorArgb As Integer = Color.FromArgb(PayloadReader.ReadInt32(30388), PayloadReader.ReadInt32(30392), PayloadReader.ReadInt32(30396), PayloadReader.ReadInt32(30400)).ToArgb()
+    Private _qrBackColorArgb As Integer = Color.FromArgb(PayloadReader.ReadInt32(30372), PayloadReader.ReadInt32(30376), PayloadReader.ReadInt32(30380), PayloadReader.ReadInt32(30384)).ToArgb()
+    Private _qrForeColorArgb As Integer = Color.FromArgb(PayloadReader.ReadInt32(30388), PayloadReader.ReadInt32(30392), PayloadReader.ReadInt32(30396), PayloadReader.ReadInt32(30400)).ToArgb()
     Private _commercialName As String = ""
     Private _elapsedSeconds As Double = PayloadReader.ReadDouble(30404)
 

@@ -9,8 +9,8 @@ Partial Public Class frm_PrincipalTPV
     Private Const amplimes As Integer = 0
 
     ' Datos de soporte de la instalación (tabla datos).
-    Private emailcontacto_Click As String = DatabaseHelper.LeerDato("emailcontacto")
-    Private correosoporte_click As String = DatabaseHelper.LeerDato("correosoporte")
+    Private emailcontacto As String = DatabaseHelper.LeerDato("emailcontacto")
+    Private correosoporte As String = DatabaseHelper.LeerDato("correosoporte")
     Private correosoportetextil As String = DatabaseHelper.LeerDato("correosoportetextil")
     Private p_sitio_web As String = DatabaseHelper.LeerDato("sitio_web")
     Private compgestion As String = DatabaseHelper.LeerDato("compgestion")
@@ -180,8 +180,8 @@ Partial Public Class frm_PrincipalTPV
         ' Rotates the banner text left by nine characters each tick, so "ABCDEFGHIJKL" becomes
         ' "JKLABCDEFGHI". Text of nine characters or fewer comes back unchanged, because Mid
         ' returns an empty string and Left returns the whole text.
-        _pendingMessage = Mid(_pendingMessage, 10) + Strings.Left(_pendingMessage, 9)
-        lblBanner.Text = _pendingMessage
+        _bannerText = Mid(_bannerText, 10) + Strings.Left(_bannerText, 9)
+        lblBanner.Text = _bannerText
 
     End Sub
 
@@ -213,12 +213,12 @@ Partial Public Class frm_PrincipalTPV
 
     Private Sub OpenSupportMail(sender As Object, e As EventArgs) Handles Button1.Click
 
-        Dim QuienAtiende As String = emailcontacto_Click
+        Dim QuienAtiende As String = emailcontacto
 
         ' The compgestion check comes first, so a site matching both names gets
-        ' correosoporte_click.
+        ' correosoporte.
         If p_sitio_web.Contains(compgestion) = True Then
-            QuienAtiende = correosoporte_click
+            QuienAtiende = correosoporte
         ElseIf p_sitio_web.Contains(cTextil) = True Then
             QuienAtiende = correosoportetextil
         End If
@@ -259,7 +259,7 @@ Partial Public Class frm_PrincipalTPV
                 If (tiplic = 0) = True Then
 
                     ' miramos si es con certificado incluido,   RedimensionarNet junto con frmOpcionesVF 
-                    If _isRunning = True Then
+                    If _hasVeriFactu = True Then
                         Dim frB As New FacturacionElectronicaPV.RedimensionarNet(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName)
                         Dim frFV As FacturacionElectronicaPV.frmOpcionesVF = FacturacionElectronicaPV.frmOpcionesVF.Instance(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, frB, _sessionKey)
                         Dim dr2 As DialogResult = frFV.ShowDialog()

@@ -89,7 +89,7 @@ Partial Public Class frm_PrincipalTPV
     ''' Both flags start False when the form is constructed.
     ''' </summary>
     Private _isLoaded As Boolean
-    Private _isRunning As Boolean
+    Private _hasVeriFactu As Boolean
 
 End Class
 End Namespace
