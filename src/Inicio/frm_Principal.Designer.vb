@@ -17,14 +17,14 @@ Partial Class frm_Principal
     Friend WithEvents avisoPromo_1 As frmPromocion_1
 
     Private _avisoLimiteMostrado As Boolean
-    Private _isEnterpriseEdition As Boolean
+    Private _hasVeriFactu As Boolean
 
 #Region "Variables Utilidades"
     Dim _resizer As Utilidades.Redimensionar
     Dim _colorizer As Utilidades.Colorear
     Dim _languages As Utilidades.Idiomas
-    Dim _scaleX As Double
-    Dim _scaleY As Double
+    Dim _formWidth As Double
+    Dim _formHeight As Double
     Dim _connectionInfo As String
     Dim _database As ConexionBD
 

@@ -40,13 +40,13 @@ Partial Public Class frm_Principal
 
 #Region "Eventos"
     ''' <summary>
-    ''' Every branch needs a valid licence. Enterprise edition gets the VF options form. Otherwise,
+    ''' Every branch needs a valid licence. With VeriFactu on, the VF form opens. Otherwise,
     ''' once the limit notice has been shown, the PV form is used. The classic form, sized with the
     ''' shared _resizer, is used in the remaining case.
     ''' </summary>
     Private Sub OpenOptions(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdFacturaE.Click
         If ValidarLicencia() Then
-            If _isEnterpriseEdition Then
+            If _hasVeriFactu Then
                 Dim _vRedimension As New FacturacionElectronicaPV.RedimensionarNet(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName)
                 Dim f As FacturacionElectronicaPV.frmOpcionesVF = FacturacionElectronicaPV.frmOpcionesVF.Instance(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _vRedimension, _connectionInfo)
                 Dim result As DialogResult = f.ShowDialog

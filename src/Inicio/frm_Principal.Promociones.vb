@@ -256,8 +256,8 @@ Partial Public Class frm_Principal
         ' This rotates the text only when the start position is one more than the count. For
         ' example, start 2 and count 1 turn "Tienda" into "iendaT". Mid throws if the start is
         ' below 1.
-        _userName = Mid(_userName, PayloadReader.ReadInt32(19280)) + Strings.Left(_userName, PayloadReader.ReadInt32(19284))
-        lblBanner.Text = _userName
+        _bannerText = Mid(_bannerText, PayloadReader.ReadInt32(19280)) + Strings.Left(_bannerText, PayloadReader.ReadInt32(19284))
+        lblBanner.Text = _bannerText
     End Sub
 #End Region
 

@@ -100,22 +100,22 @@ Partial Public Class frm_Principal
         ' column is null, the same code is used and the customer table is updated locally.
         If dr.Read Then
             If IsDBNull(dr("pedirempleadocaja")) Then
-                _cashierCode = "CLI-00000"
+                _defaultCustomerCode = "CLI-00000"
                 _database.Update_BD_Local("clientes", "clientes", "", True, "Se insertó al no encontrar el cliente por defecto", True, "", "", "", -1)
 
             Else
-                _cashierCode = dr("pedirempleadocaja")
+                _defaultCustomerCode = dr("pedirempleadocaja")
             End If
 
         Else
-            _cashierCode = "CLI-00000" 'Establecemos el cliente por defecto
+            _defaultCustomerCode = "CLI-00000" 'Establecemos el cliente por defecto
             Dim ret As Integer = _database.GrabacionBD("insert into cliente_por_defecto values ('CLI-00000');")
         End If
 
         dr = _database.ConsultaBD_DataTableReader("select * from generales")
 
         If dr.Read Then
-            _languageCode = IIf(IsDBNull(dr("Nombre")), "", dr("Nombre"))
+            _commercialName = IIf(IsDBNull(dr("Nombre")), "", dr("Nombre"))
         End If
 
         dr = _database.ConsultaBD_DataTableReader("select pedirempleadocaja from configuracion")

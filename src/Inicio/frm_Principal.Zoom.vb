@@ -12,8 +12,8 @@ Partial Public Class frm_Principal
 
 
     Private Sub RememberSize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.ResizeBegin
-        _scaleX = Me.Width
-        _scaleY = Me.Height
+        _formWidth = Me.Width
+        _formHeight = Me.Height
     End Sub
 
     ''' <summary>
@@ -30,14 +30,14 @@ Partial Public Class frm_Principal
         ' The form goes back to its old size before the call, so the resizer is handed old and new
         ' sizes separately. For example, dragging from 800x600 to 1000x750 sets the form to
         ' 800x600, then passes 800, 600, 1000, 750.
-        Me.Width = CInt(_scaleX)
-        Me.Height = CInt(_scaleY)
+        Me.Width = CInt(_formWidth)
+        Me.Height = CInt(_formHeight)
 
-        _resizer.CambiarTamaño(Me, _scaleX, _scaleY, Factor1, Factor2, True)
+        _resizer.CambiarTamaño(Me, _formWidth, _formHeight, Factor1, Factor2, True)
 
         ' The size after scaling becomes the baseline for the next resize or maximize.
-        _scaleX = Me.Width
-        _scaleY = Me.Height
+        _formWidth = Me.Width
+        _formHeight = Me.Height
 
     End Sub
 
@@ -52,12 +52,12 @@ Partial Public Class frm_Principal
             Dim Factor1, Factor2 As Double
             Factor1 = Me.Width
             Factor2 = Me.Height
-            Me.Width = CInt(_scaleX)
-            Me.Height = CInt(_scaleY)
-            _resizer.CambiarTamaño(Me, _scaleX, _scaleY, Factor1, Factor2, True)
+            Me.Width = CInt(_formWidth)
+            Me.Height = CInt(_formHeight)
+            _resizer.CambiarTamaño(Me, _formWidth, _formHeight, Factor1, Factor2, True)
 
-            _scaleX = Me.Width
-            _scaleY = Me.Height
+            _formWidth = Me.Width
+            _formHeight = Me.Height
 
         End If
 

@@ -11,15 +11,15 @@ Partial Public Class frm_Principal
     ''' Kept as packed ARGB integers so GenerarQR can rebuild the background and foreground colours
     ''' with Color.FromArgb.
     ''' </summary>
-    Private _intervalCounter As Integer = Color.FromArgb(PayloadReader.ReadInt32(20436), PayloadReader.ReadInt32(20440), PayloadReader.ReadInt32(20444), PayloadReader.ReadInt32(20448)).ToArgb()
-    Private _sceneIndex As Integer = Color.FromArgb(PayloadReader.ReadInt32(20452), PayloadReader.ReadInt32(20456), PayloadReader.ReadInt32(20460), PayloadReader.ReadInt32(20464)).ToArgb()
-    Private _cashierCode As String = ""
+    Private _qrBackColorArgb As Integer = Color.FromArgb(PayloadReader.ReadInt32(20436), PayloadReader.ReadInt32(20440), PayloadReader.ReadInt32(20444), PayloadReader.ReadInt32(20448)).ToArgb()
+    Private _qrForeColorArgb As Integer = Color.FromArgb(PayloadReader.ReadInt32(20452), PayloadReader.ReadInt32(20456), PayloadReader.ReadInt32(20460), PayloadReader.ReadInt32(20464)).ToArgb()
+    Private _defaultCustomerCode As String = ""
     Private _picBannerLeft As New PictureBox
     Private _picBannerRight As New PictureBox
     Private _currentLanguage As String = ""
     Private _elapsedMilliseconds As Integer = PayloadReader.ReadInt32(20468)
-    Private _userName As String = ""
-    Private _languageCode As String = ""
+    Private _bannerText As String = ""
+    Private _commercialName As String = ""
     Dim pedirempleadocaja As String = StringTable.ReadPrefixedString(30583)
 
     Public Sub New()
@@ -37,12 +37,12 @@ Partial Public Class frm_Principal
         ColorearME()
 
         ' Establecer las propiedades actuales del Sistema
-        _resizer.ObtenerDimensiones(_scaleX, _scaleY)
-        _resizer.CambiarTamaño(Me, Width, Height, _scaleX, _scaleY, PayloadReader.ReadInt32(20472) <> 0)
+        _resizer.ObtenerDimensiones(_formWidth, _formHeight)
+        _resizer.CambiarTamaño(Me, Width, Height, _formWidth, _formHeight, PayloadReader.ReadInt32(20472) <> 0)
         ' After the resize, the scale fields hold the form's new Width and Height instead of the
         ' dimensions read above.
-        _scaleX = Width
-        _scaleY = Height
+        _formWidth = Width
+        _formHeight = Height
         InitializeLanguage()
     End Sub
 
@@ -102,20 +102,20 @@ Partial Public Class frm_Principal
 
         Dim txtBanner As String = ReadAndDeleteStartupMessage()
         If Len(txtBanner) > 0 Then
-            ' PadLeft(1) turns an empty _userName into a single space, so "" plus "Oferta" gives "
+            ' PadLeft(1) turns an empty _bannerText into a single space, so "" plus "Oferta" gives "
             ' Oferta".
-            _userName = String.Concat(_userName.PadLeft(1, " "), txtBanner)
+            _bannerText = String.Concat(_bannerText.PadLeft(1, " "), txtBanner)
             lblBanner.Visible = True
             TmrBanner.Enabled = True
         End If
 
 
         TieneActivadoTicketbai()  ' averiguamos si el sistema tiene instalado TicketBai
-        _isEnterpriseEdition = TieneActivadoVeriFactu()
+        _hasVeriFactu = TieneActivadoVeriFactu()
         ' TieneActivadoTicketbai must run first, because it sets _avisoLimiteMostrado, which the
         ' TicketBai branch below reads.
-        If LCase(_languageCode) = StringTable.ReadPrefixedString(30324) Then _isEnterpriseEdition = True
-        If _isEnterpriseEdition Then
+        If LCase(_commercialName) = StringTable.ReadPrefixedString(30324) Then _hasVeriFactu = True
+        If _hasVeriFactu Then
             ' tiene Facturación Verifactu
             cmdFacturaE.Visible = True
             cmdFacturaE.Text = "VeriFactu"
@@ -129,7 +129,7 @@ Partial Public Class frm_Principal
         End If
         ' cmdFacturaE is shown for every language code except this one, whatever the flags above
         ' decided.
-        If LCase(_languageCode) <> StringTable.ReadPrefixedString(30324) Then
+        If LCase(_commercialName) <> StringTable.ReadPrefixedString(30324) Then
             cmdFacturaE.Visible = True
         End If
         ' Aligned with the row of cmdClinicas and the column of btAcercaDe.
@@ -244,8 +244,8 @@ Partial Public Class frm_Principal
         qrencoded.QRCodeEncodeMode = QRCodeEncoder.ENCODE_MODE.ALPHA_NUMERIC
         qrencoded.QRCodeScale = Integer.Parse(8)
         qrencoded.QRCodeVersion = 23
-        qrencoded.QRCodeBackgroundColor = Drawing.Color.FromArgb(_intervalCounter)
-        qrencoded.QRCodeForegroundColor = Drawing.Color.FromArgb(_sceneIndex)
+        qrencoded.QRCodeBackgroundColor = Drawing.Color.FromArgb(_qrBackColorArgb)
+        qrencoded.QRCodeForegroundColor = Drawing.Color.FromArgb(_qrForeColorArgb)
         Try
             imgQrSolver.Image = qrencoded.Encode(qrtext, System.Text.Encoding.UTF8)
             ' The image's right edge meets the left edge of cmd_Salir.
