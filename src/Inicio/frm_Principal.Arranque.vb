@@ -41,11 +41,9 @@ Partial Public Class frm_Principal
     End Sub
 
     Private Sub OpenLink(sender As System.Object, e As System.EventArgs) Handles cmdComprar.Click, imgQrSolver.Click, Button5.Click
-        Dim PedirPasword As Boolean
         Dim URLAutenticar As String
-        PedirPasword = False
         URLAutenticar = "https://pedidos.example:3577/buscapedidocliente/"
-        Dim Ventana1 = System.Diagnostics.Process.Start(URLAutenticar)
+        System.Diagnostics.Process.Start(URLAutenticar)
     End Sub
 
     ''' <summary>
@@ -118,7 +116,6 @@ Partial Public Class frm_Principal
     ''' with OK closes the form and ends this handler; the online one shows the licence notice first.
     ''' </summary>
     Private Sub RunStartupChecks(sender As Object, e As System.EventArgs) Handles Me.Shown
-        Dim MostrarAvisoActualizar = False
         Dim Licencia As LicenseChecker
         If DatabaseHelper.IsResizeAllowed(_resizer, _connectionInfo) Then
             Licencia = New LicenseChecker("", DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName)
@@ -174,7 +171,7 @@ Partial Public Class frm_Principal
         Else
             ' On every non-matching day the flag is set back to 1, so the next matching day finds
             ' it armed and shows the notice again.
-            Dim intRes As Integer = _database.GrabacionBD("Update personal_gt set f_Hasta_F_Inicio=1 where codUsuario=" & CLng(DatabaseHelper.BackupFileName))
+            _database.GrabacionBD("Update personal_gt set f_Hasta_F_Inicio=1 where codUsuario=" & CLng(DatabaseHelper.BackupFileName))
         End If
 
         If MostrarAviso Then
@@ -196,7 +193,7 @@ Partial Public Class frm_Principal
                     Dim posicion As New Point(0, 0)
                     Dim tamaño As New Size(1920, 1080)
                     Dim frmDialogoCertificanop As New FacturacionElectronicaPV.frmAvisoCertificado(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, _connectionInfo, posicion, tamaño)
-                    Dim ResultadoDialogo As DialogResult = frmDialogoCertificanop.ShowDialog()
+                    frmDialogoCertificanop.ShowDialog()
                 End If
             End If
         End If
@@ -209,7 +206,7 @@ Partial Public Class frm_Principal
                     Dim posicion As New Point(0, 0)
                     Dim tamaño As New Size(1920, 1080)
                     Dim frmDialogoCertificanop As New FacturacionElectronicaPV.frmAvisoCertificado(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, _connectionInfo, posicion, tamaño)
-                    Dim ResultadoDialogo As DialogResult = frmDialogoCertificanop.ShowDialog()
+                    frmDialogoCertificanop.ShowDialog()
                 End If
             End If
         End If

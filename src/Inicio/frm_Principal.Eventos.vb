@@ -49,14 +49,14 @@ Partial Public Class frm_Principal
             If _hasVeriFactu Then
                 Dim _vRedimension As New FacturacionElectronicaPV.RedimensionarNet(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName)
                 Dim f As FacturacionElectronicaPV.frmOpcionesVF = FacturacionElectronicaPV.frmOpcionesVF.Instance(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _vRedimension, _connectionInfo)
-                Dim result As DialogResult = f.ShowDialog
+                f.ShowDialog()
             ElseIf _avisoLimiteMostrado Then
                 Dim _vRedimension As New FacturacionElectronicaPV.RedimensionarNet(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName)
                 Dim f As FacturacionElectronicaPV.frmOpciones = FacturacionElectronicaPV.frmOpciones.Instance(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _vRedimension, _connectionInfo)
-                Dim result As DialogResult = f.ShowDialog
+                f.ShowDialog()
             Else
                 Dim f As FacturacionElectronica.frmOpciones = FacturacionElectronica.frmOpciones.Instance(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _resizer, _connectionInfo)
-                Dim result As DialogResult = f.ShowDialog
+                f.ShowDialog()
             End If
         End If
     End Sub
@@ -73,7 +73,7 @@ Partial Public Class frm_Principal
     Private Sub OpenAttendance(sender As Object, e As EventArgs) Handles cmdAsistencia.Click
         If ValidarLicencia() Then
             Dim f As Asistencia.frmPrincipal = Asistencia.frmPrincipal.Instance(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _resizer, _connectionInfo)
-            Dim result As DialogResult = f.ShowDialog
+            f.ShowDialog()
         End If
     End Sub
     ''' <summary>
@@ -111,7 +111,7 @@ Partial Public Class frm_Principal
                         Dim vPosicion As New Point(450, 200)
                         Dim vTamaño As New Size(580, 350)
                         Dim f As New FacturacionElectronicaPV.frmEnviosPendientes(_database._conexion, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, "ADMINISTRADOR", vPosicion, vTamaño)
-                        Dim result As DialogResult = f.ShowDialog
+                        f.ShowDialog()
                     End If
                 End If
             End If
@@ -146,7 +146,7 @@ Partial Public Class frm_Principal
     End Sub
     Private Sub OpenTestimonials(sender As Object, e As EventArgs)
         Dim f As Asistencia.frmTestimonio = Asistencia.frmTestimonio.Instance(AccessDatabase.DatabaseHelper.Connection, AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _resizer, _connectionInfo)
-        Dim result As DialogResult = f.ShowDialog
+        f.ShowDialog()
     End Sub
     ''' <summary>
     ''' Ends every running Asistente2025 process and then starts a fresh one. Nothing happens if the
@@ -172,7 +172,7 @@ Partial Public Class frm_Principal
             Dim process2 As New Process()
             process2.StartInfo.FileName = _sCaminoIA
             process2.StartInfo.Arguments = arguments
-            Dim result As Boolean = process2.Start()
+            process2.Start()
         End If
     End Sub
     ''' <summary>
@@ -182,8 +182,6 @@ Partial Public Class frm_Principal
     Private Sub ShowNewDesignDialog(sender As Object, e As EventArgs) Handles lbldiseñonuevo.Click
         Dim F = New frmDiseñoNuevo(AccessDatabase.DatabaseHelper.BackupDirectory, AccessDatabase.DatabaseHelper.BackupFileName, _connectionInfo)
         If F.ShowDialog() = DialogResult.OK Then
-            Dim Existe_Nuevo As Boolean
-            Existe_Nuevo = System.IO.File.Exists(AccessDatabase.DatabaseHelper.AppDirectory & "\motor\datamarketv6\datamarketv6.exe")
             MsgBox("Se ha cambiado el diseño, ABRE de nuevo el programa", vbInformation, "Informacion")
             Me.Close()
         End If

@@ -198,7 +198,7 @@ Partial Public Class frm_Principal
 #Region " Sección - Instalacion de latest report "
     Public Sub instalarReport()
         Dim f As New frmPrimeraInstalacion
-        Dim resultado As DialogResult = f.ShowDialog
+        f.ShowDialog()
     End Sub
 
 #End Region
@@ -227,7 +227,7 @@ Partial Public Class frm_Principal
         posicion.Y = Me.Top + PayloadReader.ReadInt32(17380) + frHijo.Top + cmd_Salir.Top - PayloadReader.ReadInt32(17384)
         Dim tamano As New Size(Me.Width - posicion.X - PayloadReader.ReadInt32(17388), Me.Height - posicion.Y - PayloadReader.ReadInt32(17392))
         Dim fr As New ServicioCorreos.frmEnvioRecordatorios(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, _resizer, posicion, tamano, _connectionInfo)
-        Dim resultado As DialogResult = fr.ShowDialog()
+        fr.ShowDialog()
     End Sub
 
     Private Function LeerValorBd() As Boolean

@@ -109,7 +109,7 @@ Partial Public Class frm_Principal
 
         Else
             _defaultCustomerCode = "CLI-00000" 'Establecemos el cliente por defecto
-            Dim ret As Integer = _database.GrabacionBD("insert into cliente_por_defecto values ('CLI-00000');")
+            _database.GrabacionBD("insert into cliente_por_defecto values ('CLI-00000');")
         End If
 
         dr = _database.ConsultaBD_DataTableReader("select * from generales")

@@ -159,13 +159,12 @@ Partial Public Class frm_Principal
         Dim objconex As New ConexionBD(DatabaseHelper.Connection)
         Dim MTablaDatatableReader1 As DataTableReader = objconex.ConsultaBD_DataTableReader(mConsSelectTodosIdiomas)
         lbIdiomas.Items.Clear()
-        Dim mcont As Integer
         ' The install entry is always first, ahead of the languages read from the database.
-        Dim mIdioma = lbIdiomas.Items.Add(ConstIdiomaInstall)
+        lbIdiomas.Items.Add(ConstIdiomaInstall)
 
         While MTablaDatatableReader1.Read()
             ' The suffix is removed for display only. ApplyLanguageSelection appends it again.
-            mcont = lbIdiomas.Items.Add(Replace(CStr(MTablaDatatableReader1.Item("idioma")), ConstVarLetraENIdiomas, ""))
+            lbIdiomas.Items.Add(Replace(CStr(MTablaDatatableReader1.Item("idioma")), ConstVarLetraENIdiomas, ""))
         End While
     End Sub
 

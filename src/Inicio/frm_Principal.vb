@@ -163,7 +163,7 @@ Partial Public Class frm_Principal
             End If
         Else
             activado = False
-            Dim res As Integer = _database.GrabacionBD(StringTable.ReadPrefixedString(30588))
+            _database.GrabacionBD(StringTable.ReadPrefixedString(30588))
         End If
         Consulta.Close()
         Return activado
@@ -227,7 +227,7 @@ Partial Public Class frm_Principal
             End If
         Else
             _avisoLimiteMostrado = False
-            Dim res As Integer = _database.GrabacionBD(StringTable.ReadPrefixedString(30878))
+            _database.GrabacionBD(StringTable.ReadPrefixedString(30878))
         End If
         Consulta.Close()
 
@@ -242,7 +242,7 @@ Partial Public Class frm_Principal
         Dim qrtext As String = "hola"
         Dim qrencoded As QRCodeEncoder = New QRCodeEncoder()
         qrencoded.QRCodeEncodeMode = QRCodeEncoder.ENCODE_MODE.ALPHA_NUMERIC
-        qrencoded.QRCodeScale = Integer.Parse(8)
+        qrencoded.QRCodeScale = 8
         qrencoded.QRCodeVersion = 23
         qrencoded.QRCodeBackgroundColor = Drawing.Color.FromArgb(_qrBackColorArgb)
         qrencoded.QRCodeForegroundColor = Drawing.Color.FromArgb(_qrForeColorArgb)
