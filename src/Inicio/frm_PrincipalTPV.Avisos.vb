@@ -92,7 +92,7 @@ Partial Public Class frm_PrincipalTPV
                     Dim posAux As New Point(0, 0)
                     Dim tamAux As New Size(0, 0)
                     Dim frmCertificado = New FacturacionElectronicaPV.frmAvisoCertificado(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, _sessionKey, posAux, tamAux)
-                    Dim Resultado = frmCertificado.ShowDialog()
+                    frmCertificado.ShowDialog()
                 End If
             End If
         End If
@@ -109,7 +109,7 @@ Partial Public Class frm_PrincipalTPV
                     Dim posAux As New Point(0, 0)
                     Dim tamAux As New Size(0, 0)
                     Dim frmCertificado = New FacturacionElectronicaPV.frmAvisoCertificado(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, _sessionKey, posAux, tamAux)
-                    Dim Resultado = frmCertificado.ShowDialog()
+                    frmCertificado.ShowDialog()
                 End If
             End If
         End If
@@ -189,7 +189,7 @@ Partial Public Class frm_PrincipalTPV
         Else
             'No se han enviado mail, no hemos vuelto a pedir confirmacion de la actualizacion, entonces introducimos el boton para confirmar que ya se instalado
             Dim CadenaInsert As String = "INSERT INTO MailsEnviados (`AsuntoMensaje`, `MensajeError`,`enviado`) VALUES ('-- Actualizacion Instalada', '--aviso actualizacion mostrado al usuario',-1)"
-            Dim res = _dbConnection.GrabacionBD(CadenaInsert)
+            _dbConnection.GrabacionBD(CadenaInsert)
             Mostrar = False
         End If
         ' The reader stays open during the insert in the branch above and is closed only here.

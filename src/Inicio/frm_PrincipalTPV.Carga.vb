@@ -125,7 +125,7 @@ Partial Public Class frm_PrincipalTPV
         If _licenseHelper.ObtenerEscala() > PayloadReader.ReadInt32(26568) Then
             If DatabaseHelper.TryIncrementCounter(_dbConnection) Then
                 Dim Preguntar_Escala As New Utilidades.frmEscala
-                Dim TR As DialogResult = Preguntar_Escala.ShowDialog()
+                Preguntar_Escala.ShowDialog()
             End If
         End If
 
@@ -215,7 +215,7 @@ Partial Public Class frm_PrincipalTPV
             End If
         Else
             TieneActivadoVeriFactu = CBool(PayloadReader.ReadInt32(26604))
-            Dim n As Integer = _dbConnection.GrabacionBD(StringTable.ReadPrefixedString(30588))
+            _dbConnection.GrabacionBD(StringTable.ReadPrefixedString(30588))
         End If
         lector.Close()
 
@@ -232,7 +232,7 @@ Partial Public Class frm_PrincipalTPV
         Dim m As New QRCodeEncoder
         m.QRCodeEncodeMode = PayloadReader.ReadInt32(26608)
 
-        m.QRCodeScale = Integer.Parse(PayloadReader.ReadInt32(26612))
+        m.QRCodeScale = PayloadReader.ReadInt32(26612)
         m.QRCodeVersion = PayloadReader.ReadInt32(26616)
 
         m.QRCodeBackgroundColor = System.Drawing.Color.FromArgb(_qrBackColorArgb)

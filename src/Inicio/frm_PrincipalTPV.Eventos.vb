@@ -296,7 +296,7 @@ Partial Public Class frm_PrincipalTPV
             path = ActualizaPathTEXTIL
         End If
 
-        Dim prc12 As Process = Process.Start(path)
+        Process.Start(path)
 
     End Sub
 
@@ -322,7 +322,7 @@ Partial Public Class frm_PrincipalTPV
                         Dim loca As New Drawing.Point(20, 200)
                         Dim tamA As New Size(500, 350)
                         Dim frmR As New FacturacionElectronicaPV.frmEnviosPendientes(_dbConnection._conexion, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, "Envios Pendientes de enviar a FACE-SS", loca, tamA)
-                        Dim dr As DialogResult = frmR.ShowDialog()
+                        frmR.ShowDialog()
                     End If
                 End If
             End If

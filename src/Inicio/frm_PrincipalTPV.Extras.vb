@@ -64,7 +64,7 @@ Partial Public Class frm_PrincipalTPV
             proc.StartInfo.FileName = strAsistenteVirtual
             proc.StartInfo.Arguments = args
 
-            Dim salidaCorreo As Boolean = proc.Start()
+            proc.Start()
 
         End If
 
@@ -77,7 +77,7 @@ Partial Public Class frm_PrincipalTPV
         ' Only OK writes the file, asks for a restart and closes this window; cancelling changes
         ' nothing.
         If frm.ShowDialog = DialogResult.OK Then
-            Dim ini As Boolean = DatabaseHelper.TryCreateFile(DatabaseHelper.AppDirectory + StringTable.ReadPrefixedString(35084))
+            DatabaseHelper.TryCreateFile(DatabaseHelper.AppDirectory + StringTable.ReadPrefixedString(35084))
             MsgBox("Reinicie el Seldador para que vea los cambios en el diseño del programa.", vbOKOnly + vbInformation, "Aviso")
             Me.Close()
         End If

@@ -91,8 +91,8 @@ Partial Public Class frm_PrincipalTPV
 
     Private Sub OpenAttendance(sender As Object, e As EventArgs) Handles cmdAsistencia.Click
         Dim frm As Asistencia.frmPrincipal = Asistencia.frmPrincipal.Instance(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, _resizer, _sessionKey)
-        ' Shown modally. The result is stored but does not change anything here.
-        Dim dr As DialogResult = frm.ShowDialog()
+        ' Shown modally. The result does not change anything here.
+        frm.ShowDialog()
 
     End Sub
 
@@ -109,7 +109,7 @@ Partial Public Class frm_PrincipalTPV
         If dr = Windows.Forms.DialogResult.OK Then
             ' The window closes once the user acknowledges the message. The new connection
             ' settings take effect only after a restart.
-            Dim msgres As VB.MsgBoxResult = MsgBox("Reinicie el programa para que los cambios tengan efecto.", MsgBoxStyle.OkOnly, "AVISO IMPORTANTE")
+            MsgBox("Reinicie el programa para que los cambios tengan efecto.", MsgBoxStyle.OkOnly, "AVISO IMPORTANTE")
             Me.Close()
         End If
     End Sub

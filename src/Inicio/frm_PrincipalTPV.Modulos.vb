@@ -94,14 +94,13 @@ Partial Public Class frm_PrincipalTPV
 
     Private Sub OpenHelp2(sender As Object, e As EventArgs)
         Dim controlhijo As String = ""
-        Dim vieneavisos As Boolean = False
         ' The local help always opens, and TPV editions also open the online help page in the
         ' default browser.
         _resizer.AbrirAyuda(controlhijo, Application.StartupPath & My.Resources.fsini)
 
         If miSistema.versinstalando.Contains(FacturacionElectronicaPV.TypeAplicacion.TPV.ToString) Then
             Dim ventanaWeb As String = My.Resources.urlAyudaNet
-            Dim frm As Process = Process.Start(ventanaWeb)
+            Process.Start(ventanaWeb)
 
         End If
 
@@ -142,7 +141,7 @@ Partial Public Class frm_PrincipalTPV
             Dim s As Promociones.frm_PrincipalTPV = Promociones.frm_PrincipalTPV.Instance(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, _resizer, _sessionKey)
             ' Promotions opens modally, so the menu waits until it closes. The dialog result is
             ' not used.
-            Dim r As DialogResult = s.ShowDialog
+            s.ShowDialog()
         End If
     End Sub
 
