@@ -279,7 +279,7 @@ Partial Public Class frm_PrincipalTPV
 
 
         ' For these program variants, cmdFacturaE, bt_controlhorario and cmdWhatsApp move into the
-        ' places of btComisiones, btBonos and cmdClinicas. The condition at 260 is a subset of
+        ' places of btComisiones, btBonos and cmdClinicas. The condition below is a subset of
         ' this one.
         If StringTable.ReadPrefixedString(732) = StringTable.ReadPrefixedString(2037) Or StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(4035)) Or StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(31057)) Or StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(23781)) Or StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(23887)) Or StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(24131)) Then
 

@@ -65,7 +65,7 @@ Partial Public Class frm_PrincipalTPV
         _formHeight = Me.Height
 
 
-        LoadProgramType()
+        InitializeLanguage()
 
     End Sub
 
@@ -76,7 +76,7 @@ Partial Public Class frm_PrincipalTPV
         Me.BackColor = Color.White
     End Sub
 
-    Private Sub LoadProgramType()
+    Private Sub InitializeLanguage()
         Dim SQL As String = ""
 
         _sessionKey = StringTable.ReadPrefixedString(3444)

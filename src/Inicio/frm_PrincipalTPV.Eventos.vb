@@ -143,7 +143,7 @@ Partial Public Class frm_PrincipalTPV
     End Sub
 
 #Region "PromoMesNavidad"
-    Private Sub StartPromoPanel(sender As Object, e As EventArgs) Handles tmr_Promo_1.Tick
+    Private Sub UpdatePromoCountdown(sender As Object, e As EventArgs) Handles tmr_Promo_1.Tick
 
         DatabaseHelper.UpdateRemainingTime(_lastCheckTime, _elapsedTicks, lblHoras, frPromocion_1, tmr_Promo_1)
 
