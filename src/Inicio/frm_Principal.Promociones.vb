@@ -244,7 +244,7 @@ Partial Public Class frm_Principal
 
 #Region "Banner promociones"
     Private Sub cmdComprarPromo_Click(sender As Object, e As EventArgs) Handles cmdComprarPromo.Click
-        OpenLink(cmdComprar, EventArgsHolder.Args)
+        OpenLink(cmdComprar, EventArgs.Empty)
         ' CLng of an unset Tag gives 0, so a click before any offer was shown saves status for id
         ' 0. If OpenLink throws, nothing is saved.
         DatabaseHelper.SaveStatusUpdate(CLng(lblDescuento.Tag))

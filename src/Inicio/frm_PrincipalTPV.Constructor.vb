@@ -33,7 +33,7 @@ Partial Public Class frm_PrincipalTPV
         ' text.
         If txt_SQL_R_Conex.Contains(StringTable.ReadPrefixedString(3095)) Then
 
-            Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(System.Type.GetTypeFromHandle(MainTpvFormTypes.GetTypeHandle()))
+            Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_PrincipalTPV))
             Me.Icon = CType(resources.GetObject(StringTable.ReadPrefixedString(53212)), System.Drawing.Icon)
 
             ' The alternate panel takes the TPV panel's position, so switching visibility shows it
