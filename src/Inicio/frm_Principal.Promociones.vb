@@ -244,7 +244,7 @@ Partial Public Class frm_Principal
 
 #Region "Banner promociones"
     Private Sub cmdComprarPromo_Click(sender As Object, e As EventArgs) Handles cmdComprarPromo.Click
-        OpenLink(cmdComprar, EventArgsHolder.Args)
+        OpenLink(cmdComprar, EventArgs.Empty)
         ' CLng of an unset Tag gives 0, so a click before any offer was shown saves status for id
         ' 0. If OpenLink throws, nothing is saved.
         DatabaseHelper.SaveStatusUpdate(CLng(lblDescuento.Tag))
@@ -256,8 +256,8 @@ Partial Public Class frm_Principal
         ' This rotates the text only when the start position is one more than the count. For
         ' example, start 2 and count 1 turn "Tienda" into "iendaT". Mid throws if the start is
         ' below 1.
-        _userName = Mid(_userName, PayloadReader.ReadInt32(19280)) + Strings.Left(_userName, PayloadReader.ReadInt32(19284))
-        lblBanner.Text = _userName
+        _bannerText = Mid(_bannerText, PayloadReader.ReadInt32(19280)) + Strings.Left(_bannerText, PayloadReader.ReadInt32(19284))
+        lblBanner.Text = _bannerText
     End Sub
 #End Region
 

@@ -100,22 +100,22 @@ Partial Public Class frm_Principal
         ' column is null, the same code is used and the customer table is updated locally.
         If dr.Read Then
             If IsDBNull(dr("pedirempleadocaja")) Then
-                _cashierCode = "CLI-00000"
+                _defaultCustomerCode = "CLI-00000"
                 _database.Update_BD_Local("clientes", "clientes", "", True, "Se insertó al no encontrar el cliente por defecto", True, "", "", "", -1)
 
             Else
-                _cashierCode = dr("pedirempleadocaja")
+                _defaultCustomerCode = dr("pedirempleadocaja")
             End If
 
         Else
-            _cashierCode = "CLI-00000" 'Establecemos el cliente por defecto
-            Dim ret As Integer = _database.GrabacionBD("insert into cliente_por_defecto values ('CLI-00000');")
+            _defaultCustomerCode = "CLI-00000" 'Establecemos el cliente por defecto
+            _database.GrabacionBD("insert into cliente_por_defecto values ('CLI-00000');")
         End If
 
         dr = _database.ConsultaBD_DataTableReader("select * from generales")
 
         If dr.Read Then
-            _languageCode = IIf(IsDBNull(dr("Nombre")), "", dr("Nombre"))
+            _commercialName = IIf(IsDBNull(dr("Nombre")), "", dr("Nombre"))
         End If
 
         dr = _database.ConsultaBD_DataTableReader("select pedirempleadocaja from configuracion")
@@ -185,7 +185,7 @@ Partial Public Class frm_Principal
 
 
     ''MENU DE INCIDENCIAS MARQUESINAS
-    Private Sub OnFormLoad(sender As Object, e As EventArgs) Handles cmdTipoRegistro.Click, lblTipoReg.Click, PictureBox17.Click, cmd_Ayuda.Click, Label18.Click, PictureBox18.Click, cmd_Terminal.Click, Label21.Click, PictureBox21.Click, cmd_usuario.Click, lblUsuario.Click, PictureBox20.Click, cmd_Hora.Click, lblHora.Click, PictureBox19.Click
+    Private Sub OnMarqueeClick(sender As Object, e As EventArgs) Handles cmdTipoRegistro.Click, lblTipoReg.Click, PictureBox17.Click, cmd_Ayuda.Click, Label18.Click, PictureBox18.Click, cmd_Terminal.Click, Label21.Click, PictureBox21.Click, cmd_usuario.Click, lblUsuario.Click, PictureBox20.Click, cmd_Hora.Click, lblHora.Click, PictureBox19.Click
         frMarquesina.Visible = True
         tmrInfo.Enabled = True
         tmrMovInfo.Enabled = True
@@ -213,7 +213,7 @@ Partial Public Class frm_Principal
         lbl_Reloj.Text = TimeOfDay
     End Sub
 
-    Private Sub OnClockShowTick(sender As Object, e As EventArgs) Handles Panel7.Click, lbl_hora_2.Click, PictureBox24.Click, cmdHora.Click
+    Private Sub OnClockShowClick(sender As Object, e As EventArgs) Handles Panel7.Click, lbl_hora_2.Click, PictureBox24.Click, cmdHora.Click
         Call SetClockPanelVisibility("CERRAR")
     End Sub
 
@@ -231,11 +231,11 @@ Partial Public Class frm_Principal
         End Select
     End Sub
 
-    Private Sub OnClockHideTick(sender As Object, e As EventArgs) Handles cmdSalirHora.Click
-        Call HideClockPanelIfIdle("CERRAR")
+    Private Sub OnClockHideClick(sender As Object, e As EventArgs) Handles cmdSalirHora.Click
+        Call HideClockPanel("CERRAR")
     End Sub
 
-    Private Sub HideClockPanelIfIdle(ByVal accion As String)
+    Private Sub HideClockPanel(ByVal accion As String)
         Select Case accion
             Case "CERRAR"
                 fr_Reloj.Visible = False

@@ -79,9 +79,9 @@ Partial Public Class frm_PrincipalTPV
         Dim Resultado As String = ReadBannerTextFile()
 
         If Len(Resultado) > PayloadReader.ReadInt32(26512) Then
-            ' Pads _pendingMessage to a fixed width with a fill character, then appends the file
+            ' Pads _bannerText to a fixed width with a fill character, then appends the file
             ' text. The banner and its timer start only when the file returned text.
-            _pendingMessage = _pendingMessage.PadLeft(PayloadReader.ReadInt32(26516), ChrW(PayloadReader.ReadInt32(26520))) & Resultado
+            _bannerText = _bannerText.PadLeft(PayloadReader.ReadInt32(26516), ChrW(PayloadReader.ReadInt32(26520))) & Resultado
 
             lblBanner.Visible = CBool(PayloadReader.ReadInt32(26524))
             TmrBanner.Enabled = CBool(PayloadReader.ReadInt32(26528))
@@ -91,20 +91,20 @@ Partial Public Class frm_PrincipalTPV
         ' Must run before the checks below, because it sets _isLoaded.
         TieneActivadoTicketbai()
 
-        _isRunning = TieneActivadoVeriFactu()
+        _hasVeriFactu = TieneActivadoVeriFactu()
 
         ' Order matters here: each later assignment overrides the earlier ones. When
         ' _commercialName doesn't match, the final If decides whether cmdFacturaE is visible,
         ' whatever the two flags say.
         If _isLoaded OrElse LCase(_commercialName) = StringTable.ReadPrefixedString(30324) Then
-            _isRunning = CBool(PayloadReader.ReadInt32(26544))
+            _hasVeriFactu = CBool(PayloadReader.ReadInt32(26544))
         End If
 
         If _isLoaded Then
             cmdFacturaE.Visible = CBool(PayloadReader.ReadInt32(26548))
             cmdFacturaE.Text = StringTable.ReadPrefixedString(30388)
         End If
-        If _isRunning Then
+        If _hasVeriFactu Then
             cmdFacturaE.Visible = CBool(PayloadReader.ReadInt32(26552))
             cmdFacturaE.Text = StringTable.ReadPrefixedString(30337)
         End If
@@ -125,7 +125,7 @@ Partial Public Class frm_PrincipalTPV
         If _licenseHelper.ObtenerEscala() > PayloadReader.ReadInt32(26568) Then
             If DatabaseHelper.TryIncrementCounter(_dbConnection) Then
                 Dim Preguntar_Escala As New Utilidades.frmEscala
-                Dim TR As DialogResult = Preguntar_Escala.ShowDialog()
+                Preguntar_Escala.ShowDialog()
             End If
         End If
 
@@ -215,7 +215,7 @@ Partial Public Class frm_PrincipalTPV
             End If
         Else
             TieneActivadoVeriFactu = CBool(PayloadReader.ReadInt32(26604))
-            Dim n As Integer = _dbConnection.GrabacionBD(StringTable.ReadPrefixedString(30588))
+            _dbConnection.GrabacionBD(StringTable.ReadPrefixedString(30588))
         End If
         lector.Close()
 
@@ -232,11 +232,11 @@ Partial Public Class frm_PrincipalTPV
         Dim m As New QRCodeEncoder
         m.QRCodeEncodeMode = PayloadReader.ReadInt32(26608)
 
-        m.QRCodeScale = Integer.Parse(PayloadReader.ReadInt32(26612))
+        m.QRCodeScale = PayloadReader.ReadInt32(26612)
         m.QRCodeVersion = PayloadReader.ReadInt32(26616)
 
-        m.QRCodeBackgroundColor = System.Drawing.Color.FromArgb(_lastIndex)
-        m.QRCodeForegroundColor = System.Drawing.Color.FromArgb(_secondaryColorArgb)
+        m.QRCodeBackgroundColor = System.Drawing.Color.FromArgb(_qrBackColorArgb)
+        m.QRCodeForegroundColor = System.Drawing.Color.FromArgb(_qrForeColorArgb)
 
         Try
 
@@ -279,7 +279,7 @@ Partial Public Class frm_PrincipalTPV
 
 
         ' For these program variants, cmdFacturaE, bt_controlhorario and cmdWhatsApp move into the
-        ' places of btComisiones, btBonos and cmdClinicas. The condition at 260 is a subset of
+        ' places of btComisiones, btBonos and cmdClinicas. The condition below is a subset of
         ' this one.
         If StringTable.ReadPrefixedString(732) = StringTable.ReadPrefixedString(2037) Or StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(4035)) Or StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(31057)) Or StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(23781)) Or StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(23887)) Or StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(24131)) Then
 

@@ -11,10 +11,10 @@ Partial Public Class frm_PrincipalTPV
     ''' </summary>
     Dim _dbConnection As Utilidades.ConexionBD = New Utilidades.ConexionBD(DatabaseHelper.Connection)
     Private _elapsedTicks As Long = PayloadReader.ReadInt32(30368)
-    Private _pendingMessage As String = ""
+    Private _bannerText As String = ""
     Private _cachedText As String = ""
-    Private _lastIndex As Integer = Color.FromArgb(PayloadReader.ReadInt32(30372), PayloadReader.ReadInt32(30376), PayloadReader.ReadInt32(30380), PayloadReader.ReadInt32(30384)).ToArgb()
-    Private _secondaryColorArgb As Integer = Color.FromArgb(PayloadReader.ReadInt32(30388), PayloadReader.ReadInt32(30392), PayloadReader.ReadInt32(30396), PayloadReader.ReadInt32(30400)).ToArgb()
+    Private _qrBackColorArgb As Integer = Color.FromArgb(PayloadReader.ReadInt32(30372), PayloadReader.ReadInt32(30376), PayloadReader.ReadInt32(30380), PayloadReader.ReadInt32(30384)).ToArgb()
+    Private _qrForeColorArgb As Integer = Color.FromArgb(PayloadReader.ReadInt32(30388), PayloadReader.ReadInt32(30392), PayloadReader.ReadInt32(30396), PayloadReader.ReadInt32(30400)).ToArgb()
     Private _commercialName As String = ""
     Private _elapsedSeconds As Double = PayloadReader.ReadDouble(30404)
 
@@ -33,7 +33,7 @@ Partial Public Class frm_PrincipalTPV
         ' text.
         If txt_SQL_R_Conex.Contains(StringTable.ReadPrefixedString(3095)) Then
 
-            Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(System.Type.GetTypeFromHandle(MainTpvFormTypes.GetTypeHandle()))
+            Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_PrincipalTPV))
             Me.Icon = CType(resources.GetObject(StringTable.ReadPrefixedString(53212)), System.Drawing.Icon)
 
             ' The alternate panel takes the TPV panel's position, so switching visibility shows it
@@ -65,7 +65,7 @@ Partial Public Class frm_PrincipalTPV
         _formHeight = Me.Height
 
 
-        LoadProgramType()
+        InitializeLanguage()
 
     End Sub
 
@@ -76,7 +76,7 @@ Partial Public Class frm_PrincipalTPV
         Me.BackColor = Color.White
     End Sub
 
-    Private Sub LoadProgramType()
+    Private Sub InitializeLanguage()
         Dim SQL As String = ""
 
         _sessionKey = StringTable.ReadPrefixedString(3444)
