@@ -118,7 +118,7 @@ Public Class PrincipalTests
         Sql("insert into personal (idpersonal, nombre) values (3, '" & DatabaseHelper.BackupDirectory & DatabaseHelper.BackupFileName & "')")
         Sql("insert into empleados (idempleado, idpersonal, IdCliente) values (5, 3, 7)")
         Sql("insert into cliente (idcliente, nombre, apellido1) values (7, 'Ana', 'Ruiz')")
-        Dim antes As Integer = DatabaseHelper.TimeoutSeconds
+        Dim antes As Integer = DatabaseHelper.AppUserId
         Using p = Principal()
             Try
                 Dim vistos = Atendiendo(Sub() Clic(Campo(p, "_cmd_NivelesAcceso")))
@@ -131,7 +131,7 @@ Public Class PrincipalTests
                 Assert.Equal(1L, Sql("select count(*) from auditoria_accesos where usuario = 7"))
                 Assert.False(p.IsDisposed)
             Finally
-                DatabaseHelper.TimeoutSeconds = antes
+                DatabaseHelper.AppUserId = antes
             End Try
         End Using
     End Sub

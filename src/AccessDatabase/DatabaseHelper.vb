@@ -12,7 +12,7 @@ Partial Module DatabaseHelper
     Public Const BuildNumber = 73
     Public Const ClinicCode = "GRATICLINICAS"
     Public AppDirectory As String = Application.StartupPath
-    Public TimeoutSeconds As Integer = PayloadReader.ReadInt32(66060)
+    Public AppUserId As Integer = PayloadReader.ReadInt32(66060)
 
     Public StatusText As String = ""
     Public LastError As String = ""

@@ -52,7 +52,7 @@ Partial Public Class frm_Principal
 
         ' OK ends the session and closes the main window. Any other result keeps it open and
         ' reloads the signed-in user before the audit entry, because that reload sets
-        ' TimeoutSeconds.
+        ' AppUserId.
         DR = frContraseña.ShowDialog()
 
         If DR = DialogResult.OK Then
@@ -60,7 +60,7 @@ Partial Public Class frm_Principal
             Me.Close()
         Else
             ObtenerUsuarioAplicacion()
-            DatabaseHelper.WriteAuditEntry(_database, DatabaseHelper.TimeoutSeconds, False)
+            DatabaseHelper.WriteAuditEntry(_database, DatabaseHelper.AppUserId, False)
             _colorizer.ColorearFormulario(Me)
 
         End If
@@ -141,20 +141,20 @@ Partial Public Class frm_Principal
 
         If dr.Read Then
             cmd_Terminal.Text = "Login: " & dr("idempleado")
-            ' TimeoutSeconds is -1 when there is no linked IdCliente, and otherwise takes the
+            ' AppUserId is -1 when there is no linked IdCliente, and otherwise takes the
             ' IdCliente value itself.
             If IsDBNull(dr("IdCliente")) Then
                 lblUsuario.Text = "SIN USUARIO"
                 lblInfoEmpleado.Text = lblUsuario.Text
                 cmdEmpleado.Text = lblUsuario.Text
-                DatabaseHelper.TimeoutSeconds = -1
+                DatabaseHelper.AppUserId = -1
             Else
-                ' An empty value leaves the labels and TimeoutSeconds as they were.
+                ' An empty value leaves the labels and AppUserId as they were.
                 If dr("IdCliente").ToString.Length > 0 Then
                     lblUsuario.Text = GetEmployeeName(dr("IdCliente"))
                     lblInfoEmpleado.Text = lblUsuario.Text
                     cmdEmpleado.Text = lblUsuario.Text
-                    DatabaseHelper.TimeoutSeconds = dr("IdCliente")
+                    DatabaseHelper.AppUserId = dr("IdCliente")
                 End If
             End If
         End If
@@ -244,7 +244,7 @@ Partial Public Class frm_Principal
 
     Private Sub OnLockScreenClick(sender As Object, e As EventArgs) Handles cmd_NivelesAcceso.Click, frInfoEmpleado.Click, lblInfoEmpleado.Click, PictureBox23.Click, cmdEmpleado.Click
         ' This entry is written before the prompt, and PedirPassword writes another one after it.
-        DatabaseHelper.WriteAuditEntry(_database, DatabaseHelper.TimeoutSeconds, False)
+        DatabaseHelper.WriteAuditEntry(_database, DatabaseHelper.AppUserId, False)
         PedirPassword()
     End Sub
 

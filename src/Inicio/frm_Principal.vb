@@ -84,7 +84,7 @@ Partial Public Class frm_Principal
             PedirPassword()
             If IsDisposed Then Exit Sub
         Else
-            DatabaseHelper.WriteAuditEntry(_database, DatabaseHelper.TimeoutSeconds, True)
+            DatabaseHelper.WriteAuditEntry(_database, DatabaseHelper.AppUserId, True)
 
         End If
 

@@ -328,7 +328,7 @@ Partial Public Class frm_PrincipalTPV
             End If
         End If
         ' The audit entry is written on every close, whatever the e-invoice branch did.
-        DatabaseHelper.WriteAuditEntry(_dbConnection, DatabaseHelper.TimeoutSeconds, False)
+        DatabaseHelper.WriteAuditEntry(_dbConnection, DatabaseHelper.AppUserId, False)
 
     End Sub
 

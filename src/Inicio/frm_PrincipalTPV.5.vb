@@ -40,7 +40,7 @@ Partial Public Class frm_PrincipalTPV
             If IsDisposed Then Exit Sub
         Else
             lblNomUsuario.Text = StringTable.ReadPrefixedString(19071)
-            DatabaseHelper.WriteAuditEntry(_dbConnection, DatabaseHelper.TimeoutSeconds, CBool(PayloadReader.ReadInt32(26484))) 'Grabacion de BD de login sin contraseña
+            DatabaseHelper.WriteAuditEntry(_dbConnection, DatabaseHelper.AppUserId, CBool(PayloadReader.ReadInt32(26484))) 'Grabacion de BD de login sin contraseña
 
         End If
 
@@ -330,7 +330,7 @@ Partial Public Class frm_PrincipalTPV
                 ' Runs only after a successful password, and after lblNomUsuario has taken the
                 ' employee name from the dialog.
                 ObtenerUsuarioAplicacion()
-                DatabaseHelper.WriteAuditEntry(_dbConnection, DatabaseHelper.TimeoutSeconds, CBool(PayloadReader.ReadInt32(26680)))
+                DatabaseHelper.WriteAuditEntry(_dbConnection, DatabaseHelper.AppUserId, CBool(PayloadReader.ReadInt32(26680)))
             End If
 
         End If

@@ -10,18 +10,18 @@ Partial Public Class frm_PrincipalTPV
         ' apostrophe in the folder or file name cannot end the SQL string literal early.
         Dim BD_Remoto As DataTableReader = _dbConnection.ConsultaBD_DataTableReader(StringTable.ReadPrefixedString(31852) & Replace(DatabaseHelper.BackupDirectory, "'", "''") & Replace(DatabaseHelper.BackupFileName, "'", "''") & StringTable.ReadPrefixedString(522))
 
-        ' If no row comes back, TimeoutSeconds keeps whatever value it already had.
+        ' If no row comes back, AppUserId keeps whatever value it already had.
         If BD_Remoto.Read Then
 
             If IsDBNull(BD_Remoto.Item(StringTable.ReadPrefixedString(32018))) Then
-                DatabaseHelper.TimeoutSeconds = PayloadReader.ReadInt32(26684)
+                DatabaseHelper.AppUserId = PayloadReader.ReadInt32(26684)
             Else
                 ' A non-null value is taken only when its text is longer than the threshold; a
-                ' shorter value also leaves TimeoutSeconds unchanged.
+                ' shorter value also leaves AppUserId unchanged.
                 If BD_Remoto.Item(StringTable.ReadPrefixedString(32018)).ToString.Length > PayloadReader.ReadInt32(26688) Then
-                    ' The column value is converted implicitly to the type of TimeoutSeconds, so a
+                    ' The column value is converted implicitly to the type of AppUserId, so a
                     ' value that does not convert throws here.
-                    DatabaseHelper.TimeoutSeconds = BD_Remoto.Item(StringTable.ReadPrefixedString(32018))
+                    DatabaseHelper.AppUserId = BD_Remoto.Item(StringTable.ReadPrefixedString(32018))
                 End If
             End If
         End If

@@ -43,7 +43,7 @@ Partial Public Class frm_PrincipalTPV
     Private Sub RequirePassword(sender As Object, e As EventArgs) Handles cmd_NivelesAcceso.Click
         ' Inside an argument list, = compares rather than assigns. The third argument is therefore
         ' True only when subNivelAccesoDetallado is 1.
-        DatabaseHelper.WriteAuditEntry(_dbConnection, DatabaseHelper.TimeoutSeconds, subNivelAccesoDetallado = 1)
+        DatabaseHelper.WriteAuditEntry(_dbConnection, DatabaseHelper.AppUserId, subNivelAccesoDetallado = 1)
         PedirPassword()
     End Sub
 
