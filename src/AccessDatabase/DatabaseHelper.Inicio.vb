@@ -42,7 +42,7 @@ Partial Module DatabaseHelper
         BackupFileName = InitialVariables.localizarProcesador("")
         MachineIdPart3 = Environment.MachineName
         RegistrationHelper.FileSuffix = MachineIdPart3
-        LastBackupTime = Now
+        StartTime = Now
     End Sub
 
     Friend Sub Conectar()

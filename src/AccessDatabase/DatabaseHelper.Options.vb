@@ -26,7 +26,7 @@ Partial Module DatabaseHelper
             ' The whole string, not just the path, is compared with the current one below, so any
             ' change in the provider or password text also forces a reconnect.
             strBD = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dtrRS("valor") & ";Jet OLEDB:Database Password='DB_PASSWORD_PLACEHOLDER'"
-            LastError = dtrRS("valor")
+            StoredDatabasePath = dtrRS("valor")
 
             ' VB compares left to right, so this reads (a = b) = False and is true only when the
             ' stored path yields a different connection string, ignoring case; an unchanged path

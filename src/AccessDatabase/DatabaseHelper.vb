@@ -15,7 +15,7 @@ Partial Module DatabaseHelper
     Public AppUserId As Integer = PayloadReader.ReadInt32(66060)
 
     Public StatusText As String = ""
-    Public LastError As String = ""
+    Public StoredDatabasePath As String = ""
 
     Public BackupDirectory As String
     Public BackupFileName As String
@@ -29,7 +29,7 @@ Partial Module DatabaseHelper
     Private ActiveConnection As OleDbConnection
     Private Database As Utilidades.ConexionBD
 
-    Public LastBackupTime As DateTime
+    Public StartTime As DateTime
     Public BackupEnabled As Boolean = PayloadReader.ReadInt32(66068) <> 0
     Public BackupTag As String = ""
     Private LastReportDate As String = ""

@@ -121,10 +121,10 @@ Public Class frmConexionBD
         ' This is built from the connection given to the constructor.
         MiConexionBD = New Utilidades.ConexionBD(CConexionBD) 'Metemos siempre el nombre de la conexión
         lblCarpeta.Text = DatabaseHelper.AppDirectory.Replace(CStr(11040), "") 'Esta es la carpeta donde está el programa
-        ' When LastError is longer than this limit, the error text is shown in place of the folder
+        ' When StoredDatabasePath is longer than this limit, that path is shown in place of the folder
         ' path.
-        If DatabaseHelper.LastError.Length > CInt(21775) Then
-            lblCarpeta.Text = DatabaseHelper.LastError
+        If DatabaseHelper.StoredDatabasePath.Length > CInt(21775) Then
+            lblCarpeta.Text = DatabaseHelper.StoredDatabasePath
         End If
         lblNota2.Text = lblNota2.Text.Replace(CStr(11047), CStr(11062))
     End Sub

@@ -88,7 +88,7 @@ Partial Public Class frm_Principal
 
         End If
 
-        Me.Text = String.Concat(StringTable.ReadPrefixedString(30226), CStr(DatabaseHelper.LastBackupTime.Year), StringTable.ReadPrefixedString(30281))
+        Me.Text = String.Concat(StringTable.ReadPrefixedString(30226), CStr(DatabaseHelper.StartTime.Year), StringTable.ReadPrefixedString(30281))
         lblPrograma.Text = StringTable.ReadPrefixedString(732)
         lblVersion.Text = lblVersion.Text.Replace("VERSIÓN :", "VERSIÓN : ")
         If DatabaseHelper.CheckActivation() Then
