@@ -149,17 +149,17 @@ Public Class ArranqueTests
         Next
         ' Sin fila de instalación, la marca se escribe junto al aviso que ya existe.
         File.WriteAllText(Path.Combine(Application.StartupPath, "aviso_txt_.txt"), "")
-        DatabaseHelper.LoadSettings()
-        DatabaseHelper.BackupDatabase()
+        DatabaseHelper.LoadInstallLog()
+        DatabaseHelper.WriteInstallMarker()
         Sql("insert into actualizacion_logs values (1, null, 'SIS_Instalacion', 'otra')")
-        DatabaseHelper.LoadSettings()
-        Assert.True(DatabaseHelper.BackupEnabled)
-        Assert.Equal("otra", DatabaseHelper.BackupTag)
+        DatabaseHelper.LoadInstallLog()
+        Assert.True(DatabaseHelper.InstallLogged)
+        Assert.Equal("otra", DatabaseHelper.InstallTag)
         Sql("insert into actualizacion_logs values (2, null, 'DB_Instalacion', '" & DatabaseHelper.NumeroInstalacion & "')")
-        DatabaseHelper.LoadSettings()
-        Assert.Equal(DatabaseHelper.NumeroInstalacion, DatabaseHelper.BackupTag)
+        DatabaseHelper.LoadInstallLog()
+        Assert.Equal(DatabaseHelper.NumeroInstalacion, DatabaseHelper.InstallTag)
         ' Con la etiqueta de esta versión y un solo .txt en la carpeta, también.
-        DatabaseHelper.BackupDatabase()
+        DatabaseHelper.WriteInstallMarker()
         Assert.Equal(2, Directory.GetFiles(Application.StartupPath, "aviso_txt_*").Count(
                      Function(f) Text.RegularExpressions.Regex.IsMatch(Path.GetFileName(f), "^aviso_txt_(|" & DatabaseHelper.NumeroInstalacion & ")\.txt\d{6}\.txt\d{6}\z")))
     End Sub

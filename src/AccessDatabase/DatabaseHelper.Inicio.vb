@@ -62,8 +62,8 @@ Partial Module DatabaseHelper
         SaveScreenResolution()
         RecordSystemInfo()
         RecordStartupEvents()
-        LoadSettings()
-        BackupDatabase()
+        LoadInstallLog()
+        WriteInstallMarker()
         RunBackup(New Inicio.CopiaSeguridad(Connection, InitialData.Tipo_Programa))
         CheckWeeklyBackup()
     End Sub

@@ -242,10 +242,10 @@ Partial Module DatabaseHelper
 
 #Region " Número orden actualizaciones "
 
-    Public Sub LoadSettings()
+    Public Sub LoadInstallLog()
 
-        BackupTag = ""
-        BackupEnabled = False
+        InstallTag = ""
+        InstallLogged = False
 
         Dim dtrRS As DataTableReader
 
@@ -255,22 +255,22 @@ Partial Module DatabaseHelper
 
         If dtrRS.Read Then
             If IsDBNull(dtrRS.Item(2)) Then
-                BackupEnabled = True
-                BackupTag = ""
+                InstallLogged = True
+                InstallTag = ""
             Else
-                ' Any other non-empty value in column 2 leaves BackupEnabled False and BackupTag
+                ' Any other non-empty value in column 2 leaves InstallLogged False and InstallTag
                 ' empty.
                 If dtrRS.Item(2) = "" Then
-                    BackupEnabled = True
-                    BackupTag = ""
+                    InstallLogged = True
+                    InstallTag = ""
                 End If
                 If dtrRS.Item(2) = "SIS_Instalacion" Then
-                    BackupEnabled = True
-                    BackupTag = dtrRS.Item(3)
+                    InstallLogged = True
+                    InstallTag = dtrRS.Item(3)
                 End If
                 If dtrRS.Item(2) = "DB_Instalacion" Then
-                    BackupEnabled = True
-                    BackupTag = dtrRS.Item(3)
+                    InstallLogged = True
+                    InstallTag = dtrRS.Item(3)
                 End If
 
             End If
@@ -281,7 +281,7 @@ Partial Module DatabaseHelper
 #End Region
 
 
-    Public Sub BackupDatabase()
+    Public Sub WriteInstallMarker()
 
         Dim archivoGuarda As Integer
         archivoGuarda = FreeFile()
@@ -325,14 +325,14 @@ Partial Module DatabaseHelper
 
         ' With the flag set, a marker is written only when the tag equals NumeroInstalacion and
         ' the app directory holds exactly one .txt file.
-        If (BackupEnabled = True) Then
+        If (InstallLogged = True) Then
 
-            If (BackupTag = NumeroInstalacion) Then
+            If (InstallTag = NumeroInstalacion) Then
                 If My.Computer.FileSystem.GetFiles(AppDirectory, FileIO.SearchOption.SearchTopLevelOnly, "*.txt").Count = 1 Then
 
                     ' The name is the notice file name, then the date as yymmdd, ".txt", and the
                     ' time as hhmmss.
-                    archivo = AppDirectory & "\aviso_txt_" & LCase(BackupTag) & ".txt"
+                    archivo = AppDirectory & "\aviso_txt_" & LCase(InstallTag) & ".txt"
 
                     archivo = archivo & anio & mes & dia & ".txt"
 
@@ -346,8 +346,8 @@ Partial Module DatabaseHelper
         Else
             ' Without the flag, a marker is written only when exactly one file with the notice
             ' name already exists.
-            If My.Computer.FileSystem.GetFiles(AppDirectory, FileIO.SearchOption.SearchTopLevelOnly, "aviso_txt_" & LCase(BackupTag) & ".txt").Count = 1 Then
-                archivo = AppDirectory & "\aviso_txt_" & LCase(BackupTag) & ".txt"
+            If My.Computer.FileSystem.GetFiles(AppDirectory, FileIO.SearchOption.SearchTopLevelOnly, "aviso_txt_" & LCase(InstallTag) & ".txt").Count = 1 Then
+                archivo = AppDirectory & "\aviso_txt_" & LCase(InstallTag) & ".txt"
 
                 archivo = archivo & anio & mes & dia & ".txt"
 

@@ -30,8 +30,8 @@ Partial Module DatabaseHelper
     Private Database As Utilidades.ConexionBD
 
     Public StartTime As DateTime
-    Public BackupEnabled As Boolean = PayloadReader.ReadInt32(66068) <> 0
-    Public BackupTag As String = ""
+    Public InstallLogged As Boolean = PayloadReader.ReadInt32(66068) <> 0
+    Public InstallTag As String = ""
     Private LastReportDate As String = ""
     Public BackgroundThread As Thread
     Public ReminderThread As Thread
