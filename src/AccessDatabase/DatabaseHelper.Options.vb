@@ -188,19 +188,19 @@ Partial Module DatabaseHelper
 
     End Function
 
-    Friend Function BackupFileExists() As Boolean
+    Friend Function LogoFileExists() As Boolean
 
-        BackupFileExists = False
+        LogoFileExists = False
 
         Dim strArchivo As String
-        strArchivo = BuildBackupFileName()
+        strArchivo = GetLogoPath()
 
         If File.Exists(dirImagenes & strArchivo) = True Then
-            BackupFileExists = True
+            LogoFileExists = True
         ElseIf File.Exists(AppDirectory & strArchivo) = True Then
-            BackupFileExists = True
+            LogoFileExists = True
         ElseIf File.Exists(AppDirectory & ".jpg") = True Then
-            BackupFileExists = True
+            LogoFileExists = True
         End If
 
     End Function
@@ -210,23 +210,23 @@ Partial Module DatabaseHelper
     ''' Los logos se llamarán logo.extensión o logotpv.extensión
     ''' </summary>
     ''' <returns>Ruta destino para subir el logo</returns>
-    Private Function BuildBackupFileName() As String
-        BuildBackupFileName = ""
+    Private Function GetLogoPath() As String
+        GetLogoPath = ""
 
-        Dim strNombreBBDD As String = "logo"
+        Dim strNombreLogo As String = "logo"
 
         Select Case TPV_Manterimiento
             Case "Caja_Textil"
-                strNombreBBDD = "logotpv"
+                strNombreLogo = "logotpv"
             Case "Caja_TPV"
-                strNombreBBDD = "logotpv"
+                strNombreLogo = "logotpv"
             Case Else
-                strNombreBBDD = "logo"
+                strNombreLogo = "logo"
         End Select
 
         ' The path is relative, so callers prefix a directory ending in a separator, for example
         ' "Logo\logotpv.jpg" for "Caja_TPV".
-        BuildBackupFileName = "Logo\" & strNombreBBDD & ".jpg"
+        GetLogoPath = "Logo\" & strNombreLogo & ".jpg"
 
     End Function
 
