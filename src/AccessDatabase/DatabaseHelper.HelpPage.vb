@@ -5,7 +5,7 @@ Partial Module DatabaseHelper
     ''' Folds a code read from the string table into one of a few labels: 40 cases map onto 9
     ''' distinct label entries, so many codes share a label.
     ''' </summary>
-    Friend Function ResolveHashedValue() As String
+    Friend Function GetHelpPage() As String
         Dim value As String = StringTable.ReadPrefixedString(732)
         ' Select Case takes only the first Case whose text equals the code. If two entries read to
         ' the same text, the earlier one decides the label, so reordering cases can change the

@@ -71,9 +71,9 @@ Namespace AccessDatabase
             End If
         End Function
         '@Parametros: ninguno
-        '@Funcion: MapKeyToValue
+        '@Funcion: GetProgramName
         '@Valor devuelto: String
-        Friend Function MapKeyToValue() As String
+        Friend Function GetProgramName() As String
             Dim value As String = StringTable.ReadPrefixedString(732)
 
             ' Select Case takes the first matching case from the top, so reordering entries can

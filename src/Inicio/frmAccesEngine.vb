@@ -5,7 +5,7 @@ Public Class frmAccesEngine
     Private Sub frmAccesEngine_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         lblNomPrograma.Text = DatabaseHelper.nombreEmpresa
         If DatabaseHelper.nombreEmpresa.Contains("UNICA") Then
-            lblNomPrograma.Text = DatabaseHelper.MapKeyToValue()
+            lblNomPrograma.Text = DatabaseHelper.GetProgramName()
         End If
     End Sub
 

@@ -7,9 +7,9 @@ Public Class frmReport
         lblNomPrograma.Text = Application.ProductName
         ' Contains is case-sensitive; names already holding Caja or Presupuesto skip the prefix.
         If Application.ProductName.Contains("Caja") Or Application.ProductName.Contains("Presupuesto") Then
-            lblNomPrograma.Text = AccessDatabase.DatabaseHelper.MapKeyToValue()
+            lblNomPrograma.Text = AccessDatabase.DatabaseHelper.GetProgramName()
         Else
-            lblNomPrograma.Text = "Presupuesto - " & AccessDatabase.DatabaseHelper.MapKeyToValue()
+            lblNomPrograma.Text = "Presupuesto - " & AccessDatabase.DatabaseHelper.GetProgramName()
         End If
     End Sub
 

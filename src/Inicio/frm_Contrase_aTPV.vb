@@ -67,7 +67,7 @@ Partial Public Class frm_ContraseñaTPV
         Dim utl As New Utilidades.Utilidades1(cn, DiscoC, Proceso, AccessDatabase.StringTable.ReadPrefixedString(732), System.Windows.Forms.Application.StartupPath)
         Dim lic As Integer = utl.ObtenerTipoLic()
 
-        lblInfoPrograma.Text = lblInfoPrograma.Text.Replace("xxxxxx", AccessDatabase.DatabaseHelper.MapKeyToValue())
+        lblInfoPrograma.Text = lblInfoPrograma.Text.Replace("xxxxxx", AccessDatabase.DatabaseHelper.GetProgramName())
         lblInfoLicencia.Text = lblInfoLicencia.Text.Replace("X.XX", AccessDatabase.DatabaseHelper.GetStatusText(lic))
         lblTitulo.ForeColor = Colorear.Obtenercolorletra
         lblInfoPrograma.ForeColor = lblTitulo.ForeColor

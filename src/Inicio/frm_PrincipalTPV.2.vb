@@ -41,12 +41,12 @@ Partial Public Class frm_PrincipalTPV
             PanelMelsaRex.Location = PanelTPV.Location
             PanelTPV.Visible = PayloadReader.ReadInt32(30412) <> 0
             PanelMelsaRex.Visible = PayloadReader.ReadInt32(30416) <> 0
-            lblNomComercialGS.Text = DatabaseHelper.MapKeyToValue()
+            lblNomComercialGS.Text = DatabaseHelper.GetProgramName()
         End If
 
 
-        lblInfoPrograma.Text = DatabaseHelper.MapKeyToValue() & StringTable.ReadPrefixedString(53239)
-        Label1.Text = DatabaseHelper.MapKeyToValue()
+        lblInfoPrograma.Text = DatabaseHelper.GetProgramName() & StringTable.ReadPrefixedString(53239)
+        Label1.Text = DatabaseHelper.GetProgramName()
 
         _resizer = New Redimensionar(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName)
         ' The colour key joins a fixed prefix with the form name, so renaming the form changes

@@ -68,7 +68,7 @@ Partial Public Class frm_PrincipalTPV
             End If
             Label31.Text = Label31.Text.Replace(StringTable.ReadPrefixedString(47745), CStr(_elapsedSeconds))
         Else
-            RutaAyuda = RutaAyuda & DatabaseHelper.ResolveHashedValue()
+            RutaAyuda = RutaAyuda & DatabaseHelper.GetHelpPage()
             btnAyuda.WebAyuda = RutaAyuda
         End If
 

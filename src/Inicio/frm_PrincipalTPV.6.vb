@@ -40,9 +40,9 @@ Partial Public Class frm_PrincipalTPV
 
         'Caption del formulario
         If StringTable.ReadPrefixedString(732).Contains(StringTable.ReadPrefixedString(3095)) Then
-            Me.Text = String.Concat(StringTable.ReadPrefixedString(47750), DatabaseHelper.MapKeyToValue(), StringTable.ReadPrefixedString(47769), CStr(DatabaseHelper.StartTime.Year), StringTable.ReadPrefixedString(30281))
+            Me.Text = String.Concat(StringTable.ReadPrefixedString(47750), DatabaseHelper.GetProgramName(), StringTable.ReadPrefixedString(47769), CStr(DatabaseHelper.StartTime.Year), StringTable.ReadPrefixedString(30281))
         Else
-            Me.Text = String.Concat(DatabaseHelper.MapKeyToValue(), StringTable.ReadPrefixedString(47769), CStr(DatabaseHelper.StartTime.Year), StringTable.ReadPrefixedString(30281))
+            Me.Text = String.Concat(DatabaseHelper.GetProgramName(), StringTable.ReadPrefixedString(47769), CStr(DatabaseHelper.StartTime.Year), StringTable.ReadPrefixedString(30281))
         End If
 
         ' This replaces the placeholder in the label's current text. After the first call the

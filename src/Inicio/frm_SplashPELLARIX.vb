@@ -72,7 +72,7 @@ Public Class frm_SplashPELLARIX
         End If
 
         Me.Cursor = Cursors.AppStarting
-        Label1.Text = AccessDatabase.DatabaseHelper.MapKeyToValue()
+        Label1.Text = AccessDatabase.DatabaseHelper.GetProgramName()
         Label5.Text = Label1.Text
 
 
