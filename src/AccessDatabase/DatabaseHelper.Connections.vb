@@ -104,7 +104,7 @@ Partial Module DatabaseHelper
             Try
                 ' The scalar is never checked. The result only says whether the query ran without
                 ' throwing, including when Database._conexion is not open.
-                Dim count As Object = command.ExecuteScalar()
+                command.ExecuteScalar()
                 dev = PayloadReader.ReadInt32(64008) <> 0
             Catch ex As Exception
                 dev = PayloadReader.ReadInt32(64012) <> 0

@@ -49,8 +49,7 @@ Partial Module DatabaseHelper
                     ' variant of the warning form.
                     If TPV_Manterimiento.Contains("Manter") Then
                         Dim frmAvisoConexion As New Inicio.frm_AvisoConexionTPV(ConnectionString)
-                        Dim dr As DialogResult
-                        dr = frmAvisoConexion.ShowDialog()
+                        frmAvisoConexion.ShowDialog()
                     Else
                         Dim frmAvisoConexion As New Inicio.frm_AvisoConexion(ConnectionString)
                         frmAvisoConexion.ShowDialog()

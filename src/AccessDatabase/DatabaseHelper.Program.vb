@@ -36,7 +36,7 @@ Namespace AccessDatabase
                             ' ignoring case, from the prefix plus the chosen path. Changed is
                             ' still set to True when it is skipped.
                             If (InitialData.conexion.ToString.ToLower <> newConnectionText.ToLower) Then
-                                Dim num2 As Integer = conexionbd.GrabacionBD(StringTable.ReadPrefixedString(168036) & fileName & StringTable.ReadPrefixedString(29312))
+                                conexionbd.GrabacionBD(StringTable.ReadPrefixedString(168036) & fileName & StringTable.ReadPrefixedString(29312))
                             End If
                             connection.Close()
                             changed = True
@@ -44,11 +44,10 @@ Namespace AccessDatabase
                             MsgBox(StringTable.ReadPrefixedString(168170), MsgBoxStyle.Exclamation, StringTable.ReadPrefixedString(6688))
                         End If
                     End If
-                Catch exception1 As Exception
+                Catch exception As Exception
                     ' Any failure before changed is set leaves the result False and only reports
                     ' the message text.
-                    Dim exception As Exception = exception1
-                    Dim dialogResult As DialogResult = MessageBox.Show(StringTable.ReadPrefixedString(168370) & exception.Message)
+                    MessageBox.Show(StringTable.ReadPrefixedString(168370) & exception.Message)
                 End Try
             End If
             Return changed

@@ -87,7 +87,7 @@ Partial Module DatabaseHelper
         If reader.Read Then limitReached = reader(PayloadReader.GetInt(39356)) > PayloadReader.GetInt(39360)
         If If(limitReached, 1, 0) = PayloadReader.GetInt(39368) Then
             ' This statement runs before the new row is inserted. Its return value is not used.
-            Dim deletedRows As Integer = Database.GrabacionBD(StringTable.GetString2(68015))
+            Database.GrabacionBD(StringTable.GetString2(68015))
             Dim table As New System.Data.DataTable
             Dim adapter As New System.Data.OleDb.OleDbDataAdapter(StringTable.GetString2(68060), Database._conexion)
             Dim builder As New System.Data.OleDb.OleDbCommandBuilder(adapter)
@@ -96,7 +96,7 @@ Partial Module DatabaseHelper
             adapter.InsertCommand = builder.GetInsertCommand(PayloadReader.GetInt(39372) <> 0)
             ' Fill gives the table its schema for NewRow. The rows it loads are Unchanged, so
             ' Update below sends only the new row.
-            Dim filledRows As Integer = adapter.Fill(table)
+            adapter.Fill(table)
             Dim row As System.Data.DataRow = table.NewRow
             reader = Database.ConsultaBD_DataTableReader(StringTable.GetString2(68109))
             ' IIf evaluates both arguments, so the concatenation runs even when the field is
@@ -133,7 +133,7 @@ Partial Module DatabaseHelper
             row(StringTable.GetString2(70164)) = StringTable.GetString2(70197)
             table.Rows.Add(row)
             ' Only the row in the Added state goes through InsertCommand.
-            Dim updatedRows As Integer = adapter.Update(table)
+            adapter.Update(table)
             table.Dispose()
             builder.Dispose()
             adapter.Dispose()
@@ -141,7 +141,7 @@ Partial Module DatabaseHelper
     End Sub
     Private Sub RecordStartupEvents()
         ' The two statements run in this order. The first one's return value is not used.
-        Dim deletedRows As Integer = Database.GrabacionBD(StringTable.GetString2(70218))
+        Database.GrabacionBD(StringTable.GetString2(70218))
         Database.GrabacionBD(StringTable.GetString2(70348))
     End Sub
     Private Sub RunBackup(backup As Inicio.CopiaSeguridad)

@@ -109,7 +109,7 @@ Partial Module DatabaseHelper
 
             Dim lDirectorio = Path.GetDirectoryName(pRuta)
             If (String.IsNullOrEmpty(lDirectorio) = False AndAlso Directory.Exists(lDirectorio) = False) Then
-                Dim dirInfo = Directory.CreateDirectory(lDirectorio)
+                Directory.CreateDirectory(lDirectorio)
             End If
 
             ' The target is replaced only after the temporary file is fully written. Between the

@@ -7,13 +7,13 @@ Namespace AccessDatabase
             Dim frm As Promociones.frm_Principal = Promociones.frm_Principal.Instance(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, ajuste, titulo)
             ' ShowDialog blocks the caller until the promotions window closes, unlike the modeless
             ' till windows.
-            Dim resultado As DialogResult = frm.ShowDialog()
+            frm.ShowDialog()
         End Sub
 
         Friend Sub ShowServicioCorreos(ByVal colores As Colorear, ByVal ajuste As Redimensionar, ByVal titulo As String)
             ' Uses the same shared connection and backup settings as the till windows.
             Dim frm As ServicioCorreos.frmPrincipal = ServicioCorreos.frmPrincipal.Instance(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, titulo)
-            Dim resultado As DialogResult = frm.ShowDialog()
+            frm.ShowDialog()
         End Sub
 
     End Module
