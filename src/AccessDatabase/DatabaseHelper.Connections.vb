@@ -208,7 +208,7 @@ Partial Module DatabaseHelper
 
     Private Function GetColumnSize(ByVal ff As String, ByVal id As String) As Long
 
-        Dim oleDbCommand1 As New System.Data.OleDb.OleDbCommand
+        Dim command As New System.Data.OleDb.OleDbCommand
         Dim SchemaTable As System.Data.DataTable
         Dim dataReader As System.Data.OleDb.OleDbDataReader
 
@@ -217,14 +217,14 @@ Partial Module DatabaseHelper
 
         Dim dev As Long = PayloadReader.ReadInt32(64076)
 
-        oleDbCommand1.Connection = Connection
+        command.Connection = Connection
 
 
         ' ff and id are joined straight into the command text. Connection must already be open
         ' before ExecuteReader.
-        oleDbCommand1.CommandText = StringTable.ReadPrefixedString(166452) + ff + StringTable.ReadPrefixedString(166467) + id
+        command.CommandText = StringTable.ReadPrefixedString(166452) + ff + StringTable.ReadPrefixedString(166467) + id
 
-        dataReader = oleDbCommand1.ExecuteReader(CType(PayloadReader.ReadInt32(64080), CommandBehavior))
+        dataReader = command.ExecuteReader(CType(PayloadReader.ReadInt32(64080), CommandBehavior))
 
         SchemaTable = dataReader.GetSchemaTable()
         ' Only one schema row is read, chosen by a fixed index. The query must return at least

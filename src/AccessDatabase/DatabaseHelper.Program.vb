@@ -7,17 +7,17 @@ Namespace AccessDatabase
             Dim changed As Boolean = False
             ' RestoreDirectory puts the process current directory back after the dialog closes.
             ' FilterIndex counts from 1.
-            Dim dialog1 As New OpenFileDialog With {
+            Dim dialog As New OpenFileDialog With {
                     .Title = StringTable.ReadPrefixedString(167874),
                     .InitialDirectory = AppDirectory,
                     .Filter = StringTable.ReadPrefixedString(167951),
                     .FilterIndex = 1,
                     .RestoreDirectory = True
                 }
-            If (dialog1.ShowDialog() = DialogResult.OK) Then
+            If (dialog.ShowDialog() = DialogResult.OK) Then
                 Try
                     Dim fileName As String
-                    fileName = dialog1.FileName
+                    fileName = dialog.FileName
                     ' An empty name leaves changed False without any message, as does cancelling
                     ' the dialog.
                     If (fileName.Length > 0) Then
