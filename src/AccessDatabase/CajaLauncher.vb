@@ -4,8 +4,8 @@ Namespace AccessDatabase
     Module CajaLauncher
 
         ''' <summary>
-        ''' Each till window receives the shared DatabaseHelper connection plus the backup directory
-        ''' and file name.
+        ''' Each till window receives the shared DatabaseHelper connection plus this machine's disk id
+        ''' and processor id.
         ''' </summary>
         Friend Sub ShowCajaTextil(ByVal colores As Colorear, ByVal ajuste As Redimensionar, ByVal titulo As String)
             Dim frm As Caja_Textil.frm_Caja = Caja_Textil.frm_Caja.Instance(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, colores, ajuste, titulo)

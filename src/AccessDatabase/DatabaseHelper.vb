@@ -17,6 +17,8 @@ Partial Module DatabaseHelper
     Public StatusText As String = ""
     Public StoredDatabasePath As String = ""
 
+    ' This machine's id: disk id (BackupDirectory) followed by processor id (BackupFileName).
+    ' MachineIdPart3 holds the computer name.
     Public BackupDirectory As String
     Public BackupFileName As String
     Public MachineIdPart3 As String

@@ -11,7 +11,7 @@ Namespace AccessDatabase
         End Sub
 
         Friend Sub ShowServicioCorreos(ByVal colores As Colorear, ByVal ajuste As Redimensionar, ByVal titulo As String)
-            ' Uses the same shared connection and backup settings as the till windows.
+            ' Uses the same shared connection and machine ids as the till windows.
             Dim frm As ServicioCorreos.frmPrincipal = ServicioCorreos.frmPrincipal.Instance(DatabaseHelper.Connection, DatabaseHelper.BackupDirectory, DatabaseHelper.BackupFileName, titulo)
             frm.ShowDialog()
         End Sub
