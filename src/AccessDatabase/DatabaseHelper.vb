@@ -12,11 +12,13 @@ Partial Module DatabaseHelper
     Public Const BuildNumber = 73
     Public Const ClinicCode = "GRATICLINICAS"
     Public AppDirectory As String = Application.StartupPath
-    Public TimeoutSeconds As Integer = PayloadReader.ReadInt32(66060)
+    Public AppUserId As Integer = PayloadReader.ReadInt32(66060)
 
     Public StatusText As String = ""
-    Public LastError As String = ""
+    Public StoredDatabasePath As String = ""
 
+    ' This machine's id: disk id (BackupDirectory) followed by processor id (BackupFileName).
+    ' MachineIdPart3 holds the computer name.
     Public BackupDirectory As String
     Public BackupFileName As String
     Public MachineIdPart3 As String
@@ -29,9 +31,9 @@ Partial Module DatabaseHelper
     Private ActiveConnection As OleDbConnection
     Private Database As Utilidades.ConexionBD
 
-    Public LastBackupTime As DateTime
-    Public BackupEnabled As Boolean = PayloadReader.ReadInt32(66068) <> 0
-    Public BackupTag As String = ""
+    Public StartTime As DateTime
+    Public InstallLogged As Boolean = PayloadReader.ReadInt32(66068) <> 0
+    Public InstallTag As String = ""
     Private LastReportDate As String = ""
     Public BackgroundThread As Thread
     Public ReminderThread As Thread
@@ -109,7 +111,7 @@ Partial Module DatabaseHelper
 
             Dim lDirectorio = Path.GetDirectoryName(pRuta)
             If (String.IsNullOrEmpty(lDirectorio) = False AndAlso Directory.Exists(lDirectorio) = False) Then
-                Dim dirInfo = Directory.CreateDirectory(lDirectorio)
+                Directory.CreateDirectory(lDirectorio)
             End If
 
             ' The target is replaced only after the temporary file is fully written. Between the

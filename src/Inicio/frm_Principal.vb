@@ -84,11 +84,11 @@ Partial Public Class frm_Principal
             PedirPassword()
             If IsDisposed Then Exit Sub
         Else
-            DatabaseHelper.WriteAuditEntry(_database, DatabaseHelper.TimeoutSeconds, True)
+            DatabaseHelper.WriteAuditEntry(_database, DatabaseHelper.AppUserId, True)
 
         End If
 
-        Me.Text = String.Concat(StringTable.ReadPrefixedString(30226), CStr(DatabaseHelper.LastBackupTime.Year), StringTable.ReadPrefixedString(30281))
+        Me.Text = String.Concat(StringTable.ReadPrefixedString(30226), CStr(DatabaseHelper.StartTime.Year), StringTable.ReadPrefixedString(30281))
         lblPrograma.Text = StringTable.ReadPrefixedString(732)
         lblVersion.Text = lblVersion.Text.Replace("VERSIÓN :", "VERSIÓN : ")
         If DatabaseHelper.CheckActivation() Then

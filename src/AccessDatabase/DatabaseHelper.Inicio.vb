@@ -42,7 +42,7 @@ Partial Module DatabaseHelper
         BackupFileName = InitialVariables.localizarProcesador("")
         MachineIdPart3 = Environment.MachineName
         RegistrationHelper.FileSuffix = MachineIdPart3
-        LastBackupTime = Now
+        StartTime = Now
     End Sub
 
     Friend Sub Conectar()
@@ -62,8 +62,8 @@ Partial Module DatabaseHelper
         SaveScreenResolution()
         RecordSystemInfo()
         RecordStartupEvents()
-        LoadSettings()
-        BackupDatabase()
+        LoadInstallLog()
+        WriteInstallMarker()
         RunBackup(New Inicio.CopiaSeguridad(Connection, InitialData.Tipo_Programa))
         CheckWeeklyBackup()
     End Sub

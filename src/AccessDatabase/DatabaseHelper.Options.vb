@@ -26,7 +26,7 @@ Partial Module DatabaseHelper
             ' The whole string, not just the path, is compared with the current one below, so any
             ' change in the provider or password text also forces a reconnect.
             strBD = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dtrRS("valor") & ";Jet OLEDB:Database Password='DB_PASSWORD_PLACEHOLDER'"
-            LastError = dtrRS("valor")
+            StoredDatabasePath = dtrRS("valor")
 
             ' VB compares left to right, so this reads (a = b) = False and is true only when the
             ' stored path yields a different connection string, ignoring case; an unchanged path
@@ -49,8 +49,7 @@ Partial Module DatabaseHelper
                     ' variant of the warning form.
                     If TPV_Manterimiento.Contains("Manter") Then
                         Dim frmAvisoConexion As New Inicio.frm_AvisoConexionTPV(ConnectionString)
-                        Dim dr As DialogResult
-                        dr = frmAvisoConexion.ShowDialog()
+                        frmAvisoConexion.ShowDialog()
                     Else
                         Dim frmAvisoConexion As New Inicio.frm_AvisoConexion(ConnectionString)
                         frmAvisoConexion.ShowDialog()
@@ -188,19 +187,19 @@ Partial Module DatabaseHelper
 
     End Function
 
-    Friend Function BackupFileExists() As Boolean
+    Friend Function LogoFileExists() As Boolean
 
-        BackupFileExists = False
+        LogoFileExists = False
 
         Dim strArchivo As String
-        strArchivo = BuildBackupFileName()
+        strArchivo = GetLogoPath()
 
         If File.Exists(dirImagenes & strArchivo) = True Then
-            BackupFileExists = True
+            LogoFileExists = True
         ElseIf File.Exists(AppDirectory & strArchivo) = True Then
-            BackupFileExists = True
+            LogoFileExists = True
         ElseIf File.Exists(AppDirectory & ".jpg") = True Then
-            BackupFileExists = True
+            LogoFileExists = True
         End If
 
     End Function
@@ -210,23 +209,23 @@ Partial Module DatabaseHelper
     ''' Los logos se llamarán logo.extensión o logotpv.extensión
     ''' </summary>
     ''' <returns>Ruta destino para subir el logo</returns>
-    Private Function BuildBackupFileName() As String
-        BuildBackupFileName = ""
+    Private Function GetLogoPath() As String
+        GetLogoPath = ""
 
-        Dim strNombreBBDD As String = "logo"
+        Dim strNombreLogo As String = "logo"
 
         Select Case TPV_Manterimiento
             Case "Caja_Textil"
-                strNombreBBDD = "logotpv"
+                strNombreLogo = "logotpv"
             Case "Caja_TPV"
-                strNombreBBDD = "logotpv"
+                strNombreLogo = "logotpv"
             Case Else
-                strNombreBBDD = "logo"
+                strNombreLogo = "logo"
         End Select
 
         ' The path is relative, so callers prefix a directory ending in a separator, for example
         ' "Logo\logotpv.jpg" for "Caja_TPV".
-        BuildBackupFileName = "Logo\" & strNombreBBDD & ".jpg"
+        GetLogoPath = "Logo\" & strNombreLogo & ".jpg"
 
     End Function
 
@@ -242,10 +241,10 @@ Partial Module DatabaseHelper
 
 #Region " Número orden actualizaciones "
 
-    Public Sub LoadSettings()
+    Public Sub LoadInstallLog()
 
-        BackupTag = ""
-        BackupEnabled = False
+        InstallTag = ""
+        InstallLogged = False
 
         Dim dtrRS As DataTableReader
 
@@ -255,22 +254,22 @@ Partial Module DatabaseHelper
 
         If dtrRS.Read Then
             If IsDBNull(dtrRS.Item(2)) Then
-                BackupEnabled = True
-                BackupTag = ""
+                InstallLogged = True
+                InstallTag = ""
             Else
-                ' Any other non-empty value in column 2 leaves BackupEnabled False and BackupTag
+                ' Any other non-empty value in column 2 leaves InstallLogged False and InstallTag
                 ' empty.
                 If dtrRS.Item(2) = "" Then
-                    BackupEnabled = True
-                    BackupTag = ""
+                    InstallLogged = True
+                    InstallTag = ""
                 End If
                 If dtrRS.Item(2) = "SIS_Instalacion" Then
-                    BackupEnabled = True
-                    BackupTag = dtrRS.Item(3)
+                    InstallLogged = True
+                    InstallTag = dtrRS.Item(3)
                 End If
                 If dtrRS.Item(2) = "DB_Instalacion" Then
-                    BackupEnabled = True
-                    BackupTag = dtrRS.Item(3)
+                    InstallLogged = True
+                    InstallTag = dtrRS.Item(3)
                 End If
 
             End If
@@ -281,7 +280,7 @@ Partial Module DatabaseHelper
 #End Region
 
 
-    Public Sub BackupDatabase()
+    Public Sub WriteInstallMarker()
 
         Dim archivoGuarda As Integer
         archivoGuarda = FreeFile()
@@ -325,14 +324,14 @@ Partial Module DatabaseHelper
 
         ' With the flag set, a marker is written only when the tag equals NumeroInstalacion and
         ' the app directory holds exactly one .txt file.
-        If (BackupEnabled = True) Then
+        If (InstallLogged = True) Then
 
-            If (BackupTag = NumeroInstalacion) Then
+            If (InstallTag = NumeroInstalacion) Then
                 If My.Computer.FileSystem.GetFiles(AppDirectory, FileIO.SearchOption.SearchTopLevelOnly, "*.txt").Count = 1 Then
 
                     ' The name is the notice file name, then the date as yymmdd, ".txt", and the
                     ' time as hhmmss.
-                    archivo = AppDirectory & "\aviso_txt_" & LCase(BackupTag) & ".txt"
+                    archivo = AppDirectory & "\aviso_txt_" & LCase(InstallTag) & ".txt"
 
                     archivo = archivo & anio & mes & dia & ".txt"
 
@@ -346,8 +345,8 @@ Partial Module DatabaseHelper
         Else
             ' Without the flag, a marker is written only when exactly one file with the notice
             ' name already exists.
-            If My.Computer.FileSystem.GetFiles(AppDirectory, FileIO.SearchOption.SearchTopLevelOnly, "aviso_txt_" & LCase(BackupTag) & ".txt").Count = 1 Then
-                archivo = AppDirectory & "\aviso_txt_" & LCase(BackupTag) & ".txt"
+            If My.Computer.FileSystem.GetFiles(AppDirectory, FileIO.SearchOption.SearchTopLevelOnly, "aviso_txt_" & LCase(InstallTag) & ".txt").Count = 1 Then
+                archivo = AppDirectory & "\aviso_txt_" & LCase(InstallTag) & ".txt"
 
                 archivo = archivo & anio & mes & dia & ".txt"
 

@@ -7,17 +7,17 @@ Namespace AccessDatabase
             Dim changed As Boolean = False
             ' RestoreDirectory puts the process current directory back after the dialog closes.
             ' FilterIndex counts from 1.
-            Dim dialog1 As New OpenFileDialog With {
+            Dim dialog As New OpenFileDialog With {
                     .Title = StringTable.ReadPrefixedString(167874),
                     .InitialDirectory = AppDirectory,
                     .Filter = StringTable.ReadPrefixedString(167951),
                     .FilterIndex = 1,
                     .RestoreDirectory = True
                 }
-            If (dialog1.ShowDialog() = DialogResult.OK) Then
+            If (dialog.ShowDialog() = DialogResult.OK) Then
                 Try
                     Dim fileName As String
-                    fileName = dialog1.FileName
+                    fileName = dialog.FileName
                     ' An empty name leaves changed False without any message, as does cancelling
                     ' the dialog.
                     If (fileName.Length > 0) Then
@@ -36,7 +36,7 @@ Namespace AccessDatabase
                             ' ignoring case, from the prefix plus the chosen path. Changed is
                             ' still set to True when it is skipped.
                             If (InitialData.conexion.ToString.ToLower <> newConnectionText.ToLower) Then
-                                Dim num2 As Integer = conexionbd.GrabacionBD(StringTable.ReadPrefixedString(168036) & fileName & StringTable.ReadPrefixedString(29312))
+                                conexionbd.GrabacionBD(StringTable.ReadPrefixedString(168036) & fileName & StringTable.ReadPrefixedString(29312))
                             End If
                             connection.Close()
                             changed = True
@@ -44,11 +44,10 @@ Namespace AccessDatabase
                             MsgBox(StringTable.ReadPrefixedString(168170), MsgBoxStyle.Exclamation, StringTable.ReadPrefixedString(6688))
                         End If
                     End If
-                Catch exception1 As Exception
+                Catch exception As Exception
                     ' Any failure before changed is set leaves the result False and only reports
                     ' the message text.
-                    Dim exception As Exception = exception1
-                    Dim dialogResult As DialogResult = MessageBox.Show(StringTable.ReadPrefixedString(168370) & exception.Message)
+                    MessageBox.Show(StringTable.ReadPrefixedString(168370) & exception.Message)
                 End Try
             End If
             Return changed
@@ -71,9 +70,9 @@ Namespace AccessDatabase
             End If
         End Function
         '@Parametros: ninguno
-        '@Funcion: MapKeyToValue
+        '@Funcion: GetProgramName
         '@Valor devuelto: String
-        Friend Function MapKeyToValue() As String
+        Friend Function GetProgramName() As String
             Dim value As String = StringTable.ReadPrefixedString(732)
 
             ' Select Case takes the first matching case from the top, so reordering entries can
