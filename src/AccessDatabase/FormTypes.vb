@@ -20,16 +20,4 @@ Namespace AccessDatabase
         End Property
     End Class
 
-    Friend NotInheritable Class MainTpvFormTypes
-        Public Shared Function GetTypeHandle() As RuntimeTypeHandle
-            Return GetType(Inicio.frm_PrincipalTPV).TypeHandle
-        End Function
-    End Class
-
-    Friend NotInheritable Class PresentationFormTypes
-        Public Shared Function GetTypeHandle() As RuntimeTypeHandle
-            Return GetType(Inicio.frm_Presentacion).TypeHandle
-        End Function
-    End Class
-
 End Namespace
